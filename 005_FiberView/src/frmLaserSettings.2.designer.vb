@@ -1,0 +1,64 @@
+Partial Class frmLaserSettings
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents trvLaserSettings As System.Windows.Forms.TreeView
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents btnSaveShutterConfig As System.Windows.Forms.Button
+    Friend WithEvents panPDBrightness As System.Windows.Forms.Panel
+    Friend WithEvents labPDBrightnessPercent As System.Windows.Forms.Label
+    Friend WithEvents labPDBrightness As System.Windows.Forms.Label
+    Friend WithEvents nudPDBrightness As System.Windows.Forms.NumericUpDown
+    Friend WithEvents labPointingDiode As System.Windows.Forms.Label
+    Friend WithEvents labPointingDiodeSeparator As System.Windows.Forms.Label
+    Friend WithEvents labNoPDFitted As System.Windows.Forms.Label
+    Friend WithEvents tmrUpdateDisplay As System.Windows.Forms.Timer
+    Friend WithEvents panParameterSettings As System.Windows.Forms.Panel
+    Friend WithEvents labParameterSettings As System.Windows.Forms.Label
+    Friend WithEvents labshutterConfigSeparator As System.Windows.Forms.Label
+    Friend WithEvents chkUseMeanCurrentResidues As System.Windows.Forms.CheckBox
+    Friend WithEvents chkUsePeakCurrentResidues As System.Windows.Forms.CheckBox
+    Friend WithEvents panScanner As System.Windows.Forms.Panel
+    Friend WithEvents chkScannerFitted As System.Windows.Forms.CheckBox
+    Friend WithEvents labScanner As System.Windows.Forms.Label
+    Friend WithEvents labScannerSeparator As System.Windows.Forms.Label
+    Friend WithEvents panShutterConfig As System.Windows.Forms.Panel
+    Friend WithEvents chkboxShutter1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkboxShutter4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkboxShutter2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkboxShutter3 As System.Windows.Forms.CheckBox
+    Friend WithEvents combxShutterSharing As System.Windows.Forms.ComboBox
+    Friend WithEvents labshutterConfig As System.Windows.Forms.Label
+    Friend WithEvents labParamSettingsSeparator As System.Windows.Forms.Label
+    Friend WithEvents chkBxShutOpenProcCycle As System.Windows.Forms.CheckBox
+    Friend WithEvents chkbxShutter1RemLocal As System.Windows.Forms.CheckBox
+    Friend WithEvents chkbxShutter4RemLocal As System.Windows.Forms.CheckBox
+    Friend WithEvents chkbxShutter3RemLocal As System.Windows.Forms.CheckBox
+    Friend WithEvents chkbxShutter2RemLocal As System.Windows.Forms.CheckBox
+    Friend WithEvents labShutterLink4 As System.Windows.Forms.Label
+    Friend WithEvents labShutterLink3 As System.Windows.Forms.Label
+    Friend WithEvents labShutterLink2 As System.Windows.Forms.Label
+    Friend WithEvents labShutterLink1 As System.Windows.Forms.Label
+    Friend WithEvents labsolenoidConfigSeparator As System.Windows.Forms.Label
+    Friend WithEvents labsolenoidSettings As System.Windows.Forms.Label
+    Friend WithEvents panSolenoidSettings As System.Windows.Forms.Panel
+    Friend WithEvents numUpDnSolenoidSetPoint As System.Windows.Forms.NumericUpDown
+    Friend WithEvents btnCloseSolenoid As System.Windows.Forms.Button
+    Friend WithEvents btnOpenSolenoid As System.Windows.Forms.Button
+    Friend WithEvents lblSetPoint As System.Windows.Forms.Label
+    Friend WithEvents lblCurrentSolenoidState As System.Windows.Forms.Label
+    Friend WithEvents btnUpdateSetPoint As System.Windows.Forms.Button
+    Friend WithEvents panPowerSupply As System.Windows.Forms.Panel
+    Friend WithEvents powerSupplyLocalRemoteBtn As System.Windows.Forms.Button
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents chBxPDTimeout As System.Windows.Forms.CheckBox
+    Friend WithEvents panLowPowerMode As System.Windows.Forms.Panel
+    Friend WithEvents labLowPowermode As System.Windows.Forms.Label
+    Friend WithEvents labLowPowerModeSeparator As System.Windows.Forms.Label
+    Friend WithEvents lblLowPowerModeEnabled As System.Windows.Forms.Label
+    Friend WithEvents picLowPowerModeEnabled As System.Windows.Forms.PictureBox
+    Friend WithEvents btnSetLowPowerModuleIds As System.Windows.Forms.Button
+    Friend WithEvents chkEnableLowPowerMode As System.Windows.Forms.CheckBox
+    Friend WithEvents panTimelock As System.Windows.Forms.Panel
+
+End Class

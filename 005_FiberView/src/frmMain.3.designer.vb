@@ -1,0 +1,53 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents sslabAccessLevel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ssMainStatusStrip As System.Windows.Forms.StatusStrip
+    Friend WithEvents sslabAlarmInfo As ToolStripStatusLabel
+    Friend WithEvents msmView_Display_ScanHead As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents msmView_Display_Maintenance_Intlk As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents sslabTriggerMode As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents sslabParameterMode As ToolStripStatusLabel
+    Friend WithEvents msmView_Display_Maintenance_AdvancedDiagnostics As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents msmView_Display_AdvancedParameterProgramming As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents msmView_Display_ParameterStatus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents msmView_Display_SystemStatus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents msmTools_SafeModeRecovery As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents msmMode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents msmMode_ParameterMode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents msmMode_ParameterMode_ParameterSets As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents msmMode_ParameterMode_ProcessCycles As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents panSelectOverView As System.Windows.Forms.Panel
+    Friend WithEvents panSelectMainView As System.Windows.Forms.Panel
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents msmTools_ScanHeadInterface As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tmrUpdateDelay As System.Windows.Forms.Timer
+    Friend WithEvents msmTools_ProcessVision As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmbtnScanner As System.Windows.Forms.ToolStripButton
+    Friend WithEvents msmMode_ControlMode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents msmMode_ControlMode_Local As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents msmMode_ControlMode_Remote As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparatorScanner As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmbtnShutterEnable As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsmbtnShutterOpen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsmbtnShutterClose As System.Windows.Forms.ToolStripButton
+    Friend WithEvents msmTools_BackUpLaser As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents msmFile_Open As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmbtnLockout As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmbtnPrimaryUser As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ImgeLstInternetImages As System.Windows.Forms.ImageList
+    Friend WithEvents ToolStripSeparator12 As ToolStripSeparator
+    Friend WithEvents msmTools_SoakAndCycle As ToolStripMenuItem
+    Friend WithEvents msmView_Display_LaserStatus As ToolStripMenuItem
+    Friend WithEvents msmView_ChangeTextColor As ToolStripMenuItem
+    Friend WithEvents changeTextColourDial As ColorDialog
+    Friend WithEvents msmTools_ProcessMonitoring As ToolStripMenuItem
+    Friend WithEvents msmTools_PierceDetect As ToolStripMenuItem
+    Friend WithEvents msmView_Display_ProcessCycles As ToolStripMenuItem
+    Friend WithEvents tsmBtnInterlockReset As ToolStripButton
+End Class

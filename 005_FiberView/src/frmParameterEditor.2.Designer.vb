@@ -1,0 +1,49 @@
+Partial Class frmParameterEditor
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents panProduct As System.Windows.Forms.Panel
+    Friend WithEvents nudParameterSetNumber As System.Windows.Forms.NumericUpDown
+    Friend WithEvents labParameterSetNumber As System.Windows.Forms.Label
+    Friend WithEvents labProductName As System.Windows.Forms.Label
+    Friend WithEvents tslbtnSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tslbtnOpen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents picOutputDisplay As System.Windows.Forms.PictureBox
+    Friend WithEvents tslbtnZoomPlus As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tslbtnZoomMinus As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tmrUpdateDisplay As System.Windows.Forms.Timer
+    Friend WithEvents tmrUpdateDelay As System.Windows.Forms.Timer
+    Friend WithEvents tsLocalToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents labDutyCycleVal As System.Windows.Forms.Label
+    Friend WithEvents labBaseDemandVal As System.Windows.Forms.Label
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tslbtnShapeEditor As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tslbtnShapeUsageMonitor As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tmrChangeOutputMode As System.Windows.Forms.Timer
+    Friend WithEvents pbLoad As Framework.Controls.XpProgressBar
+    Friend WithEvents labActiveSetIdentification As System.Windows.Forms.Label
+    Friend WithEvents btnMakeActive As System.Windows.Forms.Button
+    Friend WithEvents tmrLoadParameterSet As System.Windows.Forms.Timer
+    Friend WithEvents txtProductNameVal As System.Windows.Forms.TextBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents labBaseDemand As System.Windows.Forms.Label
+    Friend WithEvents lblEditingSet As System.Windows.Forms.Label
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel6 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel5 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents picOutputShape As System.Windows.Forms.PictureBox
+    Friend WithEvents lblPierceDetect As System.Windows.Forms.Label
+    Friend WithEvents picTriggerModeInfo As System.Windows.Forms.PictureBox
+    Friend WithEvents nudRampDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cboSimmerMode As System.Windows.Forms.ComboBox
+    Friend WithEvents nudRampUp As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cboVariMode As System.Windows.Forms.ComboBox
+    Friend WithEvents nudWidth As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cboEPCMode As System.Windows.Forms.ComboBox
+    Friend WithEvents cboTriggerMode As System.Windows.Forms.ComboBox
+    Friend WithEvents nudFrequency As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudPeakDemand As System.Windows.Forms.NumericUpDown
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmShapeEditor
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tmrUpdateDisplay As System.Windows.Forms.Timer
+    Friend WithEvents labLibraryShapeSummary As System.Windows.Forms.Label
+    Friend WithEvents lvLibraryShapeSummary As System.Windows.Forms.ListView
+    Friend WithEvents labLibraryShapeUsage As System.Windows.Forms.Label
+    Friend WithEvents lvParameterSetSummary As System.Windows.Forms.ListView
+    Friend WithEvents labPointCountVal As System.Windows.Forms.Label
+    Friend WithEvents labPointCount As System.Windows.Forms.Label
+    Friend WithEvents pbSegmentUsage As Framework.Controls.XpProgressBar
+    Friend WithEvents labSegmentUsage As System.Windows.Forms.Label
+    Friend WithEvents labDisplayMode As System.Windows.Forms.Label
+    Friend WithEvents cboDisplayMode As System.Windows.Forms.ComboBox
+    Friend WithEvents nudPower As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudDuration As System.Windows.Forms.NumericUpDown
+    Friend WithEvents labPower As System.Windows.Forms.Label
+    Friend WithEvents labDuration As System.Windows.Forms.Label
+    Friend WithEvents pbLoad As Framework.Controls.XpProgressBar
+    Friend WithEvents nudSelectedPointNumber As System.Windows.Forms.NumericUpDown
+    Friend WithEvents labSelectedPointNumber As System.Windows.Forms.Label
+    Friend WithEvents labSelectedPoint As System.Windows.Forms.Label
+    Friend WithEvents mslEdit_Insert As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mslEdit_Insert_Point As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mslEdit_Insert_Pulse As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mslEdit_Insert_Ramp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mslEdit_Insert_Level As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mslView As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mslView_ZoomXPlus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mslView_ZoomXMinus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mslView_ZoomYPlus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mslView_ZoomYMinus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents labProductID As System.Windows.Forms.Label
+    Friend WithEvents labEditingVal As System.Windows.Forms.Label
+    Friend WithEvents labEditing As System.Windows.Forms.Label
+    Friend WithEvents tmrLoadParameterSet As System.Windows.Forms.Timer
+    Friend WithEvents tslbtnDeleteLaserShape As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mslFile_DeleteLaserShape As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents panLibraryShapeDisplay As System.Windows.Forms.Panel
+    Friend WithEvents panUsageShapeDisplay As System.Windows.Forms.Panel
+    Friend WithEvents labSelectShapeForPreview As System.Windows.Forms.Label
+    Friend WithEvents labSelectSetForPreview As Label
+    Friend WithEvents tmrDisplayLibraryShapeSummary As Timer
+    Friend WithEvents tmrLibraryShapeDataDisplaySuspend As Timer
+    Friend WithEvents txtProductIDVal As System.Windows.Forms.TextBox
+End Class
