@@ -83,7 +83,7 @@ Public Class dlgPowerTestAccess
             If (modSecurityRoutines.CheckValidKey(Today.ToShortDateString, Me.sKeyEntered)) Then
                 Today.ToShortDateString()
                 'Don't have to bother encrypting the key, but lets do it anyway
-                ActCodeEncrypted = EncryptKey(Me.sKeyEntered, "PCal")
+                EncryptKey(Me.sKeyEntered, "PCal")
                 ' Access unlocks only when the key matches today's date and also unpacks the usage
                 ' file. If either step fails, access stays locked.
                 If (UnpackEncryptedUsageDataFile(Me.sKeyEntered, "PCal")) Then

@@ -74,18 +74,6 @@ Partial Public Class frmAdvancedDiagnostics
     ''' zero until it is given a value.
     ''' </summary>
     Private intMaximumRecordCount As Integer
-    Private MonitorChannel2Graph As Tracker
-    Private MonitorChannel3Graph As Tracker
-    Private MonitorChannel4Graph As Tracker
-    Private MonitorChannel5Graph As Tracker
-    Private MonitorChannel6Graph As Tracker
-    Private MonitorChannel7Graph As Tracker
-    Private MonitorChannel8Graph As Tracker
-    Private MonitorChannel9Graph As Tracker
-    Private MonitorChannel10Graph As Tracker
-    Private MonitorChannel11Graph As Tracker
-    Private MonitorChannel12Graph As Tracker
-    Private MonitorChannel13Graph As Tracker
     ''' <summary>
     ''' Each channel from 1 to 13 is spread over parallel members that share its number: a
     ''' Tracker graph, an ArrayList record, a Single value, a panel, a picture box, value and

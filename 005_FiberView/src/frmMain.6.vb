@@ -2,6 +2,7 @@ Imports System.Resources
 Imports System.Threading
 Imports System.IO.Ports
 Imports FiberView.My.Resources
+Imports FLCONST2
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form

@@ -21,9 +21,6 @@ Partial Public Class frmOldParameterEditor
 
 #Region "Form Level Variable Declarations"
 
-    Private intGraphRightMargin As Integer
-    Private intGraphBaseMargin As Integer
-    Private intGraphTopMargin As Integer
 
 #End Region
 

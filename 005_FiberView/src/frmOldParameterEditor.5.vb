@@ -75,17 +75,17 @@ Partial Public Class frmOldParameterEditor
 
 #Region " EPC Method Brought Across "
 
-    Private Sub cboEPCMode_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub cboEPCMode_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cboEPCMode.MouseDown
         'Draw focus to picture box so combo box cannot be double clicked by user and changed
         If NoPermisionAtThisAccessLevel(2, Me) = True Then picOutputDisplay.Focus()
     End Sub
 
-    Private Sub cboEPCMode_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboEPCMode_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboEPCMode.GotFocus
         'Allow time for user to make changes to all parameters.
         Call RestartUpdateDelayTimer()
     End Sub
 
-    Private Sub cboEPCMode_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboEPCMode_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboEPCMode.SelectedIndexChanged
         ' EPC uses two flags: Enabled turns EPC on, and Mode chooses Absolute (enabled) or
         ' Relative (disabled). Off clears both.
         Select Case cboEPCMode.SelectedIndex

@@ -13,14 +13,7 @@ Partial Public Class frmParameterEditor
 
 #Region " Declarations "
 
-    Private Const cHertzToKiloHertz As Double = 1.0E-03
 
-    Private Enum ParameterSetLoadStates
-        InitialState
-        ParameterSetReadWaitState
-        LibraryShapeReadWaitState
-        LastState
-    End Enum
 
     Private Enum LibraryShapeLoadStates
         InitialState = 0

@@ -205,7 +205,6 @@ Partial Public Class frmParameterEditor
     ''' Multiplying converts hertz to kilohertz, so 5 Hz becomes 0.005 kHz. The line above works the
     ''' same way: 0.002 s times 1000000 gives 2000 microseconds.
     ''' </summary>
-    Private Const cHertzToKiloHertz As Double = 1.0# / 1000.0
     ''' <summary>
     ''' This turns a fraction into a percentage, so 0.25 becomes 25.
     ''' </summary>

@@ -99,7 +99,7 @@ Partial Public Class frmStart
         ' Otherwise a new selection could change which laser the pending connection uses.
         If Not Me.tmrSearchForLaser.Enabled And Not Me.connectionInProgress Then
 
-            If Not SearchingForEthernetLasers And Not SearchingForSerialLasers Then
+            If Not LaserServerConnection.SerialConnection.SearchingForEthernetLasers And Not LaserServerConnection.SerialConnection.SearchingForSerialLasers Then
 
                 'Make sure the selected item is visible
                 Try
@@ -450,7 +450,7 @@ Partial Public Class frmStart
 
             ' The focus rectangle is not drawn during a search, matching the selection handling
             ' that ignores changes while searching.
-            If Not SearchingForEthernetLasers And Not SearchingForSerialLasers Then
+            If Not LaserServerConnection.SerialConnection.SearchingForEthernetLasers And Not LaserServerConnection.SerialConnection.SearchingForSerialLasers Then
                 If e.Item.Selected Then e.DrawFocusRectangle()
             End If
 
@@ -705,7 +705,7 @@ Partial Public Class frmStart
         If db.DialogResult = DialogResult.OK Then
             If db.txtPassword.Text = "<DEBUG_PASSWORD_1>" Or db.txtPassword.Text = "<DEBUG_PASSWORD_2>" _
                 Or db.txtPassword.Text = "<DEBUG_PASSWORD_3>" Then
-                SerialConnection.EnableDebug(True)
+                LaserServerConnection.SerialConnection.EnableDebug(True)
             Else : MessageBox.Show(My.Resources.FiberViewResource.rs_frmSysTray_Password_is_not_correct)
             End If
         End If

@@ -188,15 +188,15 @@ Partial Public Class frmStart
                 LaserServerConnection.SerialConnection.StartSerialConnection( _
                     bytLaserCommPort, lonBaudRate, strIPAddress, 9003, False)
 
-                txBxConStatus.Text = rs_frmStart_Connecting_to_serial_port_ & Format(bytLaserCommPort) + _
-                    ControlChars.NewLine + rs_frmStart__at_ & Format(lonBaudRate) + rs_frmStart__baud_for_Laser_ & _
-                    Format(bytLaserNetworkIDNumber)
-                txbxSerialConStatus.Text = rs_frmStart_Connecting_to_serial_port_ & Format(bytLaserCommPort) + _
-                    ControlChars.NewLine + rs_frmStart__at_ & Format(lonBaudRate) + rs_frmStart__baud_for_Laser_ & _
-                    Format(bytLaserNetworkIDNumber)
-                txbxEtherConStatus.Text = rs_frmStart_Connecting_to_serial_port_ & Format(bytLaserCommPort) + _
-                    ControlChars.NewLine + rs_frmStart__at_ & Format(lonBaudRate) + rs_frmStart__baud_for_Laser_ & _
-                    Format(bytLaserNetworkIDNumber)
+                txBxConStatus.Text = rs_frmStart_Connecting_to_serial_port_ & Strings.Format(bytLaserCommPort) + _
+                    ControlChars.NewLine + rs_frmStart__at_ & Strings.Format(lonBaudRate) + rs_frmStart__baud_for_Laser_ & _
+                    Strings.Format(bytLaserNetworkIDNumber)
+                txbxSerialConStatus.Text = rs_frmStart_Connecting_to_serial_port_ & Strings.Format(bytLaserCommPort) + _
+                    ControlChars.NewLine + rs_frmStart__at_ & Strings.Format(lonBaudRate) + rs_frmStart__baud_for_Laser_ & _
+                    Strings.Format(bytLaserNetworkIDNumber)
+                txbxEtherConStatus.Text = rs_frmStart_Connecting_to_serial_port_ & Strings.Format(bytLaserCommPort) + _
+                    ControlChars.NewLine + rs_frmStart__at_ & Strings.Format(lonBaudRate) + rs_frmStart__baud_for_Laser_ & _
+                    Strings.Format(bytLaserNetworkIDNumber)
 
             ElseIf typeOfLaserCommunication = TypeOfLaserConnection.SIMULATION Then
 

@@ -849,9 +849,9 @@ Err_ConvertSecondsToDaysHoursAndMinutes:
                     ' Only the last three characters count. Example "4A7": Val("4A7") stops at the
                     ' letter, giving 4 * 1000 = 4000. Asc("A7") reads only the letter, giving 65 *
                     ' 10 = 650. Val("7") = 7. The result is 4657.
-                    Dim intHundreds As Integer = Val(Right(strMinorVersion, 3)) * 1000
-                    Dim intTens As Integer = Asc(Right(strMinorVersion, 2)) * 10
-                    Dim intUnits As Integer = Val(Right(strMinorVersion, 1))
+                    Dim intHundreds As Integer = Val(Strings.Right(strMinorVersion, 3)) * 1000
+                    Dim intTens As Integer = Asc(Strings.Right(strMinorVersion, 2)) * 10
+                    Dim intUnits As Integer = Val(Strings.Right(strMinorVersion, 1))
                     lngResult = intHundreds + intTens + intUnits
                 Catch ex As Exception
                 End Try
