@@ -6,6 +6,7 @@ Imports System.Management
 Imports System.Runtime.Serialization.Formatters.Binary
 Imports System.Threading
 Imports FLCONST2.LaserConstants
+Imports eAccessLevel = FiberView.modAppDefs.eAccessLevels
 Imports PRIRIVIK
 Imports FiberView.My.Resources.FiberViewResource
 

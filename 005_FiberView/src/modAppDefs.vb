@@ -60,6 +60,10 @@ Module modAppDefs
         AccessLevelOperator
         AccessLevelProgrammer
         AccessLevelMaintenance
+        Locked = AccessLevelLockout
+        [Operator] = AccessLevelOperator
+        Programmer = AccessLevelProgrammer
+        Maintenance = AccessLevelMaintenance
     End Enum
     ''' <summary>
     ''' Sets is 0, so it is the starting value of eRequiredParameterMode.
