@@ -15,7 +15,7 @@ namespace LaserSimulator
             Application.SetCompatibleTextRenderingDefault(false);
             // The form takes the model name and the laser object to fill. The name decides which
             // defaults apply and which setting is used when saving.
-            Application.Run(new SimLaserConfig("redPOWERCased", new Laser()));
+            Application.Run(new SimLaserConfig("Cased", new Laser()));
         }
     }
 }
