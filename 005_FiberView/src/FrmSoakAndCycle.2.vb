@@ -5,7 +5,7 @@ Imports System.runtime.InteropServices
 Imports LaserData
 Imports FLCONST2
 Imports LaserControlInterface
-Imports FiberView.My.Resources
+Imports FiberView.My.Resources.FiberViewResource
 Imports System.Diagnostics           'StopWatch
 
 Partial Public Class FrmSoakAndCycle

@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 Imports System.Text.RegularExpressions
 Imports FiberViewClassLib
-Imports FiberView.My.Resources
+Imports FiberView.My.Resources.FiberViewResource
 Public Class frmFibreViewSettings
     Private BrandString As New clsBrandingStrings
     Private Sub WriteLanguageStringsAuto()

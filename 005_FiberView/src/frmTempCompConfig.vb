@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 Imports FLCONST2
-Imports FiberView.My.Resources
+Imports FiberView.My.Resources.FiberViewResource
 Public Class frmTempCompConfig
     Dim serv As PRIRIVIK.LaserServer
     Dim data As PRIRIVIK.LaserData

@@ -13,6 +13,8 @@ using System.Windows.Media.Imaging;
 
 namespace LaserControlInterface
 {
+    public delegate void StartActionSelected(object selectedAction);
+
     /// <summary>
     /// Interaction logic for LaserDownloadCtrl.xaml
     /// </summary>

@@ -1,0 +1,31 @@
+Imports System.Reflection
+Imports Xunit
+Imports FiberViewResource = My.Resources.FiberViewResource
+
+Public Class FiberViewResourceTests
+
+    <Fact>
+    Public Sub AnAlarmTextIsFoundByItsNumber()
+        ' The log screens build the key from the number (modSubroutines GetAlarmText).
+        Dim shoAlarmNumber As Short = 3520
+        Dim text = FiberViewResource.ResourceManager.GetString("rs_Alarm_" & shoAlarmNumber, FiberViewResource.Culture)
+        Assert.Equal("Alarm 3520", text)
+    End Sub
+
+    <Fact>
+    Public Sub AFormTextIsReadUnderTheNameItsCallersUse()
+        ' FiberView names the class FiberView.My.Resources.FiberViewResource.
+        Assert.Equal("Unable to display corrupted alarm data log", FiberView.My.Resources.FiberViewResource.rs_frmLogs_Unable_to_display_corrupted_alarm_data_log_)
+        Assert.Equal("MELRADEX FiberView", FiberView.My.Resources.FiberViewResource.rs_frmMain_frmMain_T_MELRADEX_FiberView)
+    End Sub
+
+    <Fact>
+    Public Sub EveryPropertyReturnsItsText()
+        Dim missing As New List(Of String)
+        For Each p In GetType(FiberViewResource).GetProperties(BindingFlags.Public Or BindingFlags.Static)
+            If p.PropertyType Is GetType(String) AndAlso String.IsNullOrEmpty(CStr(p.GetValue(Nothing))) Then missing.Add(p.Name)
+        Next
+        Assert.Empty(missing)
+    End Sub
+
+End Class
