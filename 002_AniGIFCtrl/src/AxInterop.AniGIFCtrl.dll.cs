@@ -927,6 +927,17 @@ namespace AniGIFCtrl {
         [global::System.Runtime.InteropServices.DispIdAttribute(-552)]
         [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern void AboutBox();
+        public virtual extern event global::AniGIFCtrl.IAniGIFEvents_StepEventHandler Step;
+        public virtual extern event global::AniGIFCtrl.IAniGIFEvents_ReadFinishedEventHandler ReadFinished;
+        public virtual extern event global::AniGIFCtrl.IAniGIFEvents_PlayFinishedEventHandler PlayFinished;
+        public virtual extern event global::AniGIFCtrl.IAniGIFEvents_ClickEventHandler Click;
+        public virtual extern event global::AniGIFCtrl.IAniGIFEvents_KeyDownEventHandler KeyDown;
+        public virtual extern event global::AniGIFCtrl.IAniGIFEvents_KeyUpEventHandler KeyUp;
+        public virtual extern event global::AniGIFCtrl.IAniGIFEvents_KeyPressEventHandler KeyPress;
+        public virtual extern event global::AniGIFCtrl.IAniGIFEvents_DblClickEventHandler DblClick;
+        public virtual extern event global::AniGIFCtrl.IAniGIFEvents_MouseDownEventHandler MouseDown;
+        public virtual extern event global::AniGIFCtrl.IAniGIFEvents_MouseMoveEventHandler MouseMove;
+        public virtual extern event global::AniGIFCtrl.IAniGIFEvents_MouseUpEventHandler MouseUp;
     }
 }
 #pragma warning restore 1591
