@@ -482,6 +482,7 @@ Public Class LaserConstants
         MessageTimeout = 14
         WrongLaserReplied = 15
         UnknownError = 16
+        InvalidMessageResponse = InvalidMessage
     End Enum
     ' Specifies the possible laser response messages:
     Public Enum CommunicationsResponseFlags
@@ -626,6 +627,9 @@ Public Class LaserConstants
     Public Enum DiscreteZoneParameters
 
         NoParameter = &H0S
+        ' Discrete parameters 1 and 2 of the laser control zone, as the decoder reads them back.
+        DB_LaserControlPrimaryComsState = 1
+        DB_LaserControlPrimaryLockState = 2
     End Enum
     ' Specifies the index of the flash control cards items in the report:
     Public Enum FLCCControlCardReportArrayIndexes
@@ -653,6 +657,10 @@ Public Class LaserConstants
 
         Disabled = 0
         Enabled = 1
+        True_On = Enabled
+        False_Off = Disabled
+        featureEnabled = Enabled
+        Disable = Disabled
     End Enum
     ' Specifies the index of the items in the interlock status report:
     Public Enum InterlockStatsReportArrayIndexes
@@ -735,6 +743,10 @@ Public Class LaserConstants
         GUI = 6
         BulkPowerSupply = 7
         LaserModule = 8
+        LaserControl = Control
+        Configure = MachineInterface
+        ' The zone whose configuration report holds the number of zones.
+        lcZoneCount = System
     End Enum
     ' Specifies the index of the laser module items in the report:
     Public Enum LaserModuleReportArrayIndex
@@ -893,6 +905,75 @@ Public Class LaserConstants
         ''' </summary>
         OnState = 255
         OffState = 0
+        True_On = OnState
+        False_Off = OffState
+        [On] = OnState
+        [Off] = OffState
+        ON_STATE = OnState
+        OFF_STATE = OffState
+        ''' <summary>
+        ''' The interlock values below are the clear state of each interlock, as the decoder stores
+        ''' it: an _ON, _ISSUED, _OPEN or _DISCHARGED name is True_On and an _OFF or _NOT_READY name
+        ''' is False_Off. An _OK or _NO_ERROR name is False_Off for a fault, error or temperature
+        ''' flag and True_On for an interlock, relay or cooler state.
+        ''' </summary>
+        PLD_INTERLOCK_ESTOP_OFF = False_Off
+        PLD_INTERLOCK_EXTINT_OFF = False_Off
+        PLD_INTERLOCK_DOORS_OFF = False_Off
+        PLD_INTERLOCK_FTI_OK = False_Off
+        PLD_INTERLOCK_KEY_ON = True_On
+        PLD_INTERLOCK_MOD1_OK = False_Off
+        PLD_INTERLOCK_MOD2_OK = False_Off
+        PLD_INTERLOCK_MOD1_OTEMP_OK = False_Off
+        PLD_INTERLOCK_MOD2_OTEMP_OK = False_Off
+        PLD_INTERLOCK_COOL_OK = True_On
+        PLD_INTERLOCK_CONTACTOR_OK = False_Off
+        PLD_INTERLOCK_PSU_DUMP_OK = False_Off
+        PLD_INTERLOCK_PSU_DUMP_OTEMP_OK = False_Off
+        PLD_INTERLOCK_ESTOP_RESET_STATE_OFF = False_Off
+        PLD_INTERLOCK_ESTOP_RESET_STATUS_OFF = False_Off
+        PLD_INTERLOCK_EPSU_DISABLE_OFF = False_Off
+        PLD_INTERLOCK_DISCHARGED_OFF = False_Off
+        PLD_INTERLOCK_PSU_READY_OFF = False_Off
+        PLD_INTERLOCK_CONTACTOR_DRIVE1_OFF = False_Off
+        PLD_INTERLOCK_CONTACTOR_DRIVE2_OFF = False_Off
+        PLD_INTERLOCK_CONTACT_MONITOR1_ON = True_On
+        PLD_INTERLOCK_CONTACT_MONITOR2_ON = True_On
+        PLD_INTERLOCK_PSU_ENABLE_ON = True_On
+        PSL_ESTOP1_OFF = False_Off
+        PSL_ESTOP2_OFF = False_Off
+        PSL_EXTINT1_OFF = False_Off
+        PSL_EXTINT2_OFF = False_Off
+        PSL_BDI1_ON = True_On
+        PSL_BDI2_ON = True_On
+        PSL_KEY_ON = True_On
+        PSL_COOLER_ON = True_On
+        PSL_MOD_OK = True_On
+        PSL_ESTOPRESET_ISSUED = True_On
+        PSL_PILTZ_OK = True_On
+        PSL_PILTZ_NO_ERROR = False_Off
+        PSL_FCMS_OK = True_On
+        VHP1_FOTP_OK = False_Off
+        VHP1_FFS_INTEGRATOR_OK = True_On
+        VHP1_WC_INT_CHAN1_OK = True_On
+        VHP1_WC_INT_CHAN2_OK = True_On
+        VHP1_SAFETY_RELAY2_ON = True_On
+        VHP1_AIRCON_OK = True_On
+        VHP2_NEUTRAL_OK = True_On
+        VHP2_FOTP_OK = False_Off
+        VHP2_AIRCON_OK = True_On
+        VHP2_DOORS_OPEN = True_On
+        VHP2_PSU_DISCHARGED = True_On
+        VHP2_PSU_NOT_READY = False_Off
+        VHP3_EXTINT1_OFF = False_Off
+        VHP3_EXTINT2_OFF = False_Off
+        VHP3_COOLER_ON = True_On
+        VHP3_FOTP_OK = False_Off
+        VHP3_FCMS_OK = True_On
+        VHP3_SAFETY_RELAY_NO_ERROR = False_Off
+        VHP3_SAFETY_RELAY_ON = True_On
+        VHP3_POWER_RELAY_ON = True_On
+        VHP3_EXTINT_RESET_ISSUED = True_On
     End Enum
     ' Specifies the index of the parameter limit items in the report:
     Public Enum ParameterLimitsReportArrayIndexes
@@ -1207,12 +1288,20 @@ Public Class LaserConstants
         StartCycle = &H1S
         StopCycle = &H2S
         StepCycle = &H4S
+        StartProcessCycle = StartCycle
+        StopProcessCycle = StopCycle
+        ' The process cycle wait input has gone low: the waiting cycle steps on.
+        PCWSLow = StepCycle
     End Enum
     ' Specifies the different process cycle modes:
     Public Enum ProcessCycleMode
 
         Duration = 0
         Shots = 1
+        ' A step's output mode: flag bit 0 set is Shots (Manual), clear is Duration (External).
+        Manual = Shots
+        External = Duration
+        SetAllData = Shots
     End Enum
     ' Specifies the different run states of the process cycle:
     Public Enum ProcessCycleRunState
@@ -1241,6 +1330,8 @@ Public Class LaserConstants
 
         ParameterSets = 0
         ProcessCycles = 1
+        ParameterIncycleMode = ParameterSets
+        ProcessCycleMode = ProcessCycles
     End Enum
     ' Specifies the possible program control values:
     Public Enum ProgramControls
@@ -1344,6 +1435,8 @@ Public Class LaserConstants
         TCPIP = 3
         RemoteClient = 4
         Modem = 5
+        Channel1 = RS232422
+        Channel3 = TCPIP
     End Enum
 
     ' Specifies the shutter diagnostic parameters:
@@ -1425,12 +1518,28 @@ Public Class LaserConstants
         MaximumStatusReportArrayIndex = 46
     End Enum
 
+    ' Specifies the index of the generation 3 (style 130) interlocks in the interlock status report.
+    ' They share the report with InterlockStatsReportArrayIndexes, so each takes that enum's slot
+    ' for the same signal, where the reader looks for it.
+    Public Enum TracerInterlockIndexes
+        External_Interlock_1 = InterlockStatsReportArrayIndexes.ExternalInterlockChannel1StatusArrayIndex
+        External_Interlock_2 = InterlockStatsReportArrayIndexes.ExternalInterlockChannel2StatusArrayIndex
+        Cooler_Interlock = InterlockStatsReportArrayIndexes.CoolerInterlockStatusArrayIndex
+        FIBRE_OVER_TEMP = InterlockStatsReportArrayIndexes.FiberOverTempStatusArrayIndex
+        FCMS_Interlock = InterlockStatsReportArrayIndexes.FCMSInterlockStatusArrayIndex
+        Safety_Relay_Error = InterlockStatsReportArrayIndexes.SafetyRelayErrorStatusArrayIndex
+        Safety_Relay_State = InterlockStatsReportArrayIndexes.SafetyRelayStateStatusArrayIndex
+        Power_Relay_State = InterlockStatsReportArrayIndexes.PowerRelayStateStatusArrayIndex
+        EXT_INT_RESET_STATE = InterlockStatsReportArrayIndexes.ExternalInterlockResetStateStatusArrayIndex
+    End Enum
     ' Specifies the types of laser connections.
     Public Enum TypeOfLaserConnection
         RS232 = 0
         ETHERNET = 1
         SIMULATION = 2
         [Unknown] = 3
+        Serial = RS232
+        Simulator = SIMULATION
     End Enum
     ' Specifies the variable parameters within a parameter set:
     Public Enum VariableParameterSetParameters
@@ -1467,8 +1576,17 @@ Public Class LaserConstants
         BurstModeSetting
         BurstModeRequiredDuration
         BurstModeElapsedDuration
+        ZB_LaserControlActiveParameterSet = ActiveParameterSet
+        ZB_LaserControlActiveProcessCycleNumber = ActiveProcessCycle
+        ZB_LaserControlBurstModeSetting = BurstModeSetting
+        ZB_LaserControlBurstModeCycles = BurstModeRequiredDuration
     End Enum
     Public Enum VariableZoneParametersMCIF
         EPCLevel = 1
     End Enum
 End Class
+
+' Constants that callers name without their class, through Imports FLCONST2.
+Public Module ModConstants
+    Public Const C_ZERO As Short = 0
+End Module

@@ -1,17 +1,6 @@
 Partial Public Class LaserData
 
     ''' <summary>
-    ''' Write-only: callers outside the class can set these warnings but never read them back. Only
-    ''' ModulatorWarnings2 offers a getter. The index is a modulator ID, not the device index used
-    ''' by the MELRADEX_ and RedPower_ members, and nothing shown relates the two.
-    ''' </summary>
-    Public WriteOnly Property ModulatorWarnings1(ByVal byModulatorID As Byte) As Byte
-        Set(ByVal Value As Byte)
-            m_ModulatorWarnings1(byModulatorID) = Value
-        End Set
-    End Property
-
-    ''' <summary>
     ''' Read-write counterpart to ModulatorWarnings1, indexed by the same modulator ID.
     ''' </summary>
     Public Property ModulatorWarnings2(ByVal byModulatorID As Byte) As Byte
@@ -781,15 +770,6 @@ Partial Public Class LaserData
         End Get
         Set(ByVal Value As Integer)
             m_RedPower_DigitalIo2(byDeviceIndex) = Value
-        End Set
-    End Property
-
-    Public Property RedPower_DigitalIo3(ByVal byDeviceIndex As Byte) As Integer
-        Get
-            Return m_RedPower_DigitalIo3(byDeviceIndex)
-        End Get
-        Set(ByVal Value As Integer)
-            m_RedPower_DigitalIo3(byDeviceIndex) = Value
         End Set
     End Property
 

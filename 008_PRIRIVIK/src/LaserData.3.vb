@@ -806,6 +806,11 @@ Partial Public Class LaserData
         End Set
     End Property
 
+    ''' <summary>The laser reports 1 for the second VHP configuration, else 0.</summary>
+    Public Enum VHP_CONFIGURATION
+        VHP_SECOND_CONFIGURATION = 1
+    End Enum
+
     Public Property vhpConfiguration As Integer
         Get
             Return m_vhpConfiguration

@@ -16,33 +16,33 @@ Partial Public Class LaserData
             If bytSetNumber <= 50 Then
                 ' Each field is read by its ParameterSetReportArrayIndexes position, not by
                 ' assignment order, so the incoming array must follow that enum's layout.
-                m_clsParameterSetData(bytSetNumber).clsSaveName.varDemand = value(ParameterSetReportArrayIndexes.Saved_Parameter_Set_Name)
-                m_clsParameterSetData(bytSetNumber).clsShapeLibraryID.varDemand = value(ParameterSetReportArrayIndexes.Shape_Library_ID)
-                m_clsParameterSetData(bytSetNumber).clsMeanPowerTarget.varDemand = value(ParameterSetReportArrayIndexes.Mean_Power_Target)
-                m_clsParameterSetData(bytSetNumber).clsPeakPowerTarget.varDemand = value(ParameterSetReportArrayIndexes.Peak_Power_Target)
-                m_clsParameterSetData(bytSetNumber).clsEnergyTarget.varDemand = value(ParameterSetReportArrayIndexes.Energy_Target)
-                m_clsParameterSetData(bytSetNumber).clsMeanCurrentDemand.varDemand = value(ParameterSetReportArrayIndexes.Mean_Current_Demand)
-                m_clsParameterSetData(bytSetNumber).clsPeakCurrentDemand.varDemand = value(ParameterSetReportArrayIndexes.Peak_Current_Demand)
-                m_clsParameterSetData(bytSetNumber).clsModulationWidth.varDemand = value(ParameterSetReportArrayIndexes.Modulation_Width)
-                m_clsParameterSetData(bytSetNumber).clsModulationFrequency.varDemand = value(ParameterSetReportArrayIndexes.Modulation_Frequency)
-                m_clsParameterSetData(bytSetNumber).clsRampUpTime.varDemand = value(ParameterSetReportArrayIndexes.Ramp_Up_Time)
-                m_clsParameterSetData(bytSetNumber).clsRampDownTime.varDemand = value(ParameterSetReportArrayIndexes.Ramp_Down_Time)
-                m_clsParameterSetData(bytSetNumber).clsPeakPropGain.varDemand = value(ParameterSetReportArrayIndexes.Peak_Prop_Diode_Gain)
-                m_clsParameterSetData(bytSetNumber).clsPeakIntegGain.varDemand = value(ParameterSetReportArrayIndexes.Peak_Integ_Diode_Gain)
-                m_clsParameterSetData(bytSetNumber).clsPeakDerivGain.varDemand = value(ParameterSetReportArrayIndexes.Peak_Deriv_Diode_Gain)
-                m_clsParameterSetData(bytSetNumber).clsMeanPropGain.varDemand = value(ParameterSetReportArrayIndexes.Mean_Prop_Diode_Gain)
-                m_clsParameterSetData(bytSetNumber).clsMeanIntegGain.varDemand = value(ParameterSetReportArrayIndexes.Mean_Integ_Diode_Gain)
-                m_clsParameterSetData(bytSetNumber).clsMeanDerivGain.varDemand = value(ParameterSetReportArrayIndexes.Mean_Deriv_Diode_Gain)
-                m_clsParameterSetData(bytSetNumber).clsHighPowerTrip.varDemand = value(ParameterSetReportArrayIndexes.High_Power_Trip_Level)
-                m_clsParameterSetData(bytSetNumber).clsLowPowerTrip.varDemand = value(ParameterSetReportArrayIndexes.Low_Power_Trip_Level)
-                m_clsParameterSetData(bytSetNumber).clsExternalVariMode.varDemand = value(ParameterSetReportArrayIndexes.External_Variation_Mode)
-                m_clsParameterSetData(bytSetNumber).clsExternalPowerControlEnabled.varDemand = value(ParameterSetReportArrayIndexes.External_Power_Control_Enabled)
-                m_clsParameterSetData(bytSetNumber).clsExternalTriggerEnabled.varDemand = value(ParameterSetReportArrayIndexes.External_Trigger_Enabled)
-                m_clsParameterSetData(bytSetNumber).clsVariMode.varDemand = value(ParameterSetReportArrayIndexes.Varimode)
-                m_clsParameterSetData(bytSetNumber).clsExternalPowerControlMode.varDemand = value(ParameterSetReportArrayIndexes.External_Power_Control_Mode)
-                m_clsParameterSetData(bytSetNumber).clsExternalTriggerMode.varDemand = value(ParameterSetReportArrayIndexes.External_Trigger_Mode)
-                m_clsParameterSetData(bytSetNumber).clsFibrePierceEnabled.varDemand = value(ParameterSetReportArrayIndexes.Fibre_Pierce_Enabled)
-                m_clsParameterSetData(bytSetNumber).clsParameterSetChangeRampTime.varDemand = value(ParameterSetReportArrayIndexes.Resonator_Ramp_Time)
+                m_clsParameterSetData(bytSetNumber).clsSaveName.varDemand = value(ParameterSetReportArrayIndexes.SaveNameArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsShapeLibraryID.varDemand = value(ParameterSetReportArrayIndexes.ShapeLibraryIDArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsMeanPowerTarget.varDemand = value(ParameterSetReportArrayIndexes.MeanPowerTargetArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsPeakPowerTarget.varDemand = value(ParameterSetReportArrayIndexes.PeakPowerTargetArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsEnergyTarget.varDemand = value(ParameterSetReportArrayIndexes.EnergyTargetArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsMeanCurrentDemand.varDemand = value(ParameterSetReportArrayIndexes.MeanCurrentDemandArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsPeakCurrentDemand.varDemand = value(ParameterSetReportArrayIndexes.PeakCurrentDemandArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsModulationWidth.varDemand = value(ParameterSetReportArrayIndexes.ModulationWidthArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsModulationFrequency.varDemand = value(ParameterSetReportArrayIndexes.ModulationFrequencyArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsRampUpTime.varDemand = value(ParameterSetReportArrayIndexes.RampUpTimeArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsRampDownTime.varDemand = value(ParameterSetReportArrayIndexes.RampDownTimeArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsPeakPropGain.varDemand = value(ParameterSetReportArrayIndexes.PeakPropGainArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsPeakIntegGain.varDemand = value(ParameterSetReportArrayIndexes.PeakIntegGainArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsPeakDerivGain.varDemand = value(ParameterSetReportArrayIndexes.PeakDerivGainArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsMeanPropGain.varDemand = value(ParameterSetReportArrayIndexes.MeanPropGainArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsMeanIntegGain.varDemand = value(ParameterSetReportArrayIndexes.MeanIntegGainArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsMeanDerivGain.varDemand = value(ParameterSetReportArrayIndexes.MeanDerivGainArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsHighPowerTrip.varDemand = value(ParameterSetReportArrayIndexes.HighPowerTripArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsLowPowerTrip.varDemand = value(ParameterSetReportArrayIndexes.LowPowerTripArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsExternalVariMode.varDemand = value(ParameterSetReportArrayIndexes.ExternalVariModeArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsExternalPowerControlEnabled.varDemand = value(ParameterSetReportArrayIndexes.ExternalPowerControlEnabledArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsExternalTriggerEnabled.varDemand = value(ParameterSetReportArrayIndexes.ExternalTriggerEnabledArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsVariMode.varDemand = value(ParameterSetReportArrayIndexes.VariModeArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsExternalPowerControlMode.varDemand = value(ParameterSetReportArrayIndexes.ExternalPowerControlModeArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsExternalTriggerMode.varDemand = value(ParameterSetReportArrayIndexes.ExternalTriggerModeArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsFibrePierceEnabled.varDemand = value(ParameterSetReportArrayIndexes.FibrePierceEnabledArrayIndex)
+                m_clsParameterSetData(bytSetNumber).clsParameterSetChangeRampTime.varDemand = value(ParameterSetReportArrayIndexes.ParameterSetChangeRampTimeArrayIndex)
             End If
         End Set
     End Property
@@ -202,18 +202,18 @@ Partial Public Class LaserData
 
     Public Function ReadShutterDiagnostics(ByRef bytLaserNetworkIDNumber As Byte)
 
-        ' Slots are placed by ShutterDiagnosticsIndexes, so the reader must use the same enum.
-        m_varShutterConfigurationReport(FLCONST2.LaserConstants.ShutterDiagnosticsIndexes.Shutter_Diagnostic_Number) = m_shutterDiagnostics.bytShutterDiagNumber
-        m_varShutterConfigurationReport(FLCONST2.LaserConstants.ShutterDiagnosticsIndexes.Shutter_Diagnostic_Operations_Count) = m_shutterDiagnostics.doubShutterDiagOperationsCount
-        m_varShutterConfigurationReport(FLCONST2.LaserConstants.ShutterDiagnosticsIndexes.Shutter_Diagnostic_Fault_Code) = m_shutterDiagnostics.bytShutterDiagFaultCode
-        m_varShutterConfigurationReport(FLCONST2.LaserConstants.ShutterDiagnosticsIndexes.Shutter_Diagnostic_Address_Switch_Value) = m_shutterDiagnostics.bytShutterDiagAddressSwitchVal
-        m_varShutterConfigurationReport(FLCONST2.LaserConstants.ShutterDiagnosticsIndexes.Shutter_Diagnostic_Control_Status) = m_shutterDiagnostics.bytShutterDiagControlStat
-        m_varShutterConfigurationReport(FLCONST2.LaserConstants.ShutterDiagnosticsIndexes.Shutter_Diagnostic_Pic_Warning) = m_shutterDiagnostics.bytShutterDiagPicWarn
-        m_varShutterConfigurationReport(FLCONST2.LaserConstants.ShutterDiagnosticsIndexes.Shutter_Diagnostic_Sensor_Input) = m_shutterDiagnostics.bytShutterDiagSensInput
-        m_varShutterConfigurationReport(FLCONST2.LaserConstants.ShutterDiagnosticsIndexes.Shutter_Diagnostic_CPLD_Alarms) = m_shutterDiagnostics.bytShutterDiagCPLDAlarms
-        m_varShutterConfigurationReport(FLCONST2.LaserConstants.ShutterDiagnosticsIndexes.Shutter_Diagnostic_CPLD_Warnings) = m_shutterDiagnostics.bytShutterDiagCPLDWarnings
-        m_varShutterConfigurationReport(FLCONST2.LaserConstants.ShutterDiagnosticsIndexes.Shutter_In_House_Diagnostics_1) = m_shutterDiagnostics.bytShutterDiagInHouseDiagnostics1
-        m_varShutterConfigurationReport(FLCONST2.LaserConstants.ShutterDiagnosticsIndexes.Shutter_In_House_Diagnostics_2) = m_shutterDiagnostics.bytShutterDiagInHouseDiagnostics2
+        ' Slots are placed by ShutterDiagnosticParameters, so the reader must use the same enum.
+        m_varShutterConfigurationReport(FLCONST2.LaserConstants.ShutterDiagnosticParameters.ShutterNumber) = m_shutterDiagnostics.bytShutterDiagNumber
+        m_varShutterConfigurationReport(FLCONST2.LaserConstants.ShutterDiagnosticParameters.ShutterDiagOperationsCount) = m_shutterDiagnostics.doubShutterDiagOperationsCount
+        m_varShutterConfigurationReport(FLCONST2.LaserConstants.ShutterDiagnosticParameters.ShutterDiagFaultCode) = m_shutterDiagnostics.bytShutterDiagFaultCode
+        m_varShutterConfigurationReport(FLCONST2.LaserConstants.ShutterDiagnosticParameters.ShutterDiagAddressSwitchVal) = m_shutterDiagnostics.bytShutterDiagAddressSwitchVal
+        m_varShutterConfigurationReport(FLCONST2.LaserConstants.ShutterDiagnosticParameters.ShutterDiagControlStat) = m_shutterDiagnostics.bytShutterDiagControlStat
+        m_varShutterConfigurationReport(FLCONST2.LaserConstants.ShutterDiagnosticParameters.ShutterDiagPicWarn) = m_shutterDiagnostics.bytShutterDiagPicWarn
+        m_varShutterConfigurationReport(FLCONST2.LaserConstants.ShutterDiagnosticParameters.ShutterDiagSensInput) = m_shutterDiagnostics.bytShutterDiagSensInput
+        m_varShutterConfigurationReport(FLCONST2.LaserConstants.ShutterDiagnosticParameters.ShutterDiagCPLDAlarms) = m_shutterDiagnostics.bytShutterDiagCPLDAlarms
+        m_varShutterConfigurationReport(FLCONST2.LaserConstants.ShutterDiagnosticParameters.ShutterDiagCPLDWarnings) = m_shutterDiagnostics.bytShutterDiagCPLDWarnings
+        m_varShutterConfigurationReport(FLCONST2.LaserConstants.ShutterDiagnosticParameters.m_ShutterDiagInHouseDiagnostics1) = m_shutterDiagnostics.bytShutterDiagInHouseDiagnostics1
+        m_varShutterConfigurationReport(FLCONST2.LaserConstants.ShutterDiagnosticParameters.m_ShutterDiagInHouseDiagnostics2) = m_shutterDiagnostics.bytShutterDiagInHouseDiagnostics2
 
         Return m_varShutterConfigurationReport
 
@@ -253,17 +253,17 @@ Partial Public Class LaserData
     ''' </summary>
     Public Function ReadModulatorStatusReport(ByRef bytLaserNetworkIDNumber As Byte, ByRef bytModulatorID As Byte)
 
-        ' Slots are placed by ModulatorStateIndexes. The report array is shared between
+        ' Slots are placed by ModulatorStatusReportArrayIndexes. The report array is shared between
         ' modulators, so each call overwrites the previous modulator's values.
-        m_varModulatorStatusReport(FLCONST2.LaserConstants.ModulatorStateIndexes.Diode_Temperature_High_Alarm_Limit) = m_sfDiodeTemperatureHiAlarmLimit(bytModulatorID)
-        m_varModulatorStatusReport(FLCONST2.LaserConstants.ModulatorStateIndexes.Diode_Temperature_High_Warning_Limit) = m_sfDiodeTemperatureHiWarningLimit(bytModulatorID)
-        m_varModulatorStatusReport(FLCONST2.LaserConstants.ModulatorStateIndexes.Diode_Current) = m_sfDiodeCurrent(bytModulatorID)
-        m_varModulatorStatusReport(FLCONST2.LaserConstants.ModulatorStateIndexes.Diode_Temperature) = m_sfDiodeTemperature(bytModulatorID)
-        m_varModulatorStatusReport(FLCONST2.LaserConstants.ModulatorStateIndexes.Diode_On) = m_booModulatorEnabledState(bytModulatorID)
-        m_varModulatorStatusReport(FLCONST2.LaserConstants.ModulatorStateIndexes.Mean_Power_Trip) = m_booModulatorMeanPowerTrip(bytModulatorID)
-        m_varModulatorStatusReport(FLCONST2.LaserConstants.ModulatorStateIndexes.Earth_Trip) = m_booModulatorEarthTrip(bytModulatorID)
-        m_varModulatorStatusReport(FLCONST2.LaserConstants.ModulatorStateIndexes.High_Temperature_Trip) = m_booModulatorOverTemperature(bytModulatorID)
-        m_varModulatorStatusReport(FLCONST2.LaserConstants.ModulatorStateIndexes.Modulator_Address) = m_intModulatorAddress(bytModulatorID)
+        m_varModulatorStatusReport(FLCONST2.LaserConstants.ModulatorStatusReportArrayIndexes.DiodeTemperatureHiAlarmLimitArrayIndex) = m_sfDiodeTemperatureHiAlarmLimit(bytModulatorID)
+        m_varModulatorStatusReport(FLCONST2.LaserConstants.ModulatorStatusReportArrayIndexes.DiodeTemperatureHiWarningLimitArrayIndex) = m_sfDiodeTemperatureHiWarningLimit(bytModulatorID)
+        m_varModulatorStatusReport(FLCONST2.LaserConstants.ModulatorStatusReportArrayIndexes.DiodeCurrentArrayIndex) = m_sfDiodeCurrent(bytModulatorID)
+        m_varModulatorStatusReport(FLCONST2.LaserConstants.ModulatorStatusReportArrayIndexes.DiodeTemperatureArrayIndex) = m_sfDiodeTemperature(bytModulatorID)
+        m_varModulatorStatusReport(FLCONST2.LaserConstants.ModulatorStatusReportArrayIndexes.ModulatorEnabledStateArrayIndex) = m_booModulatorEnabledState(bytModulatorID)
+        m_varModulatorStatusReport(FLCONST2.LaserConstants.ModulatorStatusReportArrayIndexes.ModulatorMeanPowerTripArrayIndex) = m_booModulatorMeanPowerTrip(bytModulatorID)
+        m_varModulatorStatusReport(FLCONST2.LaserConstants.ModulatorStatusReportArrayIndexes.ModulatorEarthTripArrayIndex) = m_booModulatorEarthTrip(bytModulatorID)
+        m_varModulatorStatusReport(FLCONST2.LaserConstants.ModulatorStatusReportArrayIndexes.ModulatorOverTemperatureArrayIndex) = m_booModulatorOverTemperature(bytModulatorID)
+        m_varModulatorStatusReport(FLCONST2.LaserConstants.ModulatorStatusReportArrayIndexes.ModulatorAddressArrayIndex) = m_intModulatorAddress(bytModulatorID)
 
         Return m_varModulatorStatusReport
     End Function
@@ -287,70 +287,70 @@ Partial Public Class LaserData
             Return m_varInterlockStatusReport
         Else
             'PLD1 Status
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_Emergency_Stop_State) = m_booPLD1_EmergencyStopState
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_External_Interlock_State) = m_booPLD1_ExternalInterlockState
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_WorkChamber_Doors_State) = m_booPLD1_WorkChamberDoorsState
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_Fiber_Continuity) = m_booPLD1_FiberContinuity
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_Fiber_Over_Temperature) = m_booPLD1_FiberOverTemperature
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_KeySwitch) = m_booPLD1_KeySwitch
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_EStop_Contact_Warning) = m_booPLD1_EmergencyStopContactWarning
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_Ext_Ilk_Contact_Warning) = m_booPLD1_ExternalInterlockContactWarning
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_WorkChamber_Doors_Contact_Warning) = m_booPLD1_WorkchamberDoorsContactWarning
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_Modulator_1_Fault) = m_booPLD1_Modulator1Fault
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_Modulator_2_Fault) = m_booPLD1_Modulator2Fault
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_Modulator_1_Over_Temperature) = m_booPLD1_Modulator1OverTemperature
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_Modulator_2_Over_Temperature) = m_booPLD1_Modulator2OverTemperature
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_EStop_Contact_Fault) = m_booPLD1_EmergencyStopContactFault
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_Ext_Ilk_Contact_Fault) = m_booPLD1_ExternalInterlockContactFault
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_WorkChamber_Doors_Contact_Fault) = m_booPLD1_WorkchamberDoorsContactFault
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_Contactor_Fault) = m_booPLD1_ContactorFault
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_Bulk_PSU_Dump_Fault) = m_booPLD1_BulkPSUDumpFault
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_Ext_PSU_Disable) = m_booPLD1_ExternalPSUDisable
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_Bulk_PSU_Discharged) = m_booPLD1_BulkPSUDischarged
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_Bulk_PSU_All_On) = m_booPLD1_BulkPSUsAllOn
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_Cooler_Interlock_State) = m_booPLD1_CoolerInterlockState
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1EmergencyStopStateStatusArrayIndex) = m_booPLD1_EmergencyStopState
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1ExternalInterlockStateStatusArrayIndex) = m_booPLD1_ExternalInterlockState
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1WorkChamberDoorsStateStatusArrayIndex) = m_booPLD1_WorkChamberDoorsState
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1FiberContinuityStatusArrayIndex) = m_booPLD1_FiberContinuity
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1FiberOverTemperatureStatusArrayIndex) = m_booPLD1_FiberOverTemperature
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1KeySwitchStatusArrayIndex) = m_booPLD1_KeySwitch
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1EmergencyStopContactWarningStatusArrayIndex) = m_booPLD1_EmergencyStopContactWarning
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1ExternalInterlockWarningStatusArrayIndex) = m_booPLD1_ExternalInterlockContactWarning
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1WorkChamberDoorsContactWarningStatusArrayIndex) = m_booPLD1_WorkchamberDoorsContactWarning
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1Modulator1FaultStatusArrayIndex) = m_booPLD1_Modulator1Fault
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1Modulator2FaultStatusArrayIndex) = m_booPLD1_Modulator2Fault
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1Modulator1OverTemperatureStatusArrayIndex) = m_booPLD1_Modulator1OverTemperature
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1Modulator2OverTemperatureStatusArrayIndex) = m_booPLD1_Modulator2OverTemperature
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1EmergencyStopContactorFaultStatusArrayIndex) = m_booPLD1_EmergencyStopContactFault
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1ExternalInterlockContactorFaultStatusArrayIndex) = m_booPLD1_ExternalInterlockContactFault
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1WorkChamberDoorContactorFaultStatusArrayIndex) = m_booPLD1_WorkchamberDoorsContactFault
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1ContactorFaultStatusArrayIndex) = m_booPLD1_ContactorFault
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1BulkPSUDumpFaultStatusArrayIndex) = m_booPLD1_BulkPSUDumpFault
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1ExternalPSUDisableStatusArrayIndex) = m_booPLD1_ExternalPSUDisable
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1BulkPSUDischargedStatusArrayIndex) = m_booPLD1_BulkPSUDischarged
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1BulkPSUsAllOnStatusArrayIndex) = m_booPLD1_BulkPSUsAllOn
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1CoolerInterlockStateStatusArrayIndex) = m_booPLD1_CoolerInterlockState
             'FEMTO (Ultrafast) latest
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_Bulk_PSU_Dump_Over_Temperature) = m_booPLD1_BulkPSUDumpOverTemperature
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_EStop_Reset_State) = m_booPLD1_EstopResetState
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1BulkPSUDumpOverTemperatureStatusArrayIndex) = m_booPLD1_BulkPSUDumpOverTemperature
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1EstopResetStateStatusArrayIndex) = m_booPLD1_EstopResetState
             'Tracer3 specific statuses
 
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_EStop_Reset_Status) = m_booPLD1_EstopResetStatus
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_Contactor_Drive_Status1) = m_booPLD1_ContactorDrive1
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_Contact_Mon_Status1) = m_booPLD1_ContactMonitor1
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_Contact_Mon_Status2) = m_booPLD1_ContactMonitor2
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD1_Door_Out_Alarm_Status1) = m_booPLD1_WorkChamberDoorsOutAlarm
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1EstopResetStatusStatusArrayIndex) = m_booPLD1_EstopResetStatus
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1ContactorDrive1StatusArrayIndex) = m_booPLD1_ContactorDrive1
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1ContactMonitor1StatusArrayIndex) = m_booPLD1_ContactMonitor1
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1ContactMonitor2StatusArrayIndex) = m_booPLD1_ContactMonitor2
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD1WorkChamberDoorsOutAlarmStatusArrayIndex) = m_booPLD1_WorkChamberDoorsOutAlarm
 
             'PLD2 Status
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD2_BulkPSU_Enable_Status2) = m_booPLD2_BulkPSUEnable
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.PLD2_Contactor_Drive_Status2) = m_booPLD2_ContactorDrive2
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD2BulkPSUEnableStatusArrayIndex) = m_booPLD2_BulkPSUEnable
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PLD2ContactorDrive2StatusArrayIndex) = m_booPLD2_ContactorDrive2
 
             'Overall Interlock States
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.Estop_Channel_1) = m_booEstopChannel1
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.Estop_Channel_2) = m_booEstopChannel2
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.EstopChannel1StatusArrayIndex) = m_booEstopChannel1
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.EstopChannel2StatusArrayIndex) = m_booEstopChannel2
             ' The external interlock, cooler and fibre over-temperature values also appear in the
-            ' style 130 branch. Here they go to the InterlockPLD1StatusIndexes positions, so they
-            ' are not guaranteed to land in the same slots.
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.External_Interlock_1) = m_booExternalInterlockChannel1
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.External_Interlock_2) = m_booExternalInterlockChannel2
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.BDI_Interlock_Channel_1) = m_booBDIInterlockChannel1
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.BDI_Interlock_Channel_2) = m_booBDIInterlockChannel2
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.Keyswtich) = m_booKeyswitch
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.Cooler_Interlock) = m_booCoolerInterlock
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.Modulator_Interlock) = m_booModulatorState
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.ESTOP_RESET_STATE) = m_booEstopResetState
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.FEMTO_PLI_STATUS) = m_booPiltzState
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.FEMTO_PLI_ERROR) = m_booPiltzError
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.FCMS_Interlock) = m_booFCMSState
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.Safety_Relay_2_State) = m_booSafetyRelay2State
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.AIRCON_INT_STATUS) = m_booAirconInterlockState
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.INT_CHAN_1) = m_booWorkChamberIntChan1
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.INT_CHAN_2) = m_booWorkChamberIntChan2
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.FIBRE_OVER_TEMP) = m_booFiberOverTemp
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.FFS) = m_booFFS
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.CABINET_DOORS_OPEN) = m_booCabinetDoorsOpen
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.CABINET_DISCHARGED_STATUS) = m_booPSUDischargedStatus
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.CABINET_PSUs_READY_STATUS) = m_booPSUsReadyStatus
-            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockPLD1StatusIndexes.NEUTRAL_LOSS_STATUS) = m_booNeutralLossInterlockState
+            ' style 130 branch. Here they go to the InterlockStatsReportArrayIndexes positions, the
+            ' same slots that TracerInterlockIndexes gives them there.
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.ExternalInterlockChannel1StatusArrayIndex) = m_booExternalInterlockChannel1
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.ExternalInterlockChannel2StatusArrayIndex) = m_booExternalInterlockChannel2
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.BDIInterlockChannel1StatusArrayIndex) = m_booBDIInterlockChannel1
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.BDIInterlockChannel2StatusArrayIndex) = m_booBDIInterlockChannel2
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.KeyswitchStatusArrayIndex) = m_booKeyswitch
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.CoolerInterlockStatusArrayIndex) = m_booCoolerInterlock
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.ModulatorStateStatusArrayIndex) = m_booModulatorState
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.EstopResetStateStatusArrayIndex) = m_booEstopResetState
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PiltzStateStatusArrayIndex) = m_booPiltzState
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PiltzErrorStatusArrayIndex) = m_booPiltzError
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.FCMSStateStatusArrayIndex) = m_booFCMSState
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.SafetyRelay2StateStatusArrayIndex) = m_booSafetyRelay2State
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.AirconInterlockStateStatusArrayIndex) = m_booAirconInterlockState
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.WorkChamberIntChan1StatusArrayIndex) = m_booWorkChamberIntChan1
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.WorkChamberIntChan2StatusArrayIndex) = m_booWorkChamberIntChan2
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.FiberOverTempStatusArrayIndex) = m_booFiberOverTemp
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.FFSStatusArrayIndex) = m_booFFS
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.CabinetDoorsOpenStatusArrayIndex) = m_booCabinetDoorsOpen
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PSUDischargedStatusArrayIndex) = m_booPSUDischargedStatus
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.PSUsReadyStatusArrayIndex) = m_booPSUsReadyStatus
+            m_varInterlockStatusReport(FLCONST2.LaserConstants.InterlockStatsReportArrayIndexes.NeutralLossInterlockStateStatusArrayIndex) = m_booNeutralLossInterlockState
             Return m_varInterlockStatusReport
         End If
 
@@ -359,28 +359,28 @@ Partial Public Class LaserData
 
     Public Function ReadProtectionReport(ByRef bytLaserNetworkIDNumber As Byte)
 
-        ' Slots are placed by ProtectionConfigurationIndexes. Burn-back settings and
+        ' Slots are placed by ProtectionReportArrayIndexes. Burn-back settings and
         ' back-reflection settings share this one report array.
-        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionConfigurationIndexes.BurnBack_Enabled) = m_booBurnBackProtectionEnabled
-        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionConfigurationIndexes.BurnBack_Sample_Time) = m_intBurnBackProtectionSampleTime
-        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionConfigurationIndexes.BurnBack_Phase_Delay) = m_sinBurnBackProtectionPhaseDelayTime
-        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionConfigurationIndexes.BurnBack_Threshold) = m_sinBurnBackProtectionThreshold
-        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionConfigurationIndexes.BurnBack_Count) = m_intBurnBackProtectionFailureCount
-        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionConfigurationIndexes.Safe_Mode_Recovery_Pulses_Count) = m_intSafeModeRecoveryPulseCount
-        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionConfigurationIndexes.Core_Back_Reflection) = m_booCoreBackReflectionProtectionEnabled
-        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionConfigurationIndexes.CMS_Back_Reflection) = m_booCmsBackReflectionProtectionEnabled
-        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionConfigurationIndexes.Absolute_Temperature_Alarm_Level) = m_sinBackReflectionProtectionAbsTempAlarm
-        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionConfigurationIndexes.Absolute_Temperature_Warning_Level) = m_sinBackReflectionProtectionAbsTempWarning
-        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionConfigurationIndexes.Difference_Temperature_Alarm_Level) = m_sinBackReflectionProtectionDiffTempAlarm
-        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionConfigurationIndexes.Difference_Temperature_Warning_Level) = m_sinBackReflectionProtectionDiffTempWarning
+        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionReportArrayIndexes.BurnBackProtectionEnabledArrayIndex) = m_booBurnBackProtectionEnabled
+        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionReportArrayIndexes.BurnBackProtectionSampleTimeArrayIndex) = m_intBurnBackProtectionSampleTime
+        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionReportArrayIndexes.BurnBackProtectionPhaseDelayTimeArrayIndex) = m_sinBurnBackProtectionPhaseDelayTime
+        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionReportArrayIndexes.BurnBackProtectionThresholdArrayIndex) = m_sinBurnBackProtectionThreshold
+        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionReportArrayIndexes.BurnBackProtectionFailureCountArrayIndex) = m_intBurnBackProtectionFailureCount
+        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionReportArrayIndexes.SafeModeRecoveryPulseCountArrayIndex) = m_intSafeModeRecoveryPulseCount
+        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionReportArrayIndexes.CoreBackReflectionProtectionEnabledArrayIndex) = m_booCoreBackReflectionProtectionEnabled
+        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionReportArrayIndexes.CmsBackReflectionProtectionEnabledArrayIndex) = m_booCmsBackReflectionProtectionEnabled
+        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionReportArrayIndexes.BackReflectionProtectionAbsTempAlarmArrayIndex) = m_sinBackReflectionProtectionAbsTempAlarm
+        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionReportArrayIndexes.BackReflectionProtectionAbsTempWarningArrayIndex) = m_sinBackReflectionProtectionAbsTempWarning
+        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionReportArrayIndexes.BackReflectionProtectionDiffTempAlarmArrayIndex) = m_sinBackReflectionProtectionDiffTempAlarm
+        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionReportArrayIndexes.BackReflectionProtectionDiffTempWarningArrayIndex) = m_sinBackReflectionProtectionDiffTempWarning
         ' Each power level is paired with its own duration: warning, alarm and backstop each have
         ' a threshold slot and a time slot.
-        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionConfigurationIndexes.Power_Warning_Threshold) = m_sinBackReflectionProtectionWarningLevel
-        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionConfigurationIndexes.Power_Warning_Duration) = m_intBackReflectionProtectionWarningTime
-        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionConfigurationIndexes.Power_Alarm_Threshold) = m_sinBackReflectionProtectionAlarmLevel
-        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionConfigurationIndexes.Power_Alarm_Duration) = m_intBackReflectionProtectionAlarmTime
-        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionConfigurationIndexes.Power_Backstop_Threshold) = m_sinBackReflectionProtectionBackstopAlarmLevel
-        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionConfigurationIndexes.Power_Backstop_Duration) = m_intBackReflectionProtectionBackstopAlarmTime
+        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionReportArrayIndexes.BackReflectionProtectionWarningLevelArrayIndex) = m_sinBackReflectionProtectionWarningLevel
+        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionReportArrayIndexes.BackReflectionProtectionWarningTimeArrayIndex) = m_intBackReflectionProtectionWarningTime
+        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionReportArrayIndexes.BackReflectionProtectionAlarmLevelArrayIndex) = m_sinBackReflectionProtectionAlarmLevel
+        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionReportArrayIndexes.BackReflectionProtectionAlarmTimeArrayIndex) = m_intBackReflectionProtectionAlarmTime
+        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionReportArrayIndexes.BackReflectionProtectionBackstopAlarmLevelArrayIndex) = m_sinBackReflectionProtectionBackstopAlarmLevel
+        m_varProtectionReport(FLCONST2.LaserConstants.ProtectionReportArrayIndexes.BackReflectionProtectionBackstopAlarmTimeArrayIndex) = m_intBackReflectionProtectionBackstopAlarmTime
 
         Return m_varProtectionReport
     End Function

@@ -10,6 +10,18 @@ Partial Friend Class frmSerialComms
     '******************************************************************************
     'VARIABLE UPDATING ROUTINES
 
+    ' This piece reaches the controller's status and messages unqualified.
+    Private ReadOnly Property LaserStatus() As FLSCTL2.StatusRecords
+        Get
+            Return FLSCTL2DLL.LaserStatus
+        End Get
+    End Property
+    Private ReadOnly Property LaserMsgs() As FLSCTL2.BuildLaserMsgs
+        Get
+            Return FLSCTL2DLL.LaserMsgs
+        End Get
+    End Property
+
     Public Sub UpdateLaserVariables()
         ' Copies the latest LaserStatus readings into g_LaserData and sends any setting whose
         ' varDemand differs from varActual. After a send, varActual takes the demand and
