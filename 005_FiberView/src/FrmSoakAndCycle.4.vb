@@ -236,7 +236,7 @@ Partial Public Class FrmSoakAndCycle
 
         If (openDialog.ShowDialog() = DialogResult.OK) Then
             Dim fileContents As String = String.Empty
-            If laserDataWriter.ReadTextFromFile(openDialog.FileName, fileContents).ioresult = IOResult.OK Then
+            If laserDataWriter.ReadTextFromFile(openDialog.FileName, fileContents).ioresult = IOResult.success Then
                 Dim fileLineStrings As String()
 
                 Try
@@ -290,7 +290,7 @@ Partial Public Class FrmSoakAndCycle
 
         If (openDialog.ShowDialog() = DialogResult.OK) Then
             Dim fileContents As String = String.Empty
-            If laserDataWriter.ReadTextFromFile(openDialog.FileName, fileContents).ioresult = IOResult.OK Then
+            If laserDataWriter.ReadTextFromFile(openDialog.FileName, fileContents).ioresult = IOResult.success Then
                 Dim fileLineStrings As String()
 
                 Try
