@@ -444,6 +444,9 @@ Public Class LaserConstants
         rs_Cabinet = 1
         rs_Cased = 2
         rs_FVCU = 3
+        ' Builds no laser reports (0 to 3 are its build numbers): a test against them never holds.
+        cInternalDualControl = 4
+        cRemoteTouch = 5
     End Enum
 
     Public Enum BurstModes
@@ -451,6 +454,9 @@ Public Class LaserConstants
         Normal = 0
         Timed = 1
         Shots = 2
+        cNormalOutput = Normal
+        cBurstTimed = Timed
+        cBurstShots = Shots
     End Enum
 
     ' Specifies the index of the comms config items in the report:
@@ -567,6 +573,33 @@ Public Class LaserConstants
         ''' 28 named entries, indexes 0 to 27.
         ''' </summary>
         MaximumConfigurationReportArrayIndex = 28
+        strLaserName = LaserNameArrayIndex
+        byLaserStyle = LaserStyleArrayIndex
+        strSerialNumber = SerialNumberArrayIndex
+        strMACAddress = MACAddressArrayIndex
+        shoMaximumLaserPower = MaxOutputPowerArrayIndex
+        shoOutputPowerHeadroom = OutputPowerHeadroomArrayIndex
+        sinOutputThreshold = OutputThresholdArrayIndex
+        sinMaxDiodeCurrent = CurrentMaxDiodeCurrentArrayIndex
+        sinInitialMaxDiodeCurrent = InitialMaxDiodeCurrentArrayIndex
+        sinAbsoluteMaxDiodeCurrent = AbsoluteMaxDiodeCurrentArrayIndex
+        sinCurrentDiodeCalibrationGraphGradient = CurrentDiodeCalibrationGraphGradientArrayIndex
+        sinCurrentDiodeCalibrationGraphYAxisIntercept = CurrentDiodeCalibrationGraphYAxisInterceptArrayIndex
+        sinInitialDiodeCalibrationGraphGradient = InitialDiodeCalibrationGraphGradientArrayIndex
+        sinInitialDiodeCalibrationGraphYAxisIntercept = InitialDiodeCalibrationGraphYAxisInterceptArrayIndex
+        intNumberOfModulators = NumberOfModulatorsArrayIndex
+        intVHPSetting = vhpConfigurationArrayIndex
+        intBuildConfiguration = BuildConfigurationArrayIndex
+        sinMaxModulatorCurrent = MaxModulatorCurrentArrayIndex
+        booWaterCooled = WaterCooledArrayIndex
+        booFibrePierceEnabled = FibrePierceEnabledArrayIndex
+        sinFibrePierceScaleFactor = FibrePierceScaleFactorArrayIndex
+        sinCaseTemperatureHiAlarm = HiCaseTempAlarmArrayIndex
+        sinCaseTemperatureHiWarning = HiCaseTempWarningArrayIndex
+        sinSpareTemperatureHiAlarm = SpareTempAlarmArrayIndex
+        sinSpareTemperatureHiWarning = SpareTempWarningArrayIndex
+        booPointingDiodeFitted = PointingDiodeFittedArrayIndex
+        booFanFitted = FanFittedArrayIndex
     End Enum
     ' Specifies the listener on the end of the serial link:
     Public Enum ConnectedTo
@@ -605,11 +638,27 @@ Public Class LaserConstants
         InterlockPLD2 = 5
         DecodePLD = 6
         FlashMemory = 7
+        bytHardwareRevision = Board
+        ControlZonePIC = Board
+        bytDSP = DSP
+        ControlZoneDSP = DSP
+        laserMainController = DSP
+        bytFPGA = FPGA
+        ControlZoneFPGA = FPGA
+        ControlZoneInterlockPLD1 = InterlockPLD1
+        ControlZoneInterlockPLD2 = InterlockPLD2
+        ControlZonePLD = DecodePLD
+        ControlZoneStatusRegister = FlashMemory
+        Memory_Channel = FlashMemory
+        POWER_SUPPLY = Board
+        laserPowerSupply = Board
     End Enum
     ' Specifies the digital IO blocks:
     Public Enum DigitalIOBlocks
 
         MachineInterface = 1
+        BlockMachineInterface = MachineInterface
+        dbButtonInputsIOblock1 = MachineInterface
     End Enum
 
     ' Specifies the discrete parameters within a parameter set:
@@ -643,6 +692,12 @@ Public Class LaserConstants
         FLCCFlashMemoryDeviceArrayIndex = 6
 
         MaximumFLCCControlCardReportArrayIndex = 7
+        HardwareRev = FLCCHardwareRevArrayIndex
+        DSPSoftware = FLCCDSPSoftwareArrayIndex
+        FPGASoftware = FLCCFPGASoftwareArrayIndex
+        InterlockPLD1Software = FLCCInterlockPLD1SoftwareArrayIndex
+        InterlockPLD2Software = FLCCInterlockPLD2SoftwareArrayIndex
+        DecodePLDSoftware = FLCCDecodePLDSoftwareArrayIndex
     End Enum
     ' Specifies the index of the current modulator items in the report:
     Public Enum FLCMControlCardReportArrayIndexes
@@ -651,6 +706,8 @@ Public Class LaserConstants
         FLCMPICSoftwareArrayIndex = 1
 
         MaximumFLCMControlCardReportArrayIndex = 2
+        HardwareRev = FLCMHardwareRevArrayIndex
+        PICFirmware = FLCMPICSoftwareArrayIndex
     End Enum
     ' Specifies a feature status setting:
     Public Enum FeatureStatus
@@ -661,6 +718,17 @@ Public Class LaserConstants
         False_Off = Disabled
         featureEnabled = Enabled
         Disable = Disabled
+        cFeatureOn = Enabled
+        cFeatureOff = Disabled
+        cDemandEnabled = Enabled
+        enEnabled = Enabled
+        enDisabled = Disabled
+        FeatureEnable = Enabled
+        FeatureDisable = Disabled
+        wEnabled = Enabled
+        wDisabled = Disabled
+        Present = Enabled
+        Absent = Disabled
     End Enum
     ' Specifies the index of the items in the interlock status report:
     Public Enum InterlockStatsReportArrayIndexes
@@ -731,6 +799,65 @@ Public Class LaserConstants
         ''' raising this value to 61.
         ''' </summary>
         MaximumInterlockStatsReportArrayIndex = 60
+        AirConditioningInterlockIndex = AirconInterlockStateStatusArrayIndex
+        BDIInterlockChan1Index = BDIInterlockChannel1StatusArrayIndex
+        BDIInterlockChan2Index = BDIInterlockChannel2StatusArrayIndex
+        BulkPSUAllOnIndex = PLD1BulkPSUsAllOnStatusArrayIndex
+        BulkPsuDischargedIndex = PLD1BulkPSUDischargedStatusArrayIndex
+        BulkPSUDumpFaultIndex = PLD1BulkPSUDumpFaultStatusArrayIndex
+        BulkPSUDumpOverTemperatureIndex = PLD1BulkPSUDumpOverTemperatureStatusArrayIndex
+        BulkPSUEnableIndex = PLD2BulkPSUEnableStatusArrayIndex
+        CabinetDoorsIndex = CabinetDoorsOpenStatusArrayIndex
+        ContactMonitor1Index = PLD1ContactMonitor1StatusArrayIndex
+        ContactMonitor2Index = PLD1ContactMonitor2StatusArrayIndex
+        ContactorDrive1Index = PLD1ContactorDrive1StatusArrayIndex
+        ContactorDrive2Index = PLD2ContactorDrive2StatusArrayIndex
+        ContactorFaultIndex = PLD1ContactorFaultStatusArrayIndex
+        CoolerInterlockIndex = PLD1CoolerInterlockStateStatusArrayIndex
+        EmergencyStopContactFaultIndex = PLD1EmergencyStopContactorFaultStatusArrayIndex
+        EmergencyStopContactWarningIndex = PLD1EmergencyStopContactWarningStatusArrayIndex
+        EmergencyStopIndex = PLD1EmergencyStopStateStatusArrayIndex
+        EstopChan1Index = EstopChannel1StatusArrayIndex
+        EstopChan2Index = EstopChannel2StatusArrayIndex
+        EstopResetButtonIndex = PLD1EstopResetStateStatusArrayIndex
+        EstopResetStatusIndex = PLD1EstopResetStatusStatusArrayIndex
+        ExternalInterlockChan1Index = ExternalInterlockChannel1StatusArrayIndex
+        ExternalInterlockChan2Index = ExternalInterlockChannel2StatusArrayIndex
+        ExternalInterlockContactFaultIndex = PLD1ExternalInterlockContactorFaultStatusArrayIndex
+        ExternalInterlockContactWarningIndex = PLD1ExternalInterlockWarningStatusArrayIndex
+        ExternalInterlockIndex = PLD1ExternalInterlockStateStatusArrayIndex
+        ExternalInterlockResetIndex = ExternalInterlockResetStateStatusArrayIndex
+        ExternalPsuDisableIndex = PLD1ExternalPSUDisableStatusArrayIndex
+        FCMSInterlockIndex = FCMSInterlockStatusArrayIndex
+        FCMSStateIndex = FCMSStateStatusArrayIndex
+        FFSIndex = FFSStatusArrayIndex
+        FiberContinuityIndex = PLD1FiberContinuityStatusArrayIndex
+        FiberOverTemperatureIndex = PLD1FiberOverTemperatureStatusArrayIndex
+        FiberOverTempIndex = FiberOverTempStatusArrayIndex
+        KeySwitchIndex = PLD1KeySwitchStatusArrayIndex
+        KeySwitchStatusIndex = KeyswitchStatusArrayIndex
+        ModDriverInterlockIndex = NeutralLossInterlockStateStatusArrayIndex
+        Modulator1FaultIndex = PLD1Modulator1FaultStatusArrayIndex
+        Modulator2FaultIndex = PLD1Modulator2FaultStatusArrayIndex
+        Modulator1OverTemperatureIndex = PLD1Modulator1OverTemperatureStatusArrayIndex
+        Modulator2OverTemperatureIndex = PLD1Modulator2OverTemperatureStatusArrayIndex
+        ModulatorInterlockIndex = ModulatorStateStatusArrayIndex
+        PICCoolerInterlockIndex = CoolerInterlockStatusArrayIndex
+        PICEstopResetButtonIndex = EstopResetStateStatusArrayIndex
+        PiltzErrorIndex = PiltzErrorStatusArrayIndex
+        PiltzIndex = PiltzStateStatusArrayIndex
+        PowerRelayIndex = PowerRelayStateStatusArrayIndex
+        PSUDischargedIndex = PSUDischargedStatusArrayIndex
+        PSUReadIndex = PSUsReadyStatusArrayIndex
+        SafetyRelay1ErrorIndex = SafetyRelayErrorStatusArrayIndex
+        SafetyRelay1Index = SafetyRelayStateStatusArrayIndex
+        SafetyRelay2Index = SafetyRelay2StateStatusArrayIndex
+        WorkchamberDoorsContactFaultIndex = PLD1WorkChamberDoorContactorFaultStatusArrayIndex
+        WorkchamberDoorsContactWarningIndex = PLD1WorkChamberDoorsContactWarningStatusArrayIndex
+        WorkChamberDoorsIndex = PLD1WorkChamberDoorsStateStatusArrayIndex
+        WorkChamberDoorsOutAlarmIndex = PLD1WorkChamberDoorsOutAlarmStatusArrayIndex
+        workChamberInterlockChan1Index = WorkChamberIntChan1StatusArrayIndex
+        workChamberInterlockChan2Index = WorkChamberIntChan2StatusArrayIndex
     End Enum
     ' Specifies the laser control zones.
     Public Enum LaserControlZones
@@ -747,6 +874,27 @@ Public Class LaserConstants
         Configure = MachineInterface
         ' The zone whose configuration report holds the number of zones.
         lcZoneCount = System
+        LaserSystemZone = Control
+        AllLaserZones = System
+        ControlZone = Control
+        LaserControlZone = Control
+        LaserControlZone1 = Control
+        czMainControlZone = Control
+        bytControlCardZone = Control
+        cVariableZone = Control
+        HeadA = Control
+        ADCDACCalibration = Control
+        Both = Control
+        oscillatorZone = Control
+        ModulatorZone = Modulator
+        LzIoCtrlr = MachineInterface
+        cZoneEPC = MachineInterface
+        Variable = MachineInterface
+        PowerSupply = BulkPowerSupply
+        CZ_POWER_SUPPLY = BulkPowerSupply
+        Module_ = LaserModule
+        Modules = LaserModule
+        LaserModuleZone = LaserModule
     End Enum
     ' Specifies the index of the laser module items in the report:
     Public Enum LaserModuleReportArrayIndex
@@ -755,10 +903,14 @@ Public Class LaserConstants
         LaserModuleHwArrayIndex = 1
 
         MaximumLaserModuleReportArrayIndex = 2
+        SoftwareVersion = LaserModuleSwArrayIndex
+        SerialNum = LaserModuleHwArrayIndex
     End Enum
     ' Specifies the devices within the Laser Module Zone
     Public Enum LaserModuleZoneDevices
         FIRMWARE = 1
+        LaserModule = FIRMWARE
+        LaserModuleZonePIC = FIRMWARE
     End Enum
     ' Specifies the allowed library shape IDs:
     Public Enum LibraryShapes
@@ -782,6 +934,8 @@ Public Class LaserConstants
         Outputs = 1
 
         MaximumMachineInterfaceIOStatusReportIndex = 2
+        InputStatusRegister = Inputs
+        OutputStatusRegister = Outputs
     End Enum
 
     ' Specifies the possible Machine Interface enum:
@@ -814,6 +968,9 @@ Public Class LaserConstants
         rs_LowPowerModeEnable = 18
         rs_VariMode = 19
         rs_Simmer = 20
+        ControlExternalPowerMode = rs_SelectTriggerSource
+        cSelectTriggerSource = rs_SelectTriggerSource
+        PsuDisable = rs_BulkPsuDisable
     End Enum
 
     Public Enum MachineInterfaceOutputFunctions
@@ -869,6 +1026,9 @@ Public Class LaserConstants
         rs_PierceDetect
         rs_LowPowerModeEnabled
         rs_VariMode
+        BulkPsuDisabled = rs_BulkPsuDisabled
+        BulkPsuReady = rs_ReadyForBulkSupplyEnable
+        PsuEnabled = rs_PsuEnabled
     End Enum
 
     ' Specifies the index of the modulator items in the report:
@@ -885,6 +1045,15 @@ Public Class LaserConstants
         ModulatorAddressArrayIndex = 8
 
         MaximumModulatorStatusReportArrayIndex = 9
+        sinDiodeTemperatureHiAlarmLimit = DiodeTemperatureHiAlarmLimitArrayIndex
+        sinDiodeTemperatureHiWarningLimit = DiodeTemperatureHiWarningLimitArrayIndex
+        sinModulatorDiodeCurrent = DiodeCurrentArrayIndex
+        sinDiodeTemperature = DiodeTemperatureArrayIndex
+        booModulatorEnabledState = ModulatorEnabledStateArrayIndex
+        booModulatorMeanPowerTrip = ModulatorMeanPowerTripArrayIndex
+        booModulatorEarthTrip = ModulatorEarthTripArrayIndex
+        booModulatorOverTemperature = ModulatorOverTemperatureArrayIndex
+        intModulatorAddress = ModulatorAddressArrayIndex
     End Enum
     ' Specifies the devices within the modulator zone:
     Public Enum ModulatorZoneDevices
@@ -895,6 +1064,8 @@ Public Class LaserConstants
         ''' </summary>
         Board = 1
         PIC = 2
+        ModulatorZonePIC = PIC
+        ModulatorZonePLD = Board
     End Enum
     ' Specifies the possible on off states:
     Public Enum OnOffStates
@@ -1237,6 +1408,227 @@ Public Class LaserConstants
         ''' RampUpTimeScaleFactorArrayIndex is 7 * 11 + 7 = 84.
         ''' </summary>
         MaximumParameterLimitsReportArrayIndex = 220
+        ' The same slots under the names the parameter limits reader uses.
+        MeanPowerTargetUnscaledDefaultIndex = MeanPowerTargetUnscaledDefaultArrayIndex
+        MeanPowerTargetScaledMaxValIndex = MeanPowerTargetScaledMaxValArrayIndex
+        MeanPowerTargetScaledMinValIndex = MeanPowerTargetScaledMinValArrayIndex
+        MeanPowerTargetUnscaledMaxValIndex = MeanPowerTargetUnscaledMaxValArrayIndex
+        MeanPowerTargetUnscaledMinValIndex = MeanPowerTargetUnscaledMinValArrayIndex
+        MeanPowerTargetUnscaledBigIncrementIndex = MeanPowerTargetUnscaledBigIncrementArrayIndex
+        MeanPowerTargetUnscaledSmallIncrementIndex = MeanPowerTargetUnscaledSmallIncrementArrayIndex
+        MeanPowerTargetScaleFactorIndex = MeanPowerTargetScaleFactorArrayIndex
+        MeanPowerTargetUpdateDelayIndex = MeanPowerTargetUpdateDelayArrayIndex
+        MeanPowerTargetDecimalPlacesIndex = MeanPowerTargetDecimalPlacesArrayIndex
+        MeanPowerTargetUnitsIndex = MeanPowerTargetUnitsArrayIndex
+        PeakPowerTargetUnscaledDefaultIndex = PeakPowerTargetUnscaledDefaultArrayIndex
+        PeakPowerTargetScaledMaxValIndex = PeakPowerTargetScaledMaxValArrayIndex
+        PeakPowerTargetScaledMinValIndex = PeakPowerTargetScaledMinValArrayIndex
+        PeakPowerTargetUnscaledMaxValIndex = PeakPowerTargetUnscaledMaxValArrayIndex
+        PeakPowerTargetUnscaledMinValIndex = PeakPowerTargetUnscaledMinValArrayIndex
+        PeakPowerTargetUnscaledBigIncrementIndex = PeakPowerTargetUnscaledBigIncrementArrayIndex
+        PeakPowerTargetUnscaledSmallIncrementIndex = PeakPowerTargetUnscaledSmallIncrementArrayIndex
+        PeakPowerTargetScaleFactorIndex = PeakPowerTargetScaleFactorArrayIndex
+        PeakPowerTargetUpdateDelayIndex = PeakPowerTargetUpdateDelayArrayIndex
+        PeakPowerTargetDecimalPlacesIndex = PeakPowerTargetDecimalPlacesArrayIndex
+        PeakPowerTargetUnitsIndex = PeakPowerTargetUnitsArrayIndex
+        EnergyTargetUnscaledDefaultIndex = EnergyTargetUnscaledDefaultArrayIndex
+        EnergyTargetScaledMaxValIndex = EnergyTargetScaledMaxValArrayIndex
+        EnergyTargetScaledMinValIndex = EnergyTargetScaledMinValArrayIndex
+        EnergyTargetUnscaledMaxValIndex = EnergyTargetUnscaledMaxValArrayIndex
+        EnergyTargetUnscaledMinValIndex = EnergyTargetUnscaledMinValArrayIndex
+        EnergyTargetUnscaledBigIncrementIndex = EnergyTargetUnscaledBigIncrementArrayIndex
+        EnergyTargetUnscaledSmallIncrementIndex = EnergyTargetUnscaledSmallIncrementArrayIndex
+        EnergyTargetScaleFactorIndex = EnergyTargetScaleFactorArrayIndex
+        EnergyTargetUpdateDelayIndex = EnergyTargetUpdateDelayArrayIndex
+        EnergyTargetDecimalPlacesIndex = EnergyTargetDecimalPlacesArrayIndex
+        EnergyTargetUnitsIndex = EnergyTargetUnitsArrayIndex
+        MeanCurrentDemandUnscaledDefaultIndex = MeanCurrentDemandUnscaledDefaultArrayIndex
+        MeanCurrentDemandScaledMaxValIndex = MeanCurrentDemandScaledMaxValArrayIndex
+        MeanCurrentDemandScaledMinValIndex = MeanCurrentDemandScaledMinValArrayIndex
+        MeanCurrentDemandUnscaledMaxValIndex = MeanCurrentDemandUnscaledMaxValArrayIndex
+        MeanCurrentDemandUnscaledMinValIndex = MeanCurrentDemandUnscaledMinValArrayIndex
+        MeanCurrentDemandUnscaledBigIncrementIndex = MeanCurrentDemandUnscaledBigIncrementArrayIndex
+        MeanCurrentDemandUnscaledSmallIncrementIndex = MeanCurrentDemandUnscaledSmallIncrementArrayIndex
+        MeanCurrentDemandScaleFactorIndex = MeanCurrentDemandScaleFactorArrayIndex
+        MeanCurrentDemandUpdateDelayIndex = MeanCurrentDemandUpdateDelayArrayIndex
+        MeanCurrentDemandDecimalPlacesIndex = MeanCurrentDemandDecimalPlacesArrayIndex
+        MeanCurrentDemandUnitsIndex = MeanCurrentDemandUnitsArrayIndex
+        PeakCurrentDemandUnscaledDefaultIndex = PeakCurrentDemandUnscaledDefaultArrayIndex
+        PeakCurrentDemandScaledMaxValIndex = PeakCurrentDemandScaledMaxValArrayIndex
+        PeakCurrentDemandScaledMinValIndex = PeakCurrentDemandScaledMinValArrayIndex
+        PeakCurrentDemandUnscaledMaxValIndex = PeakCurrentDemandUnscaledMaxValArrayIndex
+        PeakCurrentDemandUnscaledMinValIndex = PeakCurrentDemandUnscaledMinValArrayIndex
+        PeakCurrentDemandUnscaledBigIncrementIndex = PeakCurrentDemandUnscaledBigIncrementArrayIndex
+        PeakCurrentDemandUnscaledSmallIncrementIndex = PeakCurrentDemandUnscaledSmallIncrementArrayIndex
+        PeakCurrentDemandScaleFactorIndex = PeakCurrentDemandScaleFactorArrayIndex
+        PeakCurrentDemandUpdateDelayIndex = PeakCurrentDemandUpdateDelayArrayIndex
+        PeakCurrentDemandDecimalPlacesIndex = PeakCurrentDemandDecimalPlacesArrayIndex
+        PeakCurrentDemandUnitsIndex = PeakCurrentDemandUnitsArrayIndex
+        PulseWidthUnscaledDefaultIndex = ModulationWidthUnscaledDefaultArrayIndex
+        PulseWidthScaledMaxValIndex = ModulationWidthScaledMaxValArrayIndex
+        PulseWidthScaledMinValIndex = ModulationWidthScaledMinValArrayIndex
+        PulseWidthUnscaledMaxValIndex = ModulationWidthUnscaledMaxValArrayIndex
+        PulseWidthUnscaledMinValIndex = ModulationWidthUnscaledMinValArrayIndex
+        PulseWidthUnscaledBigIncrementIndex = ModulationWidthUnscaledBigIncrementArrayIndex
+        PulseWidthUnscaledSmallIncrementIndex = ModulationWidthUnscaledSmallIncrementArrayIndex
+        PulseWidthScaleFactorIndex = ModulationWidthScaleFactorArrayIndex
+        PulseWidthUpdateDelayIndex = ModulationWidthUpdateDelayArrayIndex
+        PulseWidthDecimalPlacesIndex = ModulationWidthDecimalPlacesArrayIndex
+        PulseWidthUnitsIndex = ModulationWidthUnitsArrayIndex
+        PulseFrequencyUnscaledDefaultIndex = ModulationFrequencyUnscaledDefaultArrayIndex
+        PulseFrequencyScaledMaxValIndex = ModulationFrequencyScaledMaxValArrayIndex
+        PulseFrequencyScaledMinValIndex = ModulationFrequencyScaledMinValArrayIndex
+        PulseFrequencyUnscaledMaxValIndex = ModulationFrequencyUnscaledMaxValArrayIndex
+        PulseFrequencyUnscaledMinValIndex = ModulationFrequencyUnscaledMinValArrayIndex
+        PulseFrequencyUnscaledBigIncrementIndex = ModulationFrequencyUnscaledBigIncrementArrayIndex
+        PulseFrequencyUnscaledSmallIncrementIndex = ModulationFrequencyUnscaledSmallIncrementArrayIndex
+        PulseFrequencyScaleFactorIndex = ModulationFrequencyScaleFactorArrayIndex
+        PulseFrequencyUpdateDelayIndex = ModulationFrequencyUpdateDelayArrayIndex
+        PulseFrequencyDecimalPlacesIndex = ModulationFrequencyDecimalPlacesArrayIndex
+        PulseFrequencyUnitsIndex = ModulationFrequencyUnitsArrayIndex
+        RampUpUnscaledDefaultIndex = RampUpTimeUnscaledDefaultArrayIndex
+        RampUpScaledMaxValIndex = RampUpTimeScaledMaxValArrayIndex
+        RampUpScaledMinValIndex = RampUpTimeScaledMinValArrayIndex
+        RampUpUnscaledMaxValIndex = RampUpTimeUnscaledMaxValArrayIndex
+        RampUpUnscaledMinValIndex = RampUpTimeUnscaledMinValArrayIndex
+        RampUpUnscaledBigIncrementIndex = RampUpTimeUnscaledBigIncrementArrayIndex
+        RampUpUnscaledSmallIncrementIndex = RampUpTimeUnscaledSmallIncrementArrayIndex
+        RampUpScaleFactorIndex = RampUpTimeScaleFactorArrayIndex
+        RampUpUpdateDelayIndex = RampUpTimeUpdateDelayArrayIndex
+        RampUpDecimalPlacesIndex = RampUpTimeDecimalPlacesArrayIndex
+        RampUpUnitsIndex = RampUpTimeUnitsArrayIndex
+        RampDownUnscaledDefaultIndex = RampDownTimeUnscaledDefaultArrayIndex
+        RampDownScaledMaxValIndex = RampDownTimeScaledMaxValArrayIndex
+        RampDownScaledMinValIndex = RampDownTimeScaledMinValArrayIndex
+        RampDownUnscaledMaxValIndex = RampDownTimeUnscaledMaxValArrayIndex
+        RampDownUnscaledMinValIndex = RampDownTimeUnscaledMinValArrayIndex
+        RampDownUnscaledBigIncrementIndex = RampDownTimeUnscaledBigIncrementArrayIndex
+        RampDownUnscaledSmallIncrementIndex = RampDownTimeUnscaledSmallIncrementArrayIndex
+        RampDownScaleFactorIndex = RampDownTimeScaleFactorArrayIndex
+        RampDownUpdateDelayIndex = RampDownTimeUpdateDelayArrayIndex
+        RampDownDecimalPlacesIndex = RampDownTimeDecimalPlacesArrayIndex
+        RampDownUnitsIndex = RampDownTimeUnitsArrayIndex
+        PeakPropGainUnscaledDefaultIndex = PeakPropGainUnscaledDefaultArrayIndex
+        PeakPropGainScaledMaxValIndex = PeakPropGainScaledMaxValArrayIndex
+        PeakPropGainScaledMinValIndex = PeakPropGainScaledMinValArrayIndex
+        PeakPropGainUnscaledMaxValIndex = PeakPropGainUnscaledMaxValArrayIndex
+        PeakPropGainUnscaledMinValIndex = PeakPropGainUnscaledMinValArrayIndex
+        PeakPropGainUnscaledBigIncrementIndex = PeakPropGainUnscaledBigIncrementArrayIndex
+        PeakPropGainUnscaledSmallIncrementIndex = PeakPropGainUnscaledSmallIncrementArrayIndex
+        PeakPropGainScaleFactorIndex = PeakPropGainScaleFactorArrayIndex
+        PeakPropGainUpdateDelayIndex = PeakPropGainUpdateDelayArrayIndex
+        PeakPropGainDecimalPlacesIndex = PeakPropGainDecimalPlacesArrayIndex
+        PeakPropGainUnitsIndex = PeakPropGainUnitsArrayIndex
+        PeakIntegGainUnscaledDefaultIndex = PeakIntegGainUnscaledDefaultArrayIndex
+        PeakIntegGainScaledMaxValIndex = PeakIntegGainScaledMaxValArrayIndex
+        PeakIntegGainScaledMinValIndex = PeakIntegGainScaledMinValArrayIndex
+        PeakIntegGainUnscaledMaxValIndex = PeakIntegGainUnscaledMaxValArrayIndex
+        PeakIntegGainUnscaledMinValIndex = PeakIntegGainUnscaledMinValArrayIndex
+        PeakIntegGainUnscaledBigIncrementIndex = PeakIntegGainUnscaledBigIncrementArrayIndex
+        PeakIntegGainUnscaledSmallIncrementIndex = PeakIntegGainUnscaledSmallIncrementArrayIndex
+        PeakIntegGainScaleFactorIndex = PeakIntegGainScaleFactorArrayIndex
+        PeakIntegGainUpdateDelayIndex = PeakIntegGainUpdateDelayArrayIndex
+        PeakIntegGainDecimalPlacesIndex = PeakIntegGainDecimalPlacesArrayIndex
+        PeakIntegGainUnitsIndex = PeakIntegGainUnitsArrayIndex
+        PeakDerivGainUnscaledDefaultIndex = PeakDerivGainUnscaledDefaultArrayIndex
+        PeakDerivGainScaledMaxValIndex = PeakDerivGainScaledMaxValArrayIndex
+        PeakDerivGainScaledMinValIndex = PeakDerivGainScaledMinValArrayIndex
+        PeakDerivGainUnscaledMaxValIndex = PeakDerivGainUnscaledMaxValArrayIndex
+        PeakDerivGainUnscaledMinValIndex = PeakDerivGainUnscaledMinValArrayIndex
+        PeakDerivGainUnscaledBigIncrementIndex = PeakDerivGainUnscaledBigIncrementArrayIndex
+        PeakDerivGainUnscaledSmallIncrementIndex = PeakDerivGainUnscaledSmallIncrementArrayIndex
+        PeakDerivGainScaleFactorIndex = PeakDerivGainScaleFactorArrayIndex
+        PeakDerivGainUpdateDelayIndex = PeakDerivGainUpdateDelayArrayIndex
+        PeakDerivGainDecimalPlacesIndex = PeakDerivGainDecimalPlacesArrayIndex
+        PeakDerivGainUnitsIndex = PeakDerivGainUnitsArrayIndex
+        MeanPropGainUnscaledDefaultIndex = MeanPropGainUnscaledDefaultArrayIndex
+        MeanPropGainScaledMaxValIndex = MeanPropGainScaledMaxValArrayIndex
+        MeanPropGainScaledMinValIndex = MeanPropGainScaledMinValArrayIndex
+        MeanPropGainUnscaledMaxValIndex = MeanPropGainUnscaledMaxValArrayIndex
+        MeanPropGainUnscaledMinValIndex = MeanPropGainUnscaledMinValArrayIndex
+        MeanPropGainUnscaledBigIncrementIndex = MeanPropGainUnscaledBigIncrementArrayIndex
+        MeanPropGainUnscaledSmallIncrementIndex = MeanPropGainUnscaledSmallIncrementArrayIndex
+        MeanPropGainScaleFactorIndex = MeanPropGainScaleFactorArrayIndex
+        MeanPropGainUpdateDelayIndex = MeanPropGainUpdateDelayArrayIndex
+        MeanPropGainDecimalPlacesIndex = MeanPropGainDecimalPlacesArrayIndex
+        MeanPropGainUnitsIndex = MeanPropGainUnitsArrayIndex
+        MeanIntegGainUnscaledDefaultIndex = MeanIntegGainUnscaledDefaultArrayIndex
+        MeanIntegGainScaledMaxValIndex = MeanIntegGainScaledMaxValArrayIndex
+        MeanIntegGainScaledMinValIndex = MeanIntegGainScaledMinValArrayIndex
+        MeanIntegGainUnscaledMaxValIndex = MeanIntegGainUnscaledMaxValArrayIndex
+        MeanIntegGainUnscaledMinValIndex = MeanIntegGainUnscaledMinValArrayIndex
+        MeanIntegGainUnscaledBigIncrementIndex = MeanIntegGainUnscaledBigIncrementArrayIndex
+        MeanIntegGainUnscaledSmallIncrementIndex = MeanIntegGainUnscaledSmallIncrementArrayIndex
+        MeanIntegGainScaleFactorIndex = MeanIntegGainScaleFactorArrayIndex
+        MeanIntegGainUpdateDelayIndex = MeanIntegGainUpdateDelayArrayIndex
+        MeanIntegGainDecimalPlacesIndex = MeanIntegGainDecimalPlacesArrayIndex
+        MeanIntegGainUnitsIndex = MeanIntegGainUnitsArrayIndex
+        MeanDerivGainUnscaledDefaultIndex = MeanDerivGainUnscaledDefaultArrayIndex
+        MeanDerivGainScaledMaxValIndex = MeanDerivGainScaledMaxValArrayIndex
+        MeanDerivGainScaledMinValIndex = MeanDerivGainScaledMinValArrayIndex
+        MeanDerivGainUnscaledMaxValIndex = MeanDerivGainUnscaledMaxValArrayIndex
+        MeanDerivGainUnscaledMinValIndex = MeanDerivGainUnscaledMinValArrayIndex
+        MeanDerivGainUnscaledBigIncrementIndex = MeanDerivGainUnscaledBigIncrementArrayIndex
+        MeanDerivGainUnscaledSmallIncrementIndex = MeanDerivGainUnscaledSmallIncrementArrayIndex
+        MeanDerivGainScaleFactorIndex = MeanDerivGainScaleFactorArrayIndex
+        MeanDerivGainUpdateDelayIndex = MeanDerivGainUpdateDelayArrayIndex
+        MeanDerivGainDecimalPlacesIndex = MeanDerivGainDecimalPlacesArrayIndex
+        MeanDerivGainUnitsIndex = MeanDerivGainUnitsArrayIndex
+        HighPowerTripUnscaledDefaultIndex = HighPowerTripUnscaledDefaultArrayIndex
+        HighPowerTripScaledMaxValIndex = HighPowerTripScaledMaxValArrayIndex
+        HighPowerTripScaledMinValIndex = HighPowerTripScaledMinValArrayIndex
+        HighPowerTripUnscaledMaxValIndex = HighPowerTripUnscaledMaxValArrayIndex
+        HighPowerTripUnscaledMinValIndex = HighPowerTripUnscaledMinValArrayIndex
+        HighPowerTripUnscaledBigIncrementIndex = HighPowerTripUnscaledBigIncrementArrayIndex
+        HighPowerTripUnscaledSmallIncrementIndex = HighPowerTripUnscaledSmallIncrementArrayIndex
+        HighPowerTripScaleFactorIndex = HighPowerTripScaleFactorArrayIndex
+        HighPowerTripUpdateDelayIndex = HighPowerTripUpdateDelayArrayIndex
+        HighPowerTripDecimalPlacesIndex = HighPowerTripDecimalPlacesArrayIndex
+        HighPowerTripUnitsIndex = HighPowerTripUnitsArrayIndex
+        LowPowerTripUnscaledDefaultIndex = LowPowerTripUnscaledDefaultArrayIndex
+        LowPowerTripScaledMaxValIndex = LowPowerTripScaledMaxValArrayIndex
+        LowPowerTripScaledMinValIndex = LowPowerTripScaledMinValArrayIndex
+        LowPowerTripUnscaledMaxValIndex = LowPowerTripUnscaledMaxValArrayIndex
+        LowPowerTripUnscaledMinValIndex = LowPowerTripUnscaledMinValArrayIndex
+        LowPowerTripUnscaledBigIncrementIndex = LowPowerTripUnscaledBigIncrementArrayIndex
+        LowPowerTripUnscaledSmallIncrementIndex = LowPowerTripUnscaledSmallIncrementArrayIndex
+        LowPowerTripScaleFactorIndex = LowPowerTripScaleFactorArrayIndex
+        LowPowerTripUpdateDelayIndex = LowPowerTripUpdateDelayArrayIndex
+        LowPowerTripDecimalPlacesIndex = LowPowerTripDecimalPlacesArrayIndex
+        LowPowerTripUnitsIndex = LowPowerTripUnitsArrayIndex
+        SegmentEndPointUnscaledDefaultIndex = SegmentEndPointUnscaledDefaultArrayIndex
+        SegmentEndPointScaledMaxValIndex = SegmentEndPointScaledMaxValArrayIndex
+        SegmentEndPointScaledMinValIndex = SegmentEndPointScaledMinValArrayIndex
+        SegmentEndPointUnscaledMaxValIndex = SegmentEndPointUnscaledMaxValArrayIndex
+        SegmentEndPointUnscaledMinValIndex = SegmentEndPointUnscaledMinValArrayIndex
+        SegmentEndPointUnscaledBigIncrementIndex = SegmentEndPointUnscaledBigIncrementArrayIndex
+        SegmentEndPointUnscaledSmallIncrementIndex = SegmentEndPointUnscaledSmallIncrementArrayIndex
+        SegmentEndPointScaleFactorIndex = SegmentEndPointScaleFactorArrayIndex
+        SegmentEndPointUpdateDelayIndex = SegmentEndPointUpdateDelayArrayIndex
+        SegmentEndPointDecimalPlacesIndex = SegmentEndPointDecimalPlacesArrayIndex
+        SegmentEndPointUnitsIndex = SegmentEndPointUnitsArrayIndex
+        SegmentDurationUnscaledDefaultIndex = SegmentDurationUnscaledDefaultArrayIndex
+        SegmentDurationScaledMaxValIndex = SegmentDurationScaledMaxValArrayIndex
+        SegmentDurationScaledMinValIndex = SegmentDurationScaledMinValArrayIndex
+        SegmentDurationUnscaledMaxValIndex = SegmentDurationUnscaledMaxValArrayIndex
+        SegmentDurationUnscaledMinValIndex = SegmentDurationUnscaledMinValArrayIndex
+        SegmentDurationUnscaledBigIncrementIndex = SegmentDurationUnscaledBigIncrementArrayIndex
+        SegmentDurationUnscaledSmallIncrementIndex = SegmentDurationUnscaledSmallIncrementArrayIndex
+        SegmentDurationScaleFactorIndex = SegmentDurationScaleFactorArrayIndex
+        SegmentDurationUpdateDelayIndex = SegmentDurationUpdateDelayArrayIndex
+        SegmentDurationDecimalPlacesIndex = SegmentDurationDecimalPlacesArrayIndex
+        SegmentDurationUnitsIndex = SegmentDurationUnitsArrayIndex
+        ParameterSetChangeRampUnscaledDefaultIndex = ParameterSetChangeRampTimeUnscaledDefaultArrayIndex
+        ParameterSetChangeRampScaledMaxValIndex = ParameterSetChangeRampTimeScaledMaxValArrayIndex
+        ParameterSetChangeRampScaledMinValIndex = ParameterSetChangeRampTimeScaledMinValArrayIndex
+        ParameterSetChangeRampUnscaledMaxValIndex = ParameterSetChangeRampTimeUnscaledMaxValArrayIndex
+        ParameterSetChangeRampUnscaledMinValIndex = ParameterSetChangeRampTimeUnscaledMinValArrayIndex
+        ParameterSetChangeRampUnscaledBigIncrementIndex = ParameterSetChangeRampTimeUnscaledBigIncrementArrayIndex
+        ParameterSetChangeRampUnscaledSmallIncrementIndex = ParameterSetChangeRampTimeUnscaledSmallIncrementArrayIndex
+        ParameterSetChangeRampScaleFactorIndex = ParameterSetChangeRampTimeScaleFactorArrayIndex
+        ParameterSetChangeRampUpdateDelayIndex = ParameterSetChangeRampTimeUpdateDelayArrayIndex
+        ParameterSetChangeRampDecimalPlacesIndex = ParameterSetChangeRampTimeDecimalPlacesArrayIndex
+        ParameterSetChangeRampUnitsIndex = ParameterSetChangeRampTimeUnitsArrayIndex
     End Enum
     ' Specifies the index of the parameter set items in the report:
     Public Enum ParameterSetReportArrayIndexes
@@ -1278,6 +1670,34 @@ Public Class LaserConstants
         ParameterSetLastUpdateTimeArrayIndex = 29
 
         MaximumParameterSetReportArrayIndex = 30
+        SaveNameIndex = SaveNameArrayIndex
+        ShapeLibraryIDIndex = ShapeLibraryIDArrayIndex
+        MeanPowerTargetIndex = MeanPowerTargetArrayIndex
+        PeakPowerTargetIndex = PeakPowerTargetArrayIndex
+        EnergyTargetIndex = EnergyTargetArrayIndex
+        MeanCurrentDemandIndex = MeanCurrentDemandArrayIndex
+        PeakCurrentDemandIndex = PeakCurrentDemandArrayIndex
+        ModulationWidthIndex = ModulationWidthArrayIndex
+        ModulationFrequencyIndex = ModulationFrequencyArrayIndex
+        RampUpTimeIndex = RampUpTimeArrayIndex
+        RampDownTimeIndex = RampDownTimeArrayIndex
+        PeakPropGainIndex = PeakPropGainArrayIndex
+        PeakIntegGainIndex = PeakIntegGainArrayIndex
+        PeakDerivGainIndex = PeakDerivGainArrayIndex
+        MeanPropGainIndex = MeanPropGainArrayIndex
+        MeanIntegGainIndex = MeanIntegGainArrayIndex
+        MeanDerivGainIndex = MeanDerivGainArrayIndex
+        HighPowerTripIndex = HighPowerTripArrayIndex
+        LowPowerTripIndex = LowPowerTripArrayIndex
+        ExternalPowerControlEnabledIndex = ExternalPowerControlEnabledArrayIndex
+        ExternalTriggerEnabledIndex = ExternalTriggerEnabledArrayIndex
+        VariModeIndex = VariModeArrayIndex
+        ExternalPowerControlModeIndex = ExternalPowerControlModeArrayIndex
+        ExternalTriggerModeIndex = ExternalTriggerModeArrayIndex
+        FibrePierceEnabledIndex = FibrePierceEnabledArrayIndex
+        ExternalSimmerModeIndex = ExternalSimmerModeArrayIndex
+        SimmerModeIndex = SimmerModeArrayIndex
+        ParameterSetChangeRampTimeIndex = ParameterSetChangeRampTimeArrayIndex
     End Enum
     ' Specifies the different control states of the process cycle:
     Public Enum ProcessCycleControlStates
@@ -1302,6 +1722,9 @@ Public Class LaserConstants
         Manual = Shots
         External = Duration
         SetAllData = Shots
+        TimedPulse = Duration
+        Counter = Duration
+        Data = Shots
     End Enum
     ' Specifies the different run states of the process cycle:
     Public Enum ProcessCycleRunState
@@ -1332,6 +1755,18 @@ Public Class LaserConstants
         ProcessCycles = 1
         ParameterIncycleMode = ParameterSets
         ProcessCycleMode = ProcessCycles
+        ParameterMode = ParameterSets
+        eParameterMode = ParameterSets
+        NONE = ParameterSets
+        notProcessing = ParameterSets
+        Pulsing = ParameterSets
+        ProcessCyclesMode = ProcessCycles
+        ProcessCycling = ProcessCycles
+        Cycling = ProcessCycles
+        Application = ProcessCycles
+        Processing = ProcessCycles
+        cPScanning = ProcessCycles
+        eMonitoredMode = ProcessCycles
     End Enum
     ' Specifies the possible program control values:
     Public Enum ProgramControls
@@ -1378,6 +1813,24 @@ Public Class LaserConstants
         ShuttersModeEnabledArrayIndex = 18
 
         MaximumProtectionReportArrayIndex = 19
+        booBurnBackProtectionEnabled = BurnBackProtectionEnabledArrayIndex
+        intBurnBackProtectionSampleTime = BurnBackProtectionSampleTimeArrayIndex
+        sinBurnBackProtectionPhaseDelayTime = BurnBackProtectionPhaseDelayTimeArrayIndex
+        sinBurnBackProtectionThreshold = BurnBackProtectionThresholdArrayIndex
+        intBurnBackProtectionFailureCount = BurnBackProtectionFailureCountArrayIndex
+        intSafeModeRecoverPulseCount = SafeModeRecoveryPulseCountArrayIndex
+        booCoreBackReflectionProtectionEnabled = CoreBackReflectionProtectionEnabledArrayIndex
+        booCmsBackReflectionProtectionEnabled = CmsBackReflectionProtectionEnabledArrayIndex
+        sinBackReflectionProtectionAbsTempAlarm = BackReflectionProtectionAbsTempAlarmArrayIndex
+        sinBackReflectionProtectionAbsTempWarning = BackReflectionProtectionAbsTempWarningArrayIndex
+        sinBackReflectionProtectionDiffTempAlarm = BackReflectionProtectionDiffTempAlarmArrayIndex
+        sinBackReflectionProtectionDiffTempWarning = BackReflectionProtectionDiffTempWarningArrayIndex
+        sinBackReflectionProtectionWarningLevel = BackReflectionProtectionWarningLevelArrayIndex
+        intBackReflectionProtectionWarningTime = BackReflectionProtectionWarningTimeArrayIndex
+        sinBackReflectionProtectionAlarmLevel = BackReflectionProtectionAlarmLevelArrayIndex
+        intBackReflectionProtectionAlarmTime = BackReflectionProtectionAlarmTimeArrayIndex
+        sinBackReflectionProtectionBackstopAlarmLevel = BackReflectionProtectionBackstopAlarmLevelArrayIndex
+        intBackReflectionProtectionBackstopAlarmTime = BackReflectionProtectionBackstopAlarmTimeArrayIndex
     End Enum
     ' Specifies the different access levels:
     Public Enum RedPowerAccessLevelString
@@ -1437,6 +1890,12 @@ Public Class LaserConstants
         Modem = 5
         Channel1 = RS232422
         Channel3 = TCPIP
+        RS232 = RS232422
+        bytCOM_Configuration = RS232422
+        Ethernet = TCPIP
+        Ethernet1 = TCPIP
+        EthernetIP = TCPIP
+        bytTCPIP_Configuration = TCPIP
     End Enum
 
     ' Specifies the shutter diagnostic parameters:
@@ -1516,6 +1975,39 @@ Public Class LaserConstants
         ''' 46 named entries, indexes 0 to 45.
         ''' </summary>
         MaximumStatusReportArrayIndex = 46
+        SerialMessageTimeouts = SerialMessageTimeoutsArrayIndex
+        ActiveCycleNumber = ActiveProcessCycleNumberArrayIndex
+        ActiveCycleStepNumber = ProcessCycleActiveStepNumberArrayIndex
+        ActiveParameterSet = ActiveParameterSetNumberArrayIndex
+        BurstModeCurrentDuration = BurstModeElapsedDurationArrayIndex
+        BurstModeFullDuration = BurstModeRequiredDurationArrayIndex
+        BurstModeSetting = BurstModeSettingArrayIndex
+        CaseTemperature = CaseTemperatureArrayIndex
+        CMSTemperature = CMSTemperatureArrayIndex
+        CurrentAlarmNumber = AlarmNumberArrayIndex
+        DiodeLifeRemaining = DiodeLifeRemainingArrayIndex
+        FanSpeed = FanSpeedActualArrayIndex
+        FanSpeedRpm = FanSpeedRpmArrayIndex
+        HeNeLaserON = PointingDiodeOnArrayIndex
+        LaserCommunicationsStatus = LaserCommsStatusArrayIndex
+        LaserEnergyPulse1 = LaserEnergy1ArrayIndex
+        LaserEnergyPulse2 = LaserEnergy2ArrayIndex
+        LaserInStandby = LaserReadyArrayIndex
+        LaserOFF = LaserOffArrayIndex
+        LaserON = LaserOnArrayIndex
+        LaserPower = LaserPowerArrayIndex
+        LaserSTARTING = LaserStartupArrayIndex
+        NumberOfWarnings = NumberOfWarningsArrayIndex
+        ProcessCycleActive = ProcessCycleActiveStateArrayIndex
+        ProcessCycleWait = ProcessCycleWaitStateArrayIndex
+        RemoteControlON = RemoteControlOnArrayIndex
+        SerialMessageCount = SerialMessageCountArrayIndex
+        SerialMessageCRCErrors = SerialMessageCRCErrorsArrayIndex
+        SerialMessageFailures = SerialMessageFailuresArrayIndex
+        SerialMessageRate = SerialMessageRateArrayIndex
+        SerialMessageSchedule = SchedulerTaskListArrayIndex
+        SpareTemperature = SpareTemperatureArrayIndex
+        Warnings = WarningNumbersArrayIndex
     End Enum
 
     ' Specifies the index of the generation 3 (style 130) interlocks in the interlock status report.
@@ -1532,6 +2024,57 @@ Public Class LaserConstants
         Power_Relay_State = InterlockStatsReportArrayIndexes.PowerRelayStateStatusArrayIndex
         EXT_INT_RESET_STATE = InterlockStatsReportArrayIndexes.ExternalInterlockResetStateStatusArrayIndex
     End Enum
+    ' Specifies the access levels, Lockout 0 to Maintenance 3 (the program's eAccessLevels order).
+    Public Enum AccessLevels
+        Lockout = 0
+        [Operator] = 1
+        Programmer = 2
+        Maintenance = 3
+        cNoInteraction = Lockout
+        cOperator = [Operator]
+        cProgram = Programmer
+        cEngineer = Maintenance
+    End Enum
+    ' Laser styles as the laser reports them (0 to 4 and 128 to 130). The names without a number of
+    ' that set stand for styles no supported laser reports, so a test against them never holds.
+    Public Enum LaserStyles
+        Laser129_COMS_TC_HS = 129
+        Laser130_COMS_HS = 130
+        JetiStyle1Laser = 5
+        ModulatorOnlyLaser = 6
+        AdvancedLaser = 11
+        Fusion_Type_1 = 12
+        Fusion_Type_3 = 13
+        Nitrogen = 14
+        SerialToCAN = 15
+        Ultra_Le_S_LP = 16
+    End Enum
+    Public Enum LaserStyle
+        FD10 = LaserStyles.Laser130_COMS_HS
+    End Enum
+    Public Enum LaserTypes
+        Qualified20 = 7
+        Qualified40 = 8
+        Qualified70 = 9
+    End Enum
+    Public Enum LaserType
+        MACOS = 10
+    End Enum
+    ' Build configurations of a style 129 laser beyond BuildConfiguration's 0 to 3, which no
+    ' supported laser reports.
+    Public Enum Laser129_32_Configuration
+        OPO_2_ALL_4 = 4
+        OPO_2_ALL_8 = 5
+        OPO_1_IR50_8_STD = 6
+    End Enum
+    ' The laser reports 0 for no VHP configuration.
+    Public Enum VHPConfiguration
+        None = 0
+        notVHP = None
+    End Enum
+    Public Enum VHPSelection
+        cNotPresent = VHPConfiguration.None
+    End Enum
     ' Specifies the types of laser connections.
     Public Enum TypeOfLaserConnection
         RS232 = 0
@@ -1540,6 +2083,13 @@ Public Class LaserConstants
         [Unknown] = 3
         Serial = RS232
         Simulator = SIMULATION
+        FLSER_CONN = RS232
+        SERIAL_CONN = RS232
+        Serial_Com = RS232
+        TypeSerial = RS232
+        etLaserSerialConnection = RS232
+        TCP_IP = ETHERNET
+        etLaserEthernetConnection = ETHERNET
     End Enum
     ' Specifies the variable parameters within a parameter set:
     Public Enum VariableParameterSetParameters
@@ -1580,9 +2130,15 @@ Public Class LaserConstants
         ZB_LaserControlActiveProcessCycleNumber = ActiveProcessCycle
         ZB_LaserControlBurstModeSetting = BurstModeSetting
         ZB_LaserControlBurstModeCycles = BurstModeRequiredDuration
+        cOutputMode = BurstModeSetting
+        cBurstModeDuration = BurstModeRequiredDuration
+        vzpLazyPulseTime = 7
     End Enum
     Public Enum VariableZoneParametersMCIF
         EPCLevel = 1
+        cEPCLevel = EPCLevel
+        cZoneEPCLevel = EPCLevel
+        SaggingControlStatus = 2
     End Enum
 End Class
 

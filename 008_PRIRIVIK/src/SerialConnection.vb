@@ -131,6 +131,7 @@ Public Class SerialConnection
     Public Sub CloseSimulationConnection()
 
         Try
+            SerialCommsForm.CloseSimulationConnection()
         Catch
         End Try
 

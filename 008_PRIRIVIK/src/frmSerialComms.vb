@@ -167,6 +167,7 @@ Partial Friend Class frmSerialComms
     End Sub
 
     Public Sub CloseSimulationConnection()
+        FLSCTL2DLL.CloseSimulationConnection()
     End Sub
 
     Public Sub EstablishSerialConnection(ByRef byPortNumber As Byte, ByRef lBaudRate As Integer)

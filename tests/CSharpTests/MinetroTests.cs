@@ -4,6 +4,12 @@ using Xunit;
 
 namespace CSharpTests
 {
+    // Run alone: they show MINETRO's debug window, and Mono's drawing is not safe with forms on
+    // several threads at once.
+    [CollectionDefinition("MinetroAlone", DisableParallelization = true)]
+    public class MinetroAloneCollection { }
+
+    [Collection("MinetroAlone")]
     public class MinetroTests
     {
         // The frame MINETRO writes for a send, taken from its debug output.
