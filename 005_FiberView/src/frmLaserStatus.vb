@@ -554,12 +554,12 @@ Public Class frmLaserStatus
 
             ' Version rows are added only when a version is already known; the info tick repeats
             ' the same test before writing.
-            If get_FLCC_DSP_Software(1).strVersion IsNot Nothing Then
-                laserItemsFittedDataGrd.Rows.Add(New Object() {My.Resources.FiberViewResource.rs_frmSoftwareVersions_DSP & " " & My.Resources.FiberViewResource.rs_FirmwareVersion, blankBitMap, get_FLCC_DSP_Software(1).strVersion.ToString})
+            If FLCC_DSP_Software(1).strVersion IsNot Nothing Then
+                laserItemsFittedDataGrd.Rows.Add(New Object() {My.Resources.FiberViewResource.rs_frmSoftwareVersions_DSP & " " & My.Resources.FiberViewResource.rs_FirmwareVersion, blankBitMap, FLCC_DSP_Software(1).strVersion.ToString})
                 dspRow = laserItemsFittedDataGrd.Rows.Count - 1
             End If
-            If get_FLCC_FPGA_Software(1).strVersion IsNot Nothing Then
-                laserItemsFittedDataGrd.Rows.Add(New Object() {My.Resources.FiberViewResource.rs_frmSoftwareVersions_FPGA & " " & My.Resources.FiberViewResource.rs_FirmwareVersion, blankBitMap, get_FLCC_FPGA_Software(1).strVersion.ToString})
+            If FLCC_FPGA_Software(1).strVersion IsNot Nothing Then
+                laserItemsFittedDataGrd.Rows.Add(New Object() {My.Resources.FiberViewResource.rs_frmSoftwareVersions_FPGA & " " & My.Resources.FiberViewResource.rs_FirmwareVersion, blankBitMap, FLCC_FPGA_Software(1).strVersion.ToString})
                 fpgaRow = laserItemsFittedDataGrd.Rows.Count - 1
             End If
 
@@ -567,8 +567,8 @@ Public Class frmLaserStatus
 
             ' This row is always added, with the no-data text as fallback, so controlCardHwRow
             ' always points at it.
-            If get_FLCC_Hardware_Rev(1).strVersion IsNot Nothing Then
-                laserItemsFittedDataGrd.Rows.Add(New Object() {My.Resources.FiberViewResource.rs_labControl & " " & My.Resources.FiberViewResource.rs_FirmwareVersion, blankBitMap, get_FLCC_Hardware_Rev(1).strVersion.ToString})
+            If FLCC_Hardware_Rev(1).strVersion IsNot Nothing Then
+                laserItemsFittedDataGrd.Rows.Add(New Object() {My.Resources.FiberViewResource.rs_labControl & " " & My.Resources.FiberViewResource.rs_FirmwareVersion, blankBitMap, FLCC_Hardware_Rev(1).strVersion.ToString})
             Else
 
                 laserItemsFittedDataGrd.Rows.Add(New Object() {My.Resources.FiberViewResource.rs_labControl & " " & My.Resources.FiberViewResource.rs_FirmwareVersion, blankBitMap, My.Resources.FiberViewResource.rs_frmAdvancedDiagnostics_labNoData_T})
@@ -773,15 +773,15 @@ Public Class frmLaserStatus
                                                          & frmStart.LaserServerConnection.LaserData.PowerMonitorGain.ToString
 
 
-        If get_FLCC_DSP_Software(1).strVersion IsNot Nothing Then
-            laserItemsFittedDataGrd(valCol, dspRow).Value = get_FLCC_DSP_Software(1).strVersion.ToString
+        If FLCC_DSP_Software(1).strVersion IsNot Nothing Then
+            laserItemsFittedDataGrd(valCol, dspRow).Value = FLCC_DSP_Software(1).strVersion.ToString
         End If
-        If get_FLCC_FPGA_Software(1).strVersion IsNot Nothing Then
-            laserItemsFittedDataGrd(valCol, fpgaRow).Value = get_FLCC_FPGA_Software(1).strVersion.ToString
+        If FLCC_FPGA_Software(1).strVersion IsNot Nothing Then
+            laserItemsFittedDataGrd(valCol, fpgaRow).Value = FLCC_FPGA_Software(1).strVersion.ToString
         End If
 
-        If get_FLCC_Hardware_Rev(1).strVersion IsNot Nothing Then
-            laserItemsFittedDataGrd(valCol, controlCardHwRow).Value = get_FLCC_Hardware_Rev(1).strVersion.ToString
+        If FLCC_Hardware_Rev(1).strVersion IsNot Nothing Then
+            laserItemsFittedDataGrd(valCol, controlCardHwRow).Value = FLCC_Hardware_Rev(1).strVersion.ToString
         Else
 
             laserItemsFittedDataGrd(valCol, controlCardHwRow).Value = My.Resources.FiberViewResource.rs_frmAdvancedDiagnostics_labNoData_T

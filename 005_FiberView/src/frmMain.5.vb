@@ -424,7 +424,7 @@ Partial Public Class frmMain
                     msmView_Display_ParameterStatus.Checked = True
                 End If
             End If
-            If frmLaserStatus Is Nothing = True OrElse frmLaserStatus.IsDisposed = True Then
+            If frmNewLaserStatus Is Nothing = True OrElse frmNewLaserStatus.IsDisposed = True Then
                 msmView_Display_LaserStatus.Checked = False
             Else
                 msmView_Display_LaserStatus.Checked = True

@@ -38,7 +38,7 @@ Partial Public Class frmMain
     Friend WithEvents tsPowerCalibrationSettings As System.Windows.Forms.ToolStripMenuItem
 
 #Region " Member Variables "
-    Private BrandString As FiberViewClassLib.clsBrandingStrings
+    Private BrandString As New FiberViewClassLib.clsBrandingStrings
 
     ''' <summary>
     ''' Boolean fields start as False until code sets them.
@@ -97,7 +97,7 @@ Partial Public Class frmMain
     ''' throws.
     ''' </summary>
     Private parameterIndex As Byte
-    Private shuiCommunications As SHUIComms
+    Private shuiCommunications As New SHUIComms
 
     ''' <summary>
     ''' Until assigned, these hold Date's default minimum value, so an interval taken from an

@@ -122,14 +122,14 @@ Partial Public Class frmParameterEditor
         'Add Output modes to the combo box for this laser
 
         If (clsLaserSpec.byLaserStyle = 129) Or (clsLaserSpec.byLaserStyle = 130) Then 'Restriced output mode set supported
-            For Each eOutputMode As OutputMode In [Enum].GetValues(GetType(OutputMode))
+            For Each eOutputMode As OutputMode In [Enum].GetValues(GetType(OutputMode)).Cast(Of OutputMode).Distinct()
                 If eOutputMode <> OutputMode.Fiber_Pierce Then
                     cboOutputMode.Items.Add(GetDisplayTextFromOutputMode(eOutputMode))
                 End If
             Next
         Else
             If clsLaserSpec.booLibraryShapesSupported = True Then 'Full set of output modes supported
-                For Each eOutputMode As OutputMode In [Enum].GetValues(GetType(OutputMode))
+                For Each eOutputMode As OutputMode In [Enum].GetValues(GetType(OutputMode)).Cast(Of OutputMode).Distinct()
                     If eOutputMode <> OutputMode.Fiber_Pierce Then
                         cboOutputMode.Items.Add(GetDisplayTextFromOutputMode(eOutputMode))
                     Else 'Fiber pierce is supported on this laser

@@ -293,7 +293,7 @@ Partial Public Class frmShapeEditor
         lvLibraryShapeSummary.GridLines = True
 
         'Add all fixed system library shape definitions to the appropriate rows
-        For Each omTmp As OutputMode In [Enum].GetValues(GetType(OutputMode))
+        For Each omTmp As OutputMode In [Enum].GetValues(GetType(OutputMode)).Cast(Of OutputMode).Distinct()
             ' A disabled fibre-pierce mode still gets a row, so later rows keep their positions.
             If omTmp = OutputMode.Fiber_Pierce And Not clsLaserSpec.booFibrePierceEnabled Then
                 lvLibraryShapeSummary.Items.Add(My.Resources.FiberViewResource.rs_NotInUse)

@@ -139,7 +139,7 @@ Public Class frmShapeUsage
             HorizontalAlignment.Left)
         ' One row per OutputMode value, in enum order. DisplayLibraryShapeSummaryData relies on
         ' rows 0 to 3 being non-library modes and rows 4 to 53 being shapes 10 to 59.
-        For Each eOutputMode As modLaserDefs.OutputMode In [Enum].GetValues(GetType(modLaserDefs.OutputMode))
+        For Each eOutputMode As modLaserDefs.OutputMode In [Enum].GetValues(GetType(modLaserDefs.OutputMode)).Cast(Of modLaserDefs.OutputMode).Distinct()
             lvLibraryShapeSummary.Items.Add( _
                 modLaserDefs.GetDisplayTextFromOutputMode(eOutputMode))
         Next

@@ -2377,6 +2377,35 @@ Module modLaserDefs
         User_Defined_48
         User_Defined_49
         User_Defined_50
+        ''' <summary>
+        ''' Other names the forms use for the user defined shapes, each pair bounding a Case range
+        ''' that must take in all fifty of them, and the older editor's CW. Each shares the value of
+        ''' the member it names, so the lists built from the enum pass over it (Distinct) and
+        ''' GetDisplayTextFromOutputMode numbers the shapes from their values.
+        ''' </summary>
+        Fixed_Rep_Rate = User_Defined_1
+        VariPulse_Frequency_Control = User_Defined_50
+        Pulse_Train_with_Intra_Pulse_Attenuation = User_Defined_1
+        Pulse_Train_with_Profile_5_Intra_Pulse_Attenuation = User_Defined_50
+        User_1_Output_Shape_Table = User_Defined_1
+        User_10_Output_Shape_Table = User_Defined_50
+        Analogue_Server = User_Defined_1
+        Modulated_Square = User_Defined_50
+        User_Profile_1 = User_Defined_1
+        User_Profile_50 = User_Defined_50
+        STARTDYNAMICUSER = User_Defined_1
+        ENDDYNAMICUSER = User_Defined_50
+        Pulse_Overlap = User_Defined_1
+        Pulse_Sequence = User_Defined_50
+        UserDefinedLaser = User_Defined_1
+        SHM10kHz = User_Defined_50
+        User_Shape_1 = User_Defined_1
+        User_Shape_50 = User_Defined_50
+        External_Modulation = CW
+        ''' <summary>
+        ''' CW: the one output without pulses, so without an energy per pulse to record.
+        ''' </summary>
+        NoNewOP = CW
     End Enum
 
     ''' <summary>
@@ -2403,14 +2432,10 @@ Module modLaserDefs
             Case OutputMode.Single_Sector_Pulse
                 Return rs_modLaserDefs_Single_Sector_Pulse
             Case Else
-                ' Only members named User_Defined_N reach this line. The name is split on
-                ' underscores, and part 2 is the number. For example, User_Defined_7 splits into
-                ' "User", "Defined", "7", and 7 is appended to the resource text. A value with no
-                ' named member (for example CType(5, OutputMode)) has no part 2 and throws
-                ' IndexOutOfRangeException. A new member with fewer underscores would throw the
-                ' same way. A new member with a non-numeric third part throws
-                ' InvalidCastException, so any new fixed mode needs its own Case above.
-                Return rs_modLaserDefs_User_Defined_ & CType(outputMode.ToString().Split("_"c)(2), Integer)
+                ' Only the user defined values reach this line: User_Defined_7 (16) gives 7. The
+                ' number comes from the value, as other names share the values of User_Defined_1
+                ' and User_Defined_50.
+                Return rs_modLaserDefs_User_Defined_ & (outputMode - OutputMode.User_Defined_1 + 1)
         End Select
     End Function
 

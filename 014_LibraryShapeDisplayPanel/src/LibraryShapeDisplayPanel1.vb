@@ -210,30 +210,30 @@ Public Class LibraryShapeDisplayPanel1
         ' Each point sits at the cumulative duration so far, at that segment's end power.
         For intX = 1 To myShapeData.NumberOfSegments.objActual
             intCumulativeDurations += myShapeData.clsPulseShapeSegment(intX).SegmentDuration.objActual
-            pntPoint.X = ConvertDurationValueToXCanvasLocation(intCumulativeDurations)
-            pntPoint.Y = ConvertPowerValueToYCanvasLocation(myShapeData.clsPulseShapeSegment(intX).SegmentEndPoint.objActual)
+            pntPoint.X = ConvertDurationValueToXCanvasLocation(intCumulativeDurations, cLeftMargin, sinPixelsPerUnitDuration)
+            pntPoint.Y = ConvertPowerValueToYCanvasLocation(myShapeData.clsPulseShapeSegment(intX).SegmentEndPoint.objActual, picCanvas.Height - cBaseMargin, sinPixelsPerPercent)
             objPoint = New objDataPoint(pntPoint, True, intCumulativeDurations, myShapeData.clsPulseShapeSegment(intX).SegmentEndPoint.objActual, False)
             colDataPoints.Add(objPoint)
         Next
         ' Adds a closing point at zero power at the final duration so the filled shape comes back
         ' to the baseline.
         If myShapeData.clsPulseShapeSegment(myShapeData.NumberOfSegments.objActual).SegmentEndPoint.objActual <> 0 Then
-            pntPoint.X = ConvertDurationValueToXCanvasLocation(intCumulativeDurations)
-            pntPoint.Y = ConvertPowerValueToYCanvasLocation(0)
+            pntPoint.X = ConvertDurationValueToXCanvasLocation(intCumulativeDurations, cLeftMargin, sinPixelsPerUnitDuration)
+            pntPoint.Y = ConvertPowerValueToYCanvasLocation(0, picCanvas.Height - cBaseMargin, sinPixelsPerPercent)
             objPoint = New objDataPoint(pntPoint, True, intCumulativeDurations, 0, False)
             colDataPoints.Add(objPoint)
         End If
         picCanvas.Invalidate()
     End Sub
-    Private Function ConvertDurationValueToXCanvasLocation(ByVal sinDurationValue As Single) As Integer
+    Public Shared Function ConvertDurationValueToXCanvasLocation(ByVal sinDurationValue As Single, ByVal cLeftMargin As Integer, ByVal sinPixelsPerUnitDuration As Single) As Integer
         ' Example: width 151 gives an axis of 147. With a total duration of 300 that is 0.49 px
         ' per unit, so duration 100 maps to 2 + 49 = 51.
         Return cLeftMargin + (sinDurationValue * sinPixelsPerUnitDuration)
     End Function
-    Private Function ConvertPowerValueToYCanvasLocation(ByVal sinPowerValue As Single) As Single
+    Public Shared Function ConvertPowerValueToYCanvasLocation(ByVal sinPowerValue As Single, ByVal intBaseLine As Integer, ByVal sinPixelsPerPercent As Single) As Single
         ' Screen Y grows downward, so power is measured up from the baseline. Example: height 88,
         ' max power 50: 84 / 50 = 1.68 px per unit, so power 25 maps to 88 - 2 - 42 = 44.
-        Return picCanvas.Height - cBaseMargin - (sinPowerValue * sinPixelsPerPercent)
+        Return intBaseLine - (sinPowerValue * sinPixelsPerPercent)
     End Function
     Private Sub CalculateAxisLengthsAndScaling()
         intYAxisLength = picCanvas.Height - (cBaseMargin + cTopMargin)
@@ -258,7 +258,7 @@ Public Class LibraryShapeDisplayPanel1
         Return strShapeUseString
 
     End Function
-    Private Function GetNumberFromString(ByVal strString) As String
+    Public Shared Function GetNumberFromString(ByVal strString) As String
 
         ' Splitting on every non-digit and joining with no separator concatenates all digit runs,
         ' e.g. "A1-B2" gives "12".
