@@ -870,22 +870,23 @@ Public Class LaserConstants
         GUI = 6
         BulkPowerSupply = 7
         LaserModule = 8
-        LaserControl = Control
+        ' Zone 1 is the laser control zone: its configuration, status and variable and discrete
+        ' parameters are the ones the decoder stores (zone 2 is the control card).
+        LaserControl = System
         Configure = MachineInterface
-        ' The zone whose configuration report holds the number of zones.
         lcZoneCount = System
         LaserSystemZone = Control
         AllLaserZones = System
         ControlZone = Control
-        LaserControlZone = Control
-        LaserControlZone1 = Control
-        czMainControlZone = Control
+        LaserControlZone = System
+        LaserControlZone1 = System
+        czMainControlZone = MachineInterface
         bytControlCardZone = Control
-        cVariableZone = Control
+        cVariableZone = System
         HeadA = Control
         ADCDACCalibration = Control
-        Both = Control
-        oscillatorZone = Control
+        Both = System
+        oscillatorZone = System
         ModulatorZone = Modulator
         LzIoCtrlr = MachineInterface
         cZoneEPC = MachineInterface
