@@ -7,6 +7,14 @@ Option Explicit On
 ''' </summary>
 Friend Class clsLaserSpecification
 
+    ' Styles of laser families that no supported laser reports.
+    Public Enum enumLaserStyle
+        hprRegenAmp = 210
+        hprSuperContinuumSC52V = 211
+        hprFs1030 = 212
+        hprFanSweep = 213
+    End Enum
+
     'See #23620
     Private m_byLaserStyle As Byte
     Private m_strSerialNumber As String

@@ -5,6 +5,7 @@ Imports Microsoft.VisualBasic.PowerPacks
 
 
 Imports System.Windows.Forms
+Imports LaserStyles = FLCONST2.LaserConstants.LaserStyles
 Partial Public Class frmAdvancedDiagnostics
 	Inherits System.Windows.Forms.Form
 

@@ -7,6 +7,7 @@ Imports System.Runtime.InteropServices
 Imports FLCONST2.LaserConstants
 Imports FLCONST2.PassCodes
 Imports PRIRIVIK
+Imports VHPConfigurations = FLCONST2.LaserConstants.VHPConfiguration
 
 Partial Public Class frmLaserModules
     Inherits System.Windows.Forms.Form

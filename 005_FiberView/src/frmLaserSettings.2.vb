@@ -5,6 +5,7 @@ Imports System.Resources.ResourceManager
 Imports System.Threading
 Imports XComponent.SliderBar
 Imports FiberView.My.Resources.FiberViewResource
+Imports LaserStyles = FLCONST2.LaserConstants.LaserStyles
 
 Partial Public Class frmLaserSettings
     Inherits System.Windows.Forms.Form

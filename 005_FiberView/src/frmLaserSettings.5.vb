@@ -3,6 +3,7 @@ Imports XComponent.SliderBar
 Imports FiberViewClassLib.clsHardwareSpecification
 Imports FiberViewClassLib.clsShutterHardware
 Imports System.ComponentModel
+Imports LaserType = FLCONST2.LaserConstants.LaserType
 
 Partial Public Class frmLaserSettings
     Inherits System.Windows.Forms.Form

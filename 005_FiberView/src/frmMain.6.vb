@@ -618,9 +618,9 @@ Partial Public Class frmMain
             If clsLaserSpec.byLaserStyle = FLCONST2.LaserConstants.LaserStyles.Laser129_COMS_TC_HS And _
                      (clsLaserSpec.intBuildConfiguration = FLCONST2.LaserConstants.Laser129_32_Configuration.OPO_2_ALL_4 Or _
                       clsLaserSpec.intBuildConfiguration = FLCONST2.LaserConstants.Laser129_32_Configuration.OPO_2_ALL_8) Then
-                sinCaseTemperatureRecord.Add(frmStart.LaserServerConnection.LaserData.RedPower_DewPoint(PRIRIVIK.LaserConstants.Power_No.Nd_YAG_Laser))
-                sinSpareTemperatureRecord.Add(frmStart.LaserServerConnection.LaserData.RedPower_Therm5(PRIRIVIK.LaserConstants.Power_No.Nd_YAG_Laser))
-                sinCMSTemperatureRecord.Add(frmStart.LaserServerConnection.LaserData.RedPower_Therm4(PRIRIVIK.LaserConstants.Power_No.Nd_YAG_Laser))
+                sinCaseTemperatureRecord.Add(frmStart.LaserServerConnection.LaserData.RedPower_DewPoint(LaserConstants.Power_No.Nd_YAG_Laser))
+                sinSpareTemperatureRecord.Add(frmStart.LaserServerConnection.LaserData.RedPower_Therm5(LaserConstants.Power_No.Nd_YAG_Laser))
+                sinCMSTemperatureRecord.Add(frmStart.LaserServerConnection.LaserData.RedPower_Therm4(LaserConstants.Power_No.Nd_YAG_Laser))
             ElseIf clsLaserSpec.byLaserStyle = FLCONST2.LaserConstants.LaserStyles.Laser129_COMS_TC_HS Then
                 sinCaseTemperatureRecord.Add(sinCaseTemperature)
                 sinSpareTemperatureRecord.Add(sinSpareTemperature)                              'laser Operational Temp, redirected to the spare temp in HS.

@@ -5,6 +5,7 @@ Imports LaserServer
 Imports System.Management
 Imports FiberViewClassLib
 Imports FiberView.My.Resources.FiberViewResource
+Imports eVHPConfiguration = FLCONST2.LaserConstants.VHPConfiguration
 
 Public Class frmSystemStatus
 
@@ -278,7 +279,7 @@ Public Class frmSystemStatus
                 rowIndex = CInt(setHighLimitLEDs(rowIndex, modLaserDefs.sinCMSTemperature, modLaserDefs.sinBackReflectionProtectionAbsTempAlarm, modLaserDefs.sinBackReflectionProtectionAbsTempWarning))
 
                 'Burn back
-                If modLaserDefs.clsLaserSpec.vhpConfiguration = VeriaPower.eVHPConfiguration.Enabled Then
+                If modLaserDefs.clsLaserSpec.vhpConfiguration = eVHPConfiguration.Enabled Then
 
                     rowIndex = CInt(setBurnBack(rowIndex))
 

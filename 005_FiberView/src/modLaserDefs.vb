@@ -2494,4 +2494,71 @@ Module modLaserDefs
     End Function
 
 
+    ''' <summary>
+    ''' Laser styles by the number the laser reports in clsLaserSpec.byLaserStyle. HPFL is the
+    ''' style whose builds carry the water-cooling rows; the others are styles of laser families
+    ''' that no supported laser reports (0 to 4 and 128 to 130), so their branches never run.
+    ''' </summary>
+    Public Enum LaserStyle
+        HPFL = 129
+        Lightbar = 200
+        RaptorMicro = 201
+        LL1 = 202
+        FRED1 = 203
+        DIAMOND_CW_LASER = 204
+        IPU_HF_HR_LASER = 205
+        NTR_HG_HF_HE_LASER = 206
+        NTR_HG_SY_HE_LASER = 207
+    End Enum
+    ''' <summary>
+    ''' The styles 1 and 3 that may come without shutters and then use the PSU enable sequence.
+    ''' </summary>
+    Public Enum AllLaserStyles
+        eRapid = 1
+        eCompact = 3
+    End Enum
+    ''' <summary>
+    ''' Bits of PrimaryCOMSStatus: 1 locked, 2 this client holds the primary (TCP/IP) control;
+    ''' the others name the channel the laser powered up on. 0 is no connection.
+    ''' </summary>
+    Public Enum eCOMSStatus
+        NOTCONNECTED = 0
+        TCPIP = 2
+        POWERUP = 4
+        RS232 = 8
+        RS422 = 16
+    End Enum
+    ''' <summary>
+    ''' Indices of the watchdog combo boxes, whose items are inserted Enabled then Disabled.
+    ''' </summary>
+    Public Enum LaserWatchdogStatus
+        Enabled = 0
+        Disabled = 1
+    End Enum
+    ''' <summary>
+    ''' The active parameter set reads 0 while the laser is in safe mode.
+    ''' </summary>
+    Public Enum LaserActualStatus
+        SystemActualSafeMode = 0
+    End Enum
+    Public Enum LaserBuildConfigNum
+        DiodeOrig = 0
+    End Enum
+    ''' <summary>
+    ''' Byte 0 of the trial period parameters holds the timelock enabled flag in bit 0.
+    ''' </summary>
+    Public Enum TPDataStruc
+        TPActive = 0
+    End Enum
+    Public Enum eShutters
+        None = 0
+    End Enum
+    ''' <summary>
+    ''' Task names of the scheduler (BuildLaserMsgs methods) used to build command strings.
+    ''' </summary>
+    Public Class eCmdStrings
+        Public Const ReadVersionNumber As String = "ReadVersionNumber"
+        Public Const ReadShutterDiagnostics As String = "ReadShutterDiagnostics"
+    End Class
+
 End Module

@@ -1659,6 +1659,7 @@ Public Class LaserConstants
         HighPowerTripArrayIndex = 17
         LowPowerTripArrayIndex = 18
         ExternalVariModeArrayIndex = 19
+        ExternalVariModeNumber = ExternalVariModeArrayIndex
         ExternalPowerControlEnabledArrayIndex = 20
         ExternalTriggerEnabledArrayIndex = 21
         VariModeArrayIndex = 22
@@ -2049,6 +2050,12 @@ Public Class LaserConstants
         Nitrogen = 14
         SerialToCAN = 15
         Ultra_Le_S_LP = 16
+        Adr = 17
+        LaserCombined = 18
+        NorvolioFemto2W = 19
+        NorvolioSvhp = 20
+        Slv = 21
+        Svhp2 = 22
     End Enum
     Public Enum LaserStyle
         FD10 = LaserStyles.Laser130_COMS_HS
@@ -2060,6 +2067,10 @@ Public Class LaserConstants
     End Enum
     Public Enum LaserType
         MACOS = 10
+        DPSO = 23
+        DiodeEDFARAMAN = 24
+        EDFARAMAN = 25
+        TopTica = 26
     End Enum
     ' Build configurations of a style 129 laser beyond BuildConfiguration's 0 to 3, which no
     ' supported laser reports.
@@ -2069,9 +2080,15 @@ Public Class LaserConstants
         OPO_1_IR50_8_STD = 6
     End Enum
     ' The laser reports 0 for no VHP configuration.
+    ' Module number of the laser source whose temperatures the OPO builds record.
+    Public Enum Power_No
+        Nd_YAG_Laser = 1
+    End Enum
     Public Enum VHPConfiguration
         None = 0
         notVHP = None
+        NormalConfig = None
+        Enabled = 1
     End Enum
     Public Enum VHPSelection
         cNotPresent = VHPConfiguration.None
