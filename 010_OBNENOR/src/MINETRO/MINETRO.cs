@@ -191,7 +191,8 @@ namespace MINETRO
             COMConnection.WriteTimeout = 500;
             COMConnection.ErrorReceived += new SerialErrorReceivedEventHandler(COMConnection_ErrorReceived);
             COMConnection.DataReceived += new SerialDataReceivedEventHandler(COMConnection_DataReceived);
-            COMConnection.ReceivedBytesThreshold = 1;
+            // 1 is the default; Mono's SerialPort does not implement this property and throws.
+            try { COMConnection.ReceivedBytesThreshold = 1; } catch (NotImplementedException) { }
             try
             {
                 COMConnection.Open();
@@ -492,7 +493,8 @@ namespace MINETRO
             tempConnection.ReadTimeout = 500;
             tempConnection.WriteTimeout = 500;
             tempConnection.DataReceived += new SerialDataReceivedEventHandler(tempConnection_DataReceived);
-            tempConnection.ReceivedBytesThreshold = 1;
+            // 1 is the default; Mono's SerialPort does not implement this property and throws.
+            try { tempConnection.ReceivedBytesThreshold = 1; } catch (NotImplementedException) { }
             tempConnection.PortName = comport;
             tempConnection.BaudRate = baudRate;
             tempConnection.Encoding = Encoding.ASCII;
