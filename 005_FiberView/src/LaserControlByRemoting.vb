@@ -24,6 +24,7 @@ Public Class LaserControlByRemoting
     Public Event LaserProcessCycleStats(ByRef processCycleStat As LaserRemoting.ProcessCycleStatus)
     Public Event LaserProcessCyclesUpdate(ByVal processCycles As String)
     Public Event LaserSetParameterIndex(ByVal parameterIndexToBeRead As Byte)
+    Public Event LaserParameterSet(ByRef parameterSet As String, ByVal parameterIndex As Byte)
     Public Event LaserStatus(ByVal statusList As List(Of Boolean))
     Public Event LaserAlarms(ByVal laserControlEvent As String, ByRef alarmString As String)
     Public Event LaserCommand(ByVal laserControlEvent As String)
@@ -116,6 +117,15 @@ Public Class LaserControlByRemoting
             owner.RaiseLaserSetParameterIndex(parameterIndex)
         End Sub
 
+        ''' <summary>
+        ''' The set asked for by SetParameterIndex; empty until the laser's reply has come in.
+        ''' </summary>
+        Public Function GetParameterSet(ByVal parameterIndex As Byte) As String
+            Dim parameterSet As String = ""
+            owner.RaiseLaserParameterSet(parameterSet, parameterIndex)
+            Return parameterSet
+        End Function
+
         Public Function GetLaserStatus() As List(Of Boolean)
             Dim statusList As New List(Of Boolean)
             owner.RaiseLaserStatus(statusList)
@@ -147,6 +157,10 @@ Public Class LaserControlByRemoting
 
     Friend Sub RaiseLaserSetParameterIndex(ByVal parameterIndex As Byte)
         RaiseEvent LaserSetParameterIndex(parameterIndex)
+    End Sub
+
+    Friend Sub RaiseLaserParameterSet(ByRef parameterSet As String, ByVal parameterIndex As Byte)
+        RaiseEvent LaserParameterSet(parameterSet, parameterIndex)
     End Sub
 
     Friend Sub RaiseLaserStatus(ByVal statusList As List(Of Boolean))

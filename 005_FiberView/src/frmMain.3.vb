@@ -256,7 +256,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Function LaserParameterSet(ByRef parameterSet As String, ByVal parameterIndex As Byte) As Boolean
+    Private Function LaserParameterSet(ByRef parameterSet As String, ByVal parameterIndex As Byte) As Boolean Handles remotingControl.LaserParameterSet
 
         parameterSetData = ""
 
