@@ -37,8 +37,9 @@ Partial Public Class FrmSoakAndCycle
     Private Sub soakStopAfterSamplesMaskBx_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles soakStopAfterSamplesMaskBx.TextChanged
         ' An empty box keeps the previous demand. Convert.ToInt64 throws on text that isn't a
         ' whole number or overflows Long.
-        If soakStopAfterSamplesMaskBx.Text = "" Then Exit Sub
-        soakSampleCountDemand = Convert.ToInt64(soakStopAfterSamplesMaskBx.Text)
+        ' Mono's Text still holds the prompt characters while TextChanged runs, so they are trimmed.
+        If soakStopAfterSamplesMaskBx.Text.TrimEnd(soakStopAfterSamplesMaskBx.PromptChar) = "" Then Exit Sub
+        soakSampleCountDemand = Convert.ToInt64(soakStopAfterSamplesMaskBx.Text.TrimEnd(soakStopAfterSamplesMaskBx.PromptChar))
     End Sub
 
     Private Sub UpdateRowsSelectedList()

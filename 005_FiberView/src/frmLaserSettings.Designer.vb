@@ -915,7 +915,7 @@ Partial Class frmLaserSettings
         DataGridViewCellStyle3.SelectionBackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle3.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.modLpSelect.DefaultCellStyle = DataGridViewCellStyle3
-        Me.modLpSelect.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Try : Me.modLpSelect.FlatStyle = System.Windows.Forms.FlatStyle.Popup : Catch ex As Exception : End Try ' Mono's check box cell refuses Popup
         Me.modLpSelect.HeaderText = "Select Low Power Module"
         Me.modLpSelect.MinimumWidth = 160
         Me.modLpSelect.Name = "modLpSelect"

@@ -83,7 +83,8 @@ Public Class frmLaserStatus
         WriteLanguageStringsAuto()
 
         'Basic windows style
-        Me.ShowInTaskbar = True
+        ' Mono recreates the window for this and leaves it on screen after Hide, so it is left out there.
+        If Type.GetType("Mono.Runtime") Is Nothing Then Me.ShowInTaskbar = True
         ' The designer leaves the form borderless; these lines give it a normal sizable frame with
         ' minimise but no maximise.
         Me.ShowIcon = True

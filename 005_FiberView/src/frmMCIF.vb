@@ -18,8 +18,8 @@ Public Class frmMCIF
     ''' <summary>
     ''' Numeric ids, used only to work out the index shift in the two mapping routines.
     ''' </summary>
-    Private inputIdStr_Q2_FV372() As String = {CStr(LaserConstants.MachineInterfaceInputFunctions.PsuDisable)}
-    Private outputIdStr_Q2_FV372() As String = {CStr(LaserConstants.MachineInterfaceOutputFunctions.BulkPsuReady), CStr(LaserConstants.MachineInterfaceOutputFunctions.BulkPsuDisabled), CStr(LaserConstants.MachineInterfaceOutputFunctions.PsuEnabled)}
+    Private inputIdStr_Q2_FV372() As String = {CStr(LaserConstants.MachineInterfaceInputFunctions.rs_BulkPsuDisable)}
+    Private outputIdStr_Q2_FV372() As String = {CStr(LaserConstants.MachineInterfaceOutputFunctions.rs_ReadyForBulkSupplyEnable), CStr(LaserConstants.MachineInterfaceOutputFunctions.rs_BulkPsuDisabled), CStr(LaserConstants.MachineInterfaceOutputFunctions.rs_PsuEnabled)}
     ''' <summary>
     ''' Filled once in frmMCIF_Load; each entry is "value,shiftedValue" as built by
     ''' InitialiseMcifInputIdMappings.

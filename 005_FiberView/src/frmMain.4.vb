@@ -119,7 +119,9 @@ Partial Public Class frmMain
 
         'Trap the Key used to force the laser off.
         ' 
-        If GetAsyncKeyState(keyOffHotkey) <> 0 And booAllowHotkeyOff Then
+        Dim keyOffState As Short = 0
+        Try : keyOffState = GetAsyncKeyState(keyOffHotkey) : Catch ex As TypeLoadException : End Try ' USER32.DLL is missing or lacks it under Mono
+        If keyOffState <> 0 And booAllowHotkeyOff Then
             ' GetAsyncKeyState is nonzero when the key is down now or, through its low bit, was
             ' pressed since the previous call. All three demands are written so that off is the
             ' only state requested. tmrStateTransition then carries the change out. The key is

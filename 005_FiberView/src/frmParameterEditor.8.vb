@@ -351,7 +351,7 @@ Partial Public Class frmParameterEditor
         TriggerSourceSelectEnabled = False
 
         For bytFunctionCount As Byte = 1 To 7
-            If intMachineInterfaceInputFunctions(bytFunctionCount).objActual = MachineInterfaceInputFunctions.ControlExternalPowerMode Then
+            If intMachineInterfaceInputFunctions(bytFunctionCount).objActual = MachineInterfaceInputFunctions.rs_SelectTriggerSource Then
                 TriggerSourceSelectEnabled = True
             End If
         Next bytFunctionCount

@@ -885,7 +885,7 @@ Public Class frmParameterStatus
         TriggerSourceSelectEnabled = False
 
         For i As Integer = 1 To 7
-            If intMachineInterfaceInputFunctions(i).objActual = LaserConstants.MachineInterfaceInputFunctions.cSelectTriggerSource Then
+            If intMachineInterfaceInputFunctions(i).objActual = LaserConstants.MachineInterfaceInputFunctions.rs_SelectTriggerSource Then
                 TriggerSourceSelectEnabled = True
             End If
         Next

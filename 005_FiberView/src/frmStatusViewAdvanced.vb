@@ -68,7 +68,8 @@ Public Class frmStatusViewAdvanced
 
         WriteLanguageStringsAuto()      'update language neutral text fields
 
-        Dim pfc As New Drawing.Text.PrivateFontCollection()
+        ' Static: the form keeps the collection, which a font drawn from it needs alive on Mono.
+        Static pfc As New Drawing.Text.PrivateFontCollection()
         Dim FontFileStr As String
 
         FontFileStr = IO.Path.Combine(My.Application.Info.DirectoryPath, "arialn.ttf")

@@ -969,9 +969,6 @@ Public Class LaserConstants
         rs_LowPowerModeEnable = 18
         rs_VariMode = 19
         rs_Simmer = 20
-        ControlExternalPowerMode = rs_SelectTriggerSource
-        cSelectTriggerSource = rs_SelectTriggerSource
-        PsuDisable = rs_BulkPsuDisable
     End Enum
 
     Public Enum MachineInterfaceOutputFunctions
@@ -1027,9 +1024,6 @@ Public Class LaserConstants
         rs_PierceDetect
         rs_LowPowerModeEnabled
         rs_VariMode
-        BulkPsuDisabled = rs_BulkPsuDisabled
-        BulkPsuReady = rs_ReadyForBulkSupplyEnable
-        PsuEnabled = rs_PsuEnabled
     End Enum
 
     ' Specifies the index of the modulator items in the report:

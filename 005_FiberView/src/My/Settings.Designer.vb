@@ -27,6 +27,11 @@ Namespace My
 #End If
 #End Region
         
+        ' Mono's Save writes a setting still at its default as empty: each is set to its own value first.
+        Private Sub MySettings_SettingsSaving(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CancelEventArgs) Handles MyBase.SettingsSaving
+            For Each p As Global.System.Configuration.SettingsProperty In Me.Properties : Me(p.Name) = Me(p.Name) : Next
+        End Sub
+        
         Public Shared ReadOnly Property [Default]() As MySettings
             Get
                 
