@@ -231,8 +231,9 @@ Public Class frmCommunicationsSettings
     Private Sub mxTextBxIPAddress1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mxTextBxIPAddress1.TextChanged, mxTextBxIPAddress2.TextChanged, mxTextBxIPAddress3.TextChanged, mxTextBxIPAddress4.TextChanged
         Dim mx As New MaskedTextBox
         mx = DirectCast(sender, MaskedTextBox)
-        If mx.Text.Length > 0 Then
-            If mx.Text.Length = 3 Then
+        ' Mono's Text still holds the prompt characters while TextChanged runs, so they are trimmed.
+        If mx.Text.TrimEnd(mx.PromptChar).Length > 0 Then
+            If mx.Text.TrimEnd(mx.PromptChar).Length = 3 Then
                 Select Case mx.Name.Substring(mx.Name.Length - 1, 1)
                     Case "1"
                         Me.mxTextBxIPAddress2.Focus()
@@ -253,8 +254,9 @@ Public Class frmCommunicationsSettings
     Private Sub mxTextBxMask1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mxTextBxMask1.TextChanged, mxTextBxMask2.TextChanged, mxTextBxMask3.TextChanged, mxTextBxMask4.TextChanged
         Dim mx As New MaskedTextBox
         mx = DirectCast(sender, MaskedTextBox)
-        If mx.Text.Length > 0 Then
-            If mx.Text.Length = 3 Then
+        ' Mono's Text still holds the prompt characters while TextChanged runs, so they are trimmed.
+        If mx.Text.TrimEnd(mx.PromptChar).Length > 0 Then
+            If mx.Text.TrimEnd(mx.PromptChar).Length = 3 Then
                 Select Case mx.Name.Substring(mx.Name.Length - 1, 1)
                     Case "1"
                         Me.mxTextBxMask2.Focus()

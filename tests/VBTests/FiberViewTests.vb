@@ -68,6 +68,8 @@ Public Class FiberViewTests
         server.SerialConnection.ExecuteSingleCommunicationsTask("ReadVersionNumber,2,1,2")
         Assert.True(WaitFor(Function() server.LaserData.FLCC_DSP_Software(1).strVersion IsNot Nothing AndAlso server.LaserData.FLCC_DSP_Software(1).strVersion <> "0", 5000))
         FiberView.frmStart.LaserServerConnection = server
+        ' The serial that the start form takes from the laser's configuration report (frmStart.8.vb).
+        Fv.GetType("FiberView.modLaserDefs").GetProperty("clsLaserSpec", AnyMember).GetValue(Nothing).strSerialNumber = server.LaserData.strSerialNumber
         Return server
     End Function
 
@@ -91,14 +93,7 @@ Public Class FiberViewTests
             Try
                 t.GetConstructor(Type.EmptyTypes).Invoke(f, Nothing)
             Catch ex As TargetInvocationException
-                ' Only a resource that cannot be read counts here. Constructors that stop for other
-                ' reasons (here: frmCommunicationsSettings' and FrmSoakAndCycle's mask TextChanged
-                ' handlers, EncyptionCodes in frmPowerCal and frmPowerCalSettings) are no resource's.
-                Dim e As Exception = ex.InnerException
-                Do Until e Is Nothing
-                    If TypeOf e Is Resources.MissingManifestResourceException OrElse If(e.StackTrace, "").Contains("System.Resources.") Then failed.Add(t.Name & ": " & e.Message)
-                    e = e.InnerException
-                Loop
+                failed.Add(t.Name & ": " & ex.InnerException.ToString())
             Finally
                 Try
                     f.Dispose()
