@@ -1078,10 +1078,11 @@ Public Class LaserConstants
         ON_STATE = OnState
         OFF_STATE = OffState
         ''' <summary>
-        ''' The interlock values below are the clear state of each interlock, as the decoder stores
-        ''' it: an _ON, _ISSUED, _OPEN or _DISCHARGED name is True_On and an _OFF or _NOT_READY name
-        ''' is False_Off. An _OK or _NO_ERROR name is False_Off for a fault, error or temperature
-        ''' flag and True_On for an interlock, relay or cooler state.
+        ''' The interlock values below are compared with the value the decoder stores (True_On for a
+        ''' set bit): an _ON, _ISSUED, _OPEN or _DISCHARGED name is True_On and an _OFF or _NOT_READY
+        ''' name is False_Off. A PLD_INTERLOCK_ value and PSL_PILTZ_NO_ERROR are the clear state of
+        ''' their input; for the other PSL_ and VHP values a match reads as open in FiberView, so an
+        ''' _OK or _NO_ERROR name there is True_On, the flag set.
         ''' </summary>
         PLD_INTERLOCK_ESTOP_OFF = False_Off
         PLD_INTERLOCK_EXTINT_OFF = False_Off
@@ -1119,14 +1120,14 @@ Public Class LaserConstants
         PSL_PILTZ_OK = True_On
         PSL_PILTZ_NO_ERROR = False_Off
         PSL_FCMS_OK = True_On
-        VHP1_FOTP_OK = False_Off
+        VHP1_FOTP_OK = True_On
         VHP1_FFS_INTEGRATOR_OK = True_On
         VHP1_WC_INT_CHAN1_OK = True_On
         VHP1_WC_INT_CHAN2_OK = True_On
         VHP1_SAFETY_RELAY2_ON = True_On
         VHP1_AIRCON_OK = True_On
         VHP2_NEUTRAL_OK = True_On
-        VHP2_FOTP_OK = False_Off
+        VHP2_FOTP_OK = True_On
         VHP2_AIRCON_OK = True_On
         VHP2_DOORS_OPEN = True_On
         VHP2_PSU_DISCHARGED = True_On
@@ -1134,9 +1135,9 @@ Public Class LaserConstants
         VHP3_EXTINT1_OFF = False_Off
         VHP3_EXTINT2_OFF = False_Off
         VHP3_COOLER_ON = True_On
-        VHP3_FOTP_OK = False_Off
+        VHP3_FOTP_OK = True_On
         VHP3_FCMS_OK = True_On
-        VHP3_SAFETY_RELAY_NO_ERROR = False_Off
+        VHP3_SAFETY_RELAY_NO_ERROR = True_On
         VHP3_SAFETY_RELAY_ON = True_On
         VHP3_POWER_RELAY_ON = True_On
         VHP3_EXTINT_RESET_ISSUED = True_On
@@ -2095,7 +2096,7 @@ Public Class LaserConstants
         [Unknown] = 3
         Serial = RS232
         Simulator = SIMULATION
-        FLSER_CONN = RS232
+        FLSER_CONN = ETHERNET
         SERIAL_CONN = RS232
         Serial_Com = RS232
         TypeSerial = RS232

@@ -806,9 +806,9 @@ Partial Public Class LaserData
         End Set
     End Property
 
-    ''' <summary>The laser reports 1 for the second VHP configuration, else 0.</summary>
+    ''' <summary>The laser reports 0 or 1; with 0 byte 4 bit 4 of the 0x75 reply is fibre over-temperature, with 1 the decoder reads FFSInt there.</summary>
     Public Enum VHP_CONFIGURATION
-        VHP_SECOND_CONFIGURATION = 1
+        VHP_SECOND_CONFIGURATION = 0
     End Enum
 
     Public Property vhpConfiguration As Integer

@@ -271,13 +271,17 @@ namespace LaserSimulator
                     r.AddRange(new byte[] { laser.LockStatus, 0, 0, (byte)Bit(laser.LockStatus == 0, 4), (byte)Bit(laser.LockStatus != 0, 4) });
                     break;
                 case 0x75:
-                    r.Add((byte)(laser.LockStatus == 0 ? 0xFF : 0));
-                    r.Add((byte)Bit(laser.LaserState == 3, 1));
-                    r.Add((byte)Bit(laser.PsuEnableState != 0, 8));
+                    // Clear: the Estop and external interlock channels (bits 0-3) set, every other
+                    // interlock and fault bit clear; a lock swaps them.
+                    r.Add((byte)(laser.LockStatus == 0 ? 0x0F : 0xF0));
+                    r.Add((byte)(Bit(laser.LaserState == 3, 1) | Bit(laser.LockStatus != 0, 0xDC)));
+                    r.Add((byte)(Bit(laser.PsuEnableState != 0, 8) | Bit(laser.LockStatus != 0, 0x83)));
                     break;
                 case 0x76:
-                    r.Add(laser.LockStatus);
-                    r.AddRange(new byte[16]);
+                    // Key switch on, and the inverted dump over-temperature and Estop reset status
+                    // bits set while clear; a lock sets the Estop state instead.
+                    r.AddRange(new byte[] { laser.LockStatus, 0, 0, (byte)Bit(laser.LockStatus == 0, 0x44), (byte)(laser.LockStatus == 0 ? 0x10 : 4) });
+                    r.AddRange(new byte[12]);
                     break;
                 case 0x94: store["149"] = d; break;
                 case 0x95: r.AddRange(Stored(key, 44)); break;
@@ -332,8 +336,8 @@ namespace LaserSimulator
                 case 0x6C: ModulatorStatus(r, h0); break;
                 case 0x77:
                     r.Add(0);
-                    r.Add((byte)Bit(laser.LockStatus == 0, 3));
-                    r.Add((byte)(Bit(laser.LockStatus == 0, 1) | Bit(laser.LaserState != 0, 2)));
+                    r.Add((byte)(laser.LockStatus == 0 ? 3 : 0x3C));
+                    r.Add((byte)(Bit(laser.LockStatus != 0, 1) | Bit(laser.LaserState != 0, 2)));
                     break;
                 case 0xF4: r.AddRange(Stored(key, 19)); break;
 

@@ -1,0 +1,60 @@
+Imports System.Reflection
+Imports System.Threading
+Imports PRIRIVIK
+Imports Xunit
+
+''' <summary>
+''' The main window's Interlocks ALERT (modFunctions.AnInterlockIsOpen) on the simulated lasers whose
+''' interlock reads differ: 0x75 (styles 129 and 1, with and without a VHP cabinet) and 0x77 (130).
+''' </summary>
+Public Class InterlockAlertTests
+
+    Private Const AnyMember As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
+    Private Shared ReadOnly Fv As Assembly = GetType(FiberView.frmStart).Assembly
+
+    Private Shared Function Member(ByVal owner As Object, ByVal name As String) As Object
+        Dim t As Type = owner.GetType()
+        Do Until t.GetField(name, AnyMember) IsNot Nothing OrElse t.GetProperty(name, AnyMember) IsNot Nothing
+            t = t.BaseType
+        Loop
+        Return If(t.GetField(name, AnyMember)?.GetValue(owner), t.GetProperty(name, AnyMember).GetValue(owner))
+    End Function
+
+    ' Reads the laser's interlocks as the start form's timer does, until the ALERT check gives open.
+    Private Shared Function AlertBecomes(ByVal server As LaserServer, ByVal task As String, ByVal open As Boolean) As Boolean
+        Dim start As Object = Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FiberView.frmStart))
+        Dim watch As Stopwatch = Stopwatch.StartNew()
+        Do
+            server.SerialConnection.ExecuteSingleCommunicationsTask(task)
+            Thread.Sleep(300)
+            Application.DoEvents()
+            GetType(FiberView.frmStart).GetMethod("ReadInterlockStatus", AnyMember).Invoke(start, Nothing)
+            If CBool(Fv.GetType("FiberView.modFunctions").GetMethod("AnInterlockIsOpen").Invoke(Nothing, Nothing)) = open Then Return True
+        Loop While watch.ElapsedMilliseconds < 5000
+        Return False
+    End Function
+
+    <Theory>
+    <InlineData("Rack", "ReadLaserHPFLInterlockStatus")>
+    <InlineData("VHP QUBE2", "ReadLaserHPFLInterlockStatus")>
+    <InlineData("JK1000FL", "ReadLaserHPFLInterlockStatus")>
+    <InlineData("200WAC", "ReadInterlockStatus,0")>
+    Public Sub NoInterlockAlertUntilTheLaserLocks(ByVal model As String, ByVal task As String)
+        Dim server As New LaserServer
+        server.SerialConnection.StartSimulator(model, server)
+        Dim watch As Stopwatch = Stopwatch.StartNew()
+        Do Until server.LaserData.byLaserStyle <> 0 OrElse watch.ElapsedMilliseconds > 10000
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+        ' LaserData takes the laser's status once the DSP version has been read.
+        server.SerialConnection.ExecuteSingleCommunicationsTask("ReadVersionNumber,2,1,2")
+        FiberView.frmStart.LaserServerConnection = server
+        Dim spec As Object = Fv.GetType("FiberView.modLaserDefs").GetProperty("clsLaserSpec", AnyMember).GetValue(Nothing)
+        spec.byLaserStyle = server.LaserData.byLaserStyle
+        spec.vhpConfiguration = server.LaserData.vhpConfiguration
+        Assert.True(AlertBecomes(server, task, False))
+        Member(Member(Member(server.SerialConnection.GetCommsController, "MINETRODLL"), "simLaser"), "laser").LockStatus = CByte(1)
+        Assert.True(AlertBecomes(server, task, True))
+    End Sub
+End Class
