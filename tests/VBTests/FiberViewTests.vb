@@ -11,25 +11,7 @@ Imports Xunit
 Public Class FiberViewTests
 
     Private Shared ReadOnly Fv As Assembly = GetType(FiberView.frmStart).Assembly
-    Private Const AnyMember As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
 
-    Private Shared Function WaitFor(ByVal condition As Func(Of Boolean), ByVal ms As Integer) As Boolean
-        Dim watch As Stopwatch = Stopwatch.StartNew()
-        Do Until condition()
-            If watch.ElapsedMilliseconds > ms Then Return False
-            Application.DoEvents()
-            Thread.Sleep(10)
-        Loop
-        Return True
-    End Function
-
-    Private Shared Function Member(ByVal owner As Object, ByVal name As String) As Object
-        Dim t As Type = owner.GetType()
-        Do Until t.GetField(name, AnyMember) IsNot Nothing OrElse t.GetProperty(name, AnyMember) IsNot Nothing
-            t = t.BaseType
-        Loop
-        Return If(t.GetField(name, AnyMember)?.GetValue(owner), t.GetProperty(name, AnyMember).GetValue(owner))
-    End Function
 
     <Fact>
     Public Sub StartFormSearchesForLasersAndFindsNone()

@@ -11,16 +11,6 @@ Public Class FrmMainMenuTests
 
     Private Shared ReadOnly Fv As Assembly = GetType(FiberView.frmMain).Assembly
 
-    Private Shared Function WaitFor(ByVal condition As Func(Of Boolean), ByVal ms As Integer) As Boolean
-        Dim watch As Stopwatch = Stopwatch.StartNew()
-        Do Until condition()
-            If watch.ElapsedMilliseconds > ms Then Return False
-            Application.DoEvents()
-            Thread.Sleep(10)
-        Loop
-        Return True
-    End Function
-
     ' A property of one of FiberView's modules (they are Friend).
     Private Shared Function Prop(ByVal moduleName As String, ByVal name As String) As PropertyInfo
         Return Fv.GetType("FiberView." & moduleName).GetProperty(name, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static)

@@ -9,16 +9,7 @@ Imports Xunit
 ''' </summary>
 Public Class InterlockAlertTests
 
-    Private Const AnyMember As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
     Private Shared ReadOnly Fv As Assembly = GetType(FiberView.frmStart).Assembly
-
-    Private Shared Function Member(ByVal owner As Object, ByVal name As String) As Object
-        Dim t As Type = owner.GetType()
-        Do Until t.GetField(name, AnyMember) IsNot Nothing OrElse t.GetProperty(name, AnyMember) IsNot Nothing
-            t = t.BaseType
-        Loop
-        Return If(t.GetField(name, AnyMember)?.GetValue(owner), t.GetProperty(name, AnyMember).GetValue(owner))
-    End Function
 
     ' Reads the laser's interlocks as the start form's timer does, until the ALERT check gives open.
     Private Shared Function AlertBecomes(ByVal server As LaserServer, ByVal task As String, ByVal open As Boolean) As Boolean

@@ -8,17 +8,6 @@ Imports Xunit
 ''' </summary>
 Public Class PRIRIVIKTests
 
-    ' Runs the form timers of this thread until the condition holds or the time is up.
-    Private Shared Function WaitFor(ByVal condition As Func(Of Boolean), ByVal intMilliseconds As Integer) As Boolean
-        Dim watch As Stopwatch = Stopwatch.StartNew()
-        Do Until condition()
-            If watch.ElapsedMilliseconds > intMilliseconds Then Return False
-            Application.DoEvents()
-            Thread.Sleep(10)
-        Loop
-        Return True
-    End Function
-
     ' A server on the simulated laser whose DSP version has been read, so the tick updates.
     Private Shared Function StartSimulatedLaser() As LaserServer
         Dim server As New LaserServer
