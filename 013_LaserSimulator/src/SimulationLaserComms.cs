@@ -272,10 +272,11 @@ namespace LaserSimulator
                     break;
                 case 0x75:
                     // Clear: the Estop and external interlock channels (bits 0-3) set, every other
-                    // interlock and fault bit clear; a lock swaps them.
+                    // interlock and fault bit clear; a lock swaps them. Bit 2 of the third byte, which
+                    // FiberView reads as the PSUs not discharged, is set once the laser leaves Off.
                     r.Add((byte)(laser.LockStatus == 0 ? 0x0F : 0xF0));
                     r.Add((byte)(Bit(laser.LaserState == 3, 1) | Bit(laser.LockStatus != 0, 0xDC)));
-                    r.Add((byte)(Bit(laser.PsuEnableState != 0, 8) | Bit(laser.LockStatus != 0, 0x83)));
+                    r.Add((byte)(Bit(laser.PsuEnableState != 0, 8) | Bit(laser.LaserState != 0, 4) | Bit(laser.LockStatus != 0, 0x83)));
                     break;
                 case 0x76:
                     // Key switch on, and the inverted dump over-temperature and Estop reset status

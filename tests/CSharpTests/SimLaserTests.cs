@@ -64,8 +64,10 @@ public class SimLaserTests
         Assert.Equal(new byte[] { 1, 0x69, 1, 1, 39, 0 }, status.Take(6));
         Assert.Equal(44, status.Length);
         Assert.Equal(3, status[6]);
+        Assert.Equal(4, Send(sim, 0x75)[5] & 4);
         Send(sim, 0x00);
         Assert.Equal(0, Send(sim, 0x50, 1, 1)[5]);
+        Assert.Equal(0, Send(sim, 0x75)[5] & 4);
     }
 
     [Fact]
