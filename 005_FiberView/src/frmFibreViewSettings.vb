@@ -99,7 +99,7 @@ Public Class frmFibreViewSettings
 
 
         dirs = System.IO.Directory.GetDirectories(Application.StartupPath)
-        re = New Regex("(?<=\\)\D\D-\D\D$|(?<=\\)\D\D$")
+        re = New Regex("(?<=[\\/])\D\D-\D\D$|(?<=[\\/])\D\D$")
 
         lanIndex = 1
 

@@ -208,7 +208,7 @@ Partial Class frmStart
         'languages
         '
         Me.languages.Text = ""
-        Me.languages.Width = 100
+        Me.languages.Width = 95
         '
         'flagImageList
         '

@@ -28,4 +28,22 @@ Public Class FiberViewResourceTests
         Assert.Empty(missing)
     End Sub
 
+    <Fact>
+    Public Sub EachLanguageShowsItsOwnTexts()
+        ' The start form's language choice sets modAppDefs.eLanguage, which sets the thread's UI culture;
+        ' the forms then read their texts through FiberViewResource from the satellite assemblies.
+        Dim fv As Assembly = GetType(FiberView.frmMain).Assembly
+        Dim language As PropertyInfo = fv.GetType("FiberView.modAppDefs").GetProperty("eLanguage", BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static)
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture, uiCulture = Threading.Thread.CurrentThread.CurrentUICulture
+        Try
+            For Each pair As String() In {New String() {"German", "Info"}, New String() {"Chinese", "关于"}, New String() {"Japanese", "バージョン情報"}, New String() {"English", "About"}}
+                language.SetValue(Nothing, [Enum].Parse(language.PropertyType, pair(0)))
+                Assert.Equal(pair(1), FiberView.My.Resources.FiberViewResource.rs_About)
+            Next
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+            Threading.Thread.CurrentThread.CurrentUICulture = uiCulture
+        End Try
+    End Sub
+
 End Class
