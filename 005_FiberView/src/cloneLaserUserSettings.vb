@@ -1051,6 +1051,6 @@ Public Class cloneLaserUserSettings
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         BtnCancel_Click(Me, New EventArgs)
-        Me.Dispose()
+        Me.Close()
     End Sub
 End Class

@@ -203,7 +203,7 @@ Public Class frmCommunicationsSettings
         frmStart.LaserServerConnection.SerialConnection.CloseSerialConnection()                        ' frmCommunicationsSettings - Close Serial Connection
         frmStart.LaserServerConnection.SerialConnection.CloseEthernetConnection()
         frmStart.lblLaserSelected.Text = ""
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub cboLaserConnectionMethod_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboLaserConnectionMethod.SelectedIndexChanged
@@ -333,7 +333,7 @@ Public Class frmCommunicationsSettings
     End Sub
 
     Private Sub frmCommunicationsSettings_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
-        Me.Dispose()    'The form being closed if the "Cancel" button is clicked since the "OK" will dispose of the form anyway.
+        Me.Dispose()    'The form is disposed here however it is closed, by "OK", "Cancel" or the title bar.
     End Sub
 
     Private Sub cboRS232Watchdog_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboRS232Watchdog.SelectedIndexChanged

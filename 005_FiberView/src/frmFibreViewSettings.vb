@@ -451,12 +451,12 @@ Public Class frmFibreViewSettings
             MessageBox.Show(rs_frmFibreViewSettings_New_settings_will_be_applied_when_FiberView_is_restarted_, rs_frmFibreViewSettings_Settings_Changed, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
 
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click
 
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnEditLockedPass_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEditLockedPass.Click

@@ -378,13 +378,13 @@ Public Class frmProcessCycleWizard
     Private Sub btnExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.Click
         'If we are in save complete, or have a name and have not saved data, then we can close without asking
         If (Me.eCurrentWizardState = WizardStates.SaveComplete) Or (Me.eCurrentWizardState = WizardStates.SelectProductName And Me.intTotalStepCount > 0) Then
-            Me.Dispose()
+            Me.Close()
         Else
             If MessageBox.Show(FiberViewResource.rs_frmProcessCycleWizard_Edits_have_not_been_saved_ & Environment.NewLine & FiberViewResource.rs_frmProcessCycleWizard_Do_you_want_to_continue_without_saving_, FiberViewResource.rs_frmProcessCycleWizard_Edits_Not_Saved, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 ' Set first so the FormClosing check lets the close through without asking a
                 ' second time.
                 eCurrentWizardState = WizardStates.SaveComplete
-                Me.Dispose()
+                Me.Close()
             End If
         End If
     End Sub

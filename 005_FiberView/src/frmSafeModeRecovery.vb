@@ -63,7 +63,7 @@ Public Class frmSafeModeRecovery
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        Dispose()
+        Close()
     End Sub
 
     Private Sub tmrRecovery_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrRecovery.Tick
