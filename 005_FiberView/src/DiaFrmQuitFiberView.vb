@@ -13,14 +13,14 @@ Public Class DiaFrmQuitFiberView
     End Sub
 
     Private Sub onButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles onButton.Click
-        Me.DialogResult = Windows.Forms.DialogResult.Yes
         buttonClicked = True
+        Me.DialogResult = Windows.Forms.DialogResult.Yes
         Me.Close()
     End Sub
 
     Private Sub offButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles offButton.Click
-        Me.DialogResult = Windows.Forms.DialogResult.No
         buttonClicked = True
+        Me.DialogResult = Windows.Forms.DialogResult.No
         Me.Close()
     End Sub
 
