@@ -146,6 +146,7 @@ Partial Public Class frmShapeEditor
 		eGraphType = GraphTypes.FreeHand
 
 		'Initialise top level form display conditions
+		CalculateAxisLengthsAndScaling()
 		StartNewDrawing()
 
 		'Fill list-box with dynamically selectable choices
