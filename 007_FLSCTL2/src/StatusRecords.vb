@@ -282,7 +282,8 @@ End Class
 ''' LibraryShapeSegment, PRIRIVIK reads PulseShapeSegment); a segment is created when first reached.
 ''' </summary>
 Public Class LibraryShapeData
-    Public ShapeName, NumberOfSegments, InUse As New DataRecord
+    Public ShapeName As New DataRecord With {.varValue = ""}
+    Public NumberOfSegments, InUse As New DataRecord
     Public LastUpdated As Date
     Private mSegments(1000) As LibraryShapeSegmentData
 
@@ -308,7 +309,8 @@ End Class
 ''' One process cycle; steps 1 to 1000, each created when first reached.
 ''' </summary>
 Public Class ProcessCycleData
-    Public CycleName, NumberOfSteps, InUse As New DataRecord
+    Public CycleName As New DataRecord With {.varValue = ""}
+    Public NumberOfSteps, InUse As New DataRecord
     Public LastUpdated As Date
     Private mSteps(1000) As ProcessCycleStepData
 
