@@ -25,7 +25,11 @@ Public Class clsPrintDataGridView
         AddHandler docGrid.PrintPage, AddressOf clsPrint.GridPrintPage
         Using dlgPrint As New PrintDialog
             dlgPrint.Document = docGrid
-            If dlgPrint.ShowDialog() = DialogResult.OK Then docGrid.Print()
+            Try
+                If dlgPrint.ShowDialog() = DialogResult.OK Then docGrid.Print()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
         End Using
     End Sub
 

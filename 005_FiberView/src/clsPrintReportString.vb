@@ -101,7 +101,11 @@ Public Class clsPrintReportString
             Else
                 Using dlgPrint As New PrintDialog
                     dlgPrint.Document = docReport
-                    If dlgPrint.ShowDialog() = DialogResult.OK Then docReport.Print()
+                    Try
+                        If dlgPrint.ShowDialog() = DialogResult.OK Then docReport.Print()
+                    Catch ex As Exception
+                        MessageBox.Show(ex.Message)
+                    End Try
                 End Using
             End If
         End Sub
