@@ -248,12 +248,10 @@ Partial Public Class frmMain
     ''' Handles the Click event of the msmAbout_Web menu item.
     ''' </summary>
     Private Sub msmAbout_Web_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles msmAbout_Web.Click
-        Dim State As Integer
         If NoPermisionAtThisAccessLevel(eAccessLevel.Maintenance, Me) Then Exit Sub
 
-        ' A result of 0 from IsNetworkAlive is treated as no connection, and the browser is not
-        ' started.
-        If IsNetworkAlive(State) = 0 Then
+        ' With no network connection the browser is not started.
+        If Not My.Computer.Network.IsAvailable Then
             MessageBox.Show(rs_unable_to_connect_to_Valdano_Web_Site, rs_No_Internet_Connection, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             Try

@@ -156,12 +156,4 @@ Partial Public Class frmMain
     ''' </summary>
     Private Declare Function GetAsyncKeyState Lib "USER32.DLL" (ByVal vKey As Integer) As Short
 
-    ''' <summary>
-    ''' lpdwFlags is filled with NETWORK_ALIVE_LAN (1) and/or NETWORK_ALIVE_WAN (2), so a value
-    ''' of 3 means both. A zero return means no connection or a failed call. VB Declare
-    ''' statements keep the last Win32 error, so Marshal.GetLastWin32Error can tell the two
-    ''' apart: 0 there means no connection.
-    ''' </summary>
-    Private Declare Function IsNetworkAlive Lib "SENSAPI.DLL" (ByRef lpdwFlags As Integer) As Integer
-
 End Class
