@@ -212,6 +212,9 @@ Partial Public Class frmLaserModules
             ' that still has a parent is made top-level.
             Me.Parent = Nothing
             Me.TopLevel = True
+            ' A new handle makes it a window of its own on every platform (Mono keeps the old
+            ' child window, unmapped).
+            Me.RecreateHandle()
             Me.WindowState = FormWindowState.Maximized
             Me.BringToFront()
             Me.Show()

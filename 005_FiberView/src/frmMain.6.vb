@@ -463,7 +463,7 @@ Partial Public Class frmMain
     Public Sub ChangeMainViewPanelDisplay(ByVal frmNewForm As Form)
 
         ' ***** CLOSE PREVIOUS FORM *****
-        If Not (frmPanMainView Is Nothing) Then
+        If Not (frmPanMainView Is Nothing) AndAlso frmPanMainView IsNot frmNewForm Then
             frmPanMainView.Close()
         End If
 
