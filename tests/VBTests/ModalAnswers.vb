@@ -1,0 +1,108 @@
+Imports System.Reflection
+Imports PRIRIVIK
+Imports Xunit
+
+' For the tests of windows that a click opens modally: frmMain on a simulated laser, and a user's
+' answers to the modal windows as they come up (Mono's message box, input box, print and file
+' dialogs are windows of the program too).
+Module ModalAnswers
+
+    Friend ReadOnly Fv As Assembly = GetType(FiberView.frmMain).Assembly
+
+    ' A property of one of FiberView's modules (they are Friend).
+    Friend Function Setting(ByVal moduleName As String, ByVal name As String) As PropertyInfo
+        Return Fv.GetType("FiberView." & moduleName).GetProperty(name, AnyMember)
+    End Function
+
+    ' frmMain on a simulated laser model, at Maintenance level, as the start form leaves it.
+    Friend Function MainOn(ByVal model As String) As FiberView.frmMain
+        Dim server As New LaserServer
+        server.SerialConnection.StartSimulator(model, server)
+        Assert.True(WaitFor(Function() server.SerialConnection.GetCommsController.LaserStatus.ConnectedLaserNumber.varValue = 1, 5000))
+        server.SerialConnection.ExecuteSingleCommunicationsTask("ReadVersionNumber,2,1,2")
+        Assert.True(WaitFor(Function() server.LaserData.FLCC_DSP_Software(1).strVersion IsNot Nothing AndAlso server.LaserData.FLCC_DSP_Software(1).strVersion <> "0", 5000))
+        FiberView.frmStart.LaserServerConnection = server
+        Dim spec As Object = Setting("modLaserDefs", "clsLaserSpec").GetValue(Nothing)
+        spec.byLaserStyle = server.LaserData.byLaserStyle
+        spec.strSerialNumber = server.LaserData.strSerialNumber
+        Setting("modAppDefs", "shoCurrentAccessLevel").SetValue(Nothing, CShort(3))
+        Return New FiberView.frmMain
+    End Function
+
+    ' Clicks a menu or toolbar item or a button of a form, by its name.
+    Friend Sub Click(ByVal owner As Object, ByVal name As String)
+        Dim item As Object = Member(owner, name)
+        If TypeOf item Is ToolStripItem Then DirectCast(item, ToolStripItem).PerformClick() Else DirectCast(item, Button).PerformClick()
+    End Sub
+
+    ' Answers the modal windows as they come up: on each tick the newest modal window is handed to
+    ' the current step, which returns True once it has acted; a window left unanswered for 20 s is
+    ' closed and noted. Returns the message boxes seen ("title: text") and those notes.
+    Friend Function Answer(ParamArray steps As Func(Of Form, Boolean)()) As List(Of String)
+        Dim messages As New List(Of String)
+        Dim i As Integer = 0
+        Dim waited As Stopwatch = Stopwatch.StartNew()
+        Dim timer As New Windows.Forms.Timer With {.Interval = 150}
+        AddHandler timer.Tick, Sub()
+                                   Dim top As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                                   If top Is Nothing Then Exit Sub
+                                   If top.GetType().Name = "MessageBoxForm" AndAlso Not messages.Contains(top.Text & ": " & Member(top, "msgbox_text")) Then messages.Add(top.Text & ": " & Member(top, "msgbox_text"))
+                                   If i < steps.Length AndAlso steps(i)(top) Then
+                                       i += 1
+                                       waited.Restart()
+                                   ElseIf waited.ElapsedMilliseconds > 20000 Then
+                                       messages.Add("unanswered " & top.GetType().Name)
+                                       top.Close()
+                                       waited.Restart()
+                                   End If
+                                   If i = steps.Length Then timer.Stop()
+                               End Sub
+        timer.Start()
+        Return messages
+    End Function
+
+    ' A step: presses the button of the modal window of this title (or of this form type).
+    Friend Function Press(ByVal title As String, ByVal button As String) As Func(Of Form, Boolean)
+        Return Function(f)
+                   If f.Text <> title AndAlso f.GetType().Name <> title Then Return False
+                   Later(f, Sub() Find(Of Button)(f, button).PerformClick())
+                   Return True
+               End Function
+    End Function
+
+    ' A step: runs an action on the modal form of this type once the condition holds.
+    Friend Function Act(Of T As Form)(ByVal action As Action(Of T), Optional ByVal ready As Func(Of T, Boolean) = Nothing) As Func(Of Form, Boolean)
+        Return Function(f)
+                   If Not TypeOf f Is T OrElse (ready IsNot Nothing AndAlso Not ready(f)) Then Return False
+                   Later(f, Sub() action(f))
+                   Return True
+               End Function
+    End Function
+
+    ' A step: types a path into the file dialog of this title and presses its button.
+    Friend Function FileDialog(ByVal title As String, ByVal path As String, ByVal button As String) As Func(Of Form, Boolean)
+        Return Function(f)
+                   If f.Text <> title Then Return False
+                   Find(Of ComboBox)(f).Text = path
+                   Later(f, Sub() Find(Of Button)(f, button).PerformClick())
+                   Return True
+               End Function
+    End Function
+
+    ' Runs an action once the timer's tick is over: a click that opens another modal window must
+    ' not hold the tick, or the timer cannot answer that window.
+    Private Sub Later(ByVal f As Form, ByVal action As Action)
+        f.BeginInvoke(action)
+    End Sub
+
+    ' The first control of a type (and text) inside a window.
+    Friend Function Find(Of T As Control)(ByVal parent As Control, Optional ByVal text As String = Nothing) As T
+        For Each c As Control In parent.Controls
+            If TypeOf c Is T AndAlso (text Is Nothing OrElse c.Text = text) Then Return c
+            Dim inner As T = Find(Of T)(c, text)
+            If inner IsNot Nothing Then Return inner
+        Next
+        Return Nothing
+    End Function
+
+End Module

@@ -1,0 +1,88 @@
+Imports PRIRIVIK
+Imports Xunit
+Imports Res = My.Resources.FiberViewResource
+
+''' <summary>
+''' Tools > Options and Tools > Safe Mode Recovery on the simulated laser: what each changes, and
+''' the main window usable again once the modal window is closed.
+''' </summary>
+Public Class OptionsAndSafeModeTests
+
+    ' A step: types the password into the password window and presses OK.
+    Private Shared Function Enter(ByVal password As String) As Func(Of Form, Boolean)
+        Return Act(Of FiberView.frmPassword)(Sub(p)
+                                                 Member(p, "txtPassword").Text = password
+                                                 Click(p, "cmdOk")
+                                             End Sub)
+    End Function
+
+    <Fact>
+    Public Sub OptionsChangeTheMaintenancePasswordThatAccessLevelAccepts()
+        Dim main As FiberView.frmMain = MainOn("Cased")
+        Assert.NotEqual(IntPtr.Zero, main.Handle)
+        Dim password As Reflection.PropertyInfo = Setting("modAppDefs", "strMaintenancePassword")
+        Dim oldPassword As Object = password.GetValue(Nothing)
+        Try
+            Answer(Act(Of FiberView.frmFibreViewSettings)(Sub(f) Click(f, "btnCancel")))
+            Click(main, "msmTools_Options")
+            Assert.True(main.Enabled)
+            Answer(Act(Of FiberView.frmFibreViewSettings)(Sub(f)
+                                                               Dim tree As TreeView = Member(f, "TreeView1")
+                                                               tree.SelectedNode = tree.Nodes.Find("tv1Passwords", True).Single()
+                                                               Click(f, "btnEditMaintenancePass")
+                                                           End Sub),
+                   Function(f)
+                       If f.Text <> Res.rs_frmFibreViewSettings_Edit_Password Then Return False
+                       Find(Of TextBox)(f).Text = "Maint-20"
+                       Return Press(f.Text, "OK")(f)
+                   End Function,
+                   Act(Of FiberView.frmFibreViewSettings)(Sub(f) Click(f, "btnOK")))
+            Click(main, "msmTools_Options")
+            Assert.True(main.Enabled)
+            ' Access Level > Maintenance asks for the password: the old one is refused, the new one
+            ' accepted.
+            Setting("modAppDefs", "shoCurrentAccessLevel").SetValue(Nothing, CShort(1))
+            Dim refused As List(Of String) = Answer(Enter(CStr(oldPassword)),
+                                                    Press(Res.rs_frmMain_Incorrect_Password, "OK"))
+            Click(main, "msmConfiguration_AccessLevel_Maintenance")
+            Assert.Equal(1S, Setting("modAppDefs", "shoCurrentAccessLevel").GetValue(Nothing))
+            Answer(Enter("Maint-20"))
+            Click(main, "msmConfiguration_AccessLevel_Maintenance")
+            Assert.Equal(3S, Setting("modAppDefs", "shoCurrentAccessLevel").GetValue(Nothing))
+            Assert.Single(refused)
+        Finally
+            password.SetValue(Nothing, oldPassword)
+            Microsoft.Win32.Registry.SetValue(FiberViewClassLib.clsBrandingStrings.BaseCurrentUserKey & FiberView.frmStart.LaserServerConnection.LaserData.strSerialNumber & "\Config", "MaintenancePassword", oldPassword)
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SafeModeRecoveryIsRefusedInOffAndRecoversInStandby()
+        Dim main As FiberView.frmMain = MainOn("Cased")
+        Assert.NotEqual(IntPtr.Zero, main.Handle)
+        Dim server As LaserServer = FiberView.frmStart.LaserServerConnection
+        Dim laser As Object = Member(Member(Member(Member(server.SerialConnection.GetCommsController, "MINETRODLL"), "simLaser"), "SimLaserComms"), "laser")
+        laser.SafeModeState = CByte(1)
+        Setting("modAppDefs", "shutterControl").GetValue(Nothing).booShutterFitted = False
+        Setting("modLaserDefs", "booLaserInStandby").SetValue(Nothing, False)
+        Dim seen As List(Of String) = Answer(Press(Res.rs_frmMain_Not_in_Standby, "OK"))
+        Click(main, "msmTools_SafeModeRecovery")
+        Assert.Equal({Res.rs_frmMain_Not_in_Standby & ": " & Res.rs_frmMain_The_Laser_must_be_in_Standby_to_run_the_Safe_Mode_recovery_utility_}, seen)
+
+        server.SerialConnection.ExecuteSingleCommunicationsTask("SetLaserStandby")
+        Assert.True(WaitFor(Function() CInt(laser.LaserState) = 2, 3000))
+        Setting("modLaserDefs", "booLaserInStandby").SetValue(Nothing, True)
+        ' The active set that frmMain copies from the laser; 0 stands for safe mode.
+        Setting("modLaserDefs", "clsActiveSet").GetValue(Nothing).objActual = 1
+        seen = Answer(Act(Of FiberView.frmSafeModeRecovery)(Sub(f) Click(f, "btnRecover")),
+                      Press(Res.rs_frmSafeModeRecovery_Laser_Turning_ON_, "OK"),
+                      Act(Of FiberView.frmSafeModeRecovery)(Sub(f) Click(f, "btnExit"), Function(f) Member(f, "labStatus").Text = Res.rs_Recovered_from_safe_mode))
+        Click(main, "msmTools_SafeModeRecovery")
+        Assert.Single(seen)
+        Assert.Equal(0, CInt(laser.SafeModeState))
+        Assert.True(main.Enabled)
+        main.Dispose()
+    End Sub
+
+End Class
