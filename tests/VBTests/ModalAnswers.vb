@@ -37,9 +37,11 @@ Module ModalAnswers
 
     ' Answers the modal windows as they come up: on each tick the newest modal window is handed to
     ' the current step, which returns True once it has acted; a window left unanswered for 20 s is
-    ' closed and noted. Returns the message boxes seen ("title: text") and those notes.
+    ' closed and noted. Returns the message boxes seen ("title: text"), those notes and the
+    ' exceptions of the answers.
     Friend Function Answer(ParamArray steps As Func(Of Form, Boolean)()) As List(Of String)
         Dim messages As New List(Of String)
+        answered = messages
         Dim i As Integer = 0
         Dim waited As Stopwatch = Stopwatch.StartNew()
         Dim timer As New Windows.Forms.Timer With {.Interval = 150}
@@ -79,20 +81,30 @@ Module ModalAnswers
                End Function
     End Function
 
-    ' A step: types a path into the file dialog of this title and presses its button.
-    Friend Function FileDialog(ByVal title As String, ByVal path As String, ByVal button As String) As Func(Of Form, Boolean)
+    ' A step: types a path into the file dialog that has this button ("Save", "Open") and presses it.
+    Friend Function FileDialog(ByVal path As String, ByVal button As String) As Func(Of Form, Boolean)
         Return Function(f)
-                   If f.Text <> title Then Return False
-                   Find(Of ComboBox)(f).Text = path
+                   If f.GetType().Name <> "DialogForm" OrElse Find(Of Button)(f, button) Is Nothing Then Return False
+                   f.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
                    Later(f, Sub() Find(Of Button)(f, button).PerformClick())
                    Return True
                End Function
     End Function
 
-    ' Runs an action once the timer's tick is over: a click that opens another modal window must
-    ' not hold the tick, or the timer cannot answer that window.
+    Private answered As List(Of String)
+
+    ' Runs an action once the timer's tick is over (a click that opens another modal window must
+    ' not hold the tick, or the timer cannot answer that window); an exception it throws is noted
+    ' with the messages.
     Private Sub Later(ByVal f As Form, ByVal action As Action)
-        f.BeginInvoke(action)
+        Dim messages As List(Of String) = answered
+        f.BeginInvoke(Sub()
+                          Try
+                              action()
+                          Catch ex As Exception
+                              messages.Add(ex.ToString())
+                          End Try
+                      End Sub)
     End Sub
 
     ' The first control of a type (and text) inside a window.
