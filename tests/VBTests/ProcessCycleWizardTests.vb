@@ -1,0 +1,48 @@
+Imports PRIRIVIK
+Imports Xunit
+
+''' <summary>
+''' The process-cycle creation wizard of the Process Cycle Editor, saving a one-step cycle to a slot
+''' of the simulated laser.
+''' </summary>
+Public Class ProcessCycleWizardTests
+
+    <Fact>
+    Public Sub WizardSavesTheCycleToTheLaserAndLeavesTheEditorUsable()
+        Dim main As FiberView.frmMain = MainOn("Cased")
+        Assert.NotEqual(IntPtr.Zero, main.Handle)
+        Dim server As LaserServer = FiberView.frmStart.LaserServerConnection
+        Dim editor As New FiberView.frmProcessCycleEditor
+        ' Name, then step 1: set 3, 25 shots, auto-step; no other step; save to laser slot 7.
+        Dim seen As List(Of String) = Answer(
+            Act(Of FiberView.frmProcessCycleWizard)(Sub(w)
+                                                        Member(w, "txtProductName").Text = "CycleW"
+                                                        Click(w, "btnNext")
+                                                        Member(w, "nudParameterSetNumber").Value = 3
+                                                        Click(w, "btnNext")
+                                                        Member(w, "cboOutputMode").SelectedIndex = 1
+                                                        Click(w, "btnNext")
+                                                        Member(w, "nudOutputModeData").Value = 25
+                                                        Click(w, "btnNext")
+                                                        Member(w, "cboAutoStep").SelectedIndex = 0
+                                                        Click(w, "btnNext")
+                                                        Member(w, "cboAnotherStep").SelectedIndex = 0
+                                                        Click(w, "btnNext")
+                                                        Member(w, "chkSaveToLaser").Checked = True
+                                                        Member(w, "nudLaserStorageLocation").Value = 7
+                                                        Click(w, "btnNext")
+                                                    End Sub),
+            Act(Of FiberView.frmProcessCycleWizard)(Sub(w) Click(w, "btnExit"), Function(w) Member(w, "eCurrentWizardState").ToString() = "SaveComplete"))
+        Click(editor, "tslbtnProcessCycleCreationWizard")
+        Assert.Empty(seen)
+        Assert.True(main.Enabled)
+        Dim cycle As Object = server.SerialConnection.GetCommsController.LaserStatus.ProcessCycle(7)
+        cycle.CycleName.varValue = ""
+        server.SerialConnection.ExecuteSingleCommunicationsTask("ReadProcessCycle,7")
+        Assert.True(WaitFor(Function() CStr(cycle.CycleName.varValue).TrimEnd(" "c, ChrW(0)) = "CycleW", 5000))
+        Assert.Equal({1, 3, 25}, {CInt(cycle.NumberOfSteps.varValue), CInt(cycle.ProcessCycleStep(1).ParameterSetNumber.varValue), CInt(cycle.ProcessCycleStep(1).OutputData.varValue)})
+        editor.Dispose()
+        main.Dispose()
+    End Sub
+
+End Class
