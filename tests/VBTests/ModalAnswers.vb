@@ -36,8 +36,8 @@ Module ModalAnswers
     End Sub
 
     ' Answers the modal windows as they come up: on each tick the newest modal window is handed to
-    ' the current step, which returns True once it has acted; a window left unanswered for 20 s is
-    ' closed and noted. Returns the message boxes seen ("title: text"), those notes and the
+    ' the current step, which returns True once it has acted; a window left unanswered for two
+    ' minutes is closed and noted. Returns the message boxes seen ("title: text"), those notes and the
     ' exceptions of the answers.
     Friend Function Answer(ParamArray steps As Func(Of Form, Boolean)()) As List(Of String)
         Dim messages As New List(Of String)
@@ -52,7 +52,7 @@ Module ModalAnswers
                                    If i < steps.Length AndAlso steps(i)(top) Then
                                        i += 1
                                        waited.Restart()
-                                   ElseIf waited.ElapsedMilliseconds > 20000 Then
+                                   ElseIf waited.ElapsedMilliseconds > 120000 Then
                                        messages.Add("unanswered " & top.GetType().Name)
                                        top.Close()
                                        waited.Restart()

@@ -1,0 +1,48 @@
+Imports PRIRIVIK
+Imports Xunit
+
+''' <summary>
+''' Tools > Clone Laser and File > Write Cloned Data To Laser on the simulated laser.
+''' </summary>
+Public Class CloneLaserTests
+
+    ' The name the laser reports for a parameter set.
+    Private Shared Function SetName(ByVal server As LaserServer, ByVal number As Integer) As String
+        Dim name As FLSCTL2.DataRecord = server.SerialConnection.GetCommsController.LaserStatus.ParameterSet(number).clsSaveName
+        name.varValue = Nothing
+        server.SerialConnection.ExecuteSingleCommunicationsTask("ReadParameterSet," & number)
+        Assert.True(WaitFor(Function() name.varValue IsNot Nothing, 3000))
+        Return CStr(name.varValue).TrimEnd(" "c, ChrW(0))
+    End Function
+
+    ' Steps: Continue, the file dialog, any further steps, then File > Exit once the run is over.
+    Private Shared Function Run(ByVal file As String, ByVal button As String, ParamArray more As Func(Of Form, Boolean)()) As List(Of String)
+        Return Answer({Act(Of FiberView.cloneLaserUserSettings)(Sub(c) Click(c, "btnContinueNext")), FileDialog(file, button)}.Concat(more).Concat(
+                      {Act(Of FiberView.cloneLaserUserSettings)(Sub(c) Click(c, "ExitToolStripMenuItem"), Function(c) Not Member(c, "tmrBackupProgress").Enabled)}).ToArray())
+    End Function
+
+    <Fact>
+    Public Sub ClonedSettingsWrittenBackRestoreAChangedSet()
+        Dim main As FiberView.frmMain = MainOn("Cased")
+        Assert.NotEqual(IntPtr.Zero, main.Handle)
+        Dim server As LaserServer = FiberView.frmStart.LaserServerConnection
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "i20-" & Guid.NewGuid().ToString("N") & ".lab")
+        Dim original As String = SetName(server, 5)
+        Dim seen As List(Of String) = Run(file, "Save")
+        Click(main, "msmTools_BackUpLaser")
+        Assert.Empty(seen)
+        Assert.True(main.Enabled AndAlso IO.File.Exists(file))
+
+        server.LaserData.clsParameterSetData(5).clsSaveName.varDemand = "Changed"
+        Assert.True(WaitFor(Function() SetName(server, 5) = "Changed", 5000))
+
+        seen = Run(file, "Open", Press("User Data Erased", "Yes"))
+        Click(main, "msmFile_Open")
+        Assert.Equal({"User Data Erased: " & "Process Cycles, User Shapes, Parameters Sets and the Machine Interface" & vbNewLine & "from another laser will replace stored data on this lasers control card. All user data on this control card will be Erased." & vbNewLine & "Continue?"}, seen)
+        Assert.True(main.Enabled)
+        Assert.True(WaitFor(Function() SetName(server, 5) = original, 5000))
+        IO.File.Delete(file)
+        main.Dispose()
+    End Sub
+
+End Class
