@@ -25,13 +25,14 @@ Public Class CloneLaserTests
     Public Sub ClonedSettingsWrittenBackRestoreAChangedSet()
         Dim main As FiberView.frmMain = MainOn("Cased")
         Assert.NotEqual(IntPtr.Zero, main.Handle)
+        Dim desktop As Form = VisibleWindow()
         Dim server As LaserServer = FiberView.frmStart.LaserServerConnection
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "i20-" & Guid.NewGuid().ToString("N") & ".lab")
         Dim original As String = SetName(server, 5)
         Dim seen As List(Of String) = Run(file, "Save")
         Click(main, "msmTools_BackUpLaser")
         Assert.Empty(seen)
-        Assert.True(main.Enabled AndAlso IO.File.Exists(file))
+        Assert.True(desktop.Enabled AndAlso IO.File.Exists(file))
 
         server.LaserData.clsParameterSetData(5).clsSaveName.varDemand = "Changed"
         Assert.True(WaitFor(Function() SetName(server, 5) = "Changed", 5000))
@@ -39,10 +40,11 @@ Public Class CloneLaserTests
         seen = Run(file, "Open", Press("User Data Erased", "Yes"))
         Click(main, "msmFile_Open")
         Assert.Equal({"User Data Erased: " & "Process Cycles, User Shapes, Parameters Sets and the Machine Interface" & vbNewLine & "from another laser will replace stored data on this lasers control card. All user data on this control card will be Erased." & vbNewLine & "Continue?"}, seen)
-        Assert.True(main.Enabled)
+        Assert.True(desktop.Enabled)
         Assert.True(WaitFor(Function() SetName(server, 5) = original, 5000))
         IO.File.Delete(file)
         main.Dispose()
+        desktop.Dispose()
     End Sub
 
 End Class

@@ -29,6 +29,15 @@ Module ModalAnswers
         Return New FiberView.frmMain
     End Function
 
+    ' A visible window beside the main window, which the tests leave hidden: under Mono a modal
+    ' window disables every visible window while it is up, and they must be usable again once it
+    ' closes.
+    Friend Function VisibleWindow() As Form
+        Dim f As New Form With {.ShowInTaskbar = False}
+        f.Show()
+        Return f
+    End Function
+
     ' Clicks a menu or toolbar item or a button of a form, by its name.
     Friend Sub Click(ByVal owner As Object, ByVal name As String)
         Dim item As Object = Member(owner, name)

@@ -20,12 +20,16 @@ Public Class OptionsAndSafeModeTests
     Public Sub OptionsChangeTheMaintenancePasswordThatAccessLevelAccepts()
         Dim main As FiberView.frmMain = MainOn("Cased")
         Assert.NotEqual(IntPtr.Zero, main.Handle)
+        Dim desktop As Form = VisibleWindow()
         Dim password As Reflection.PropertyInfo = Setting("modAppDefs", "strMaintenancePassword")
         Dim oldPassword As Object = password.GetValue(Nothing)
+        Dim config As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(FiberViewClassLib.clsBrandingStrings.SoftwareSubKey & FiberView.frmStart.LaserServerConnection.LaserData.strSerialNumber & "\Config")
+        Dim oldSaved As Object = config.GetValue("MaintenancePassword")
+        password.SetValue(Nothing, "Maint-old")
         Try
             Answer(Act(Of FiberView.frmFibreViewSettings)(Sub(f) Click(f, "btnCancel")))
             Click(main, "msmTools_Options")
-            Assert.True(main.Enabled)
+            Assert.True(desktop.Enabled)
             Answer(Act(Of FiberView.frmFibreViewSettings)(Sub(f)
                                                                Dim tree As TreeView = Member(f, "TreeView1")
                                                                tree.SelectedNode = tree.Nodes.Find("tv1Passwords", True).Single()
@@ -38,11 +42,11 @@ Public Class OptionsAndSafeModeTests
                    End Function,
                    Act(Of FiberView.frmFibreViewSettings)(Sub(f) Click(f, "btnOK")))
             Click(main, "msmTools_Options")
-            Assert.True(main.Enabled)
+            Assert.True(desktop.Enabled)
             ' Access Level > Maintenance asks for the password: the old one is refused, the new one
             ' accepted.
             Setting("modAppDefs", "shoCurrentAccessLevel").SetValue(Nothing, CShort(1))
-            Dim refused As List(Of String) = Answer(Enter(CStr(oldPassword)),
+            Dim refused As List(Of String) = Answer(Enter("Maint-old"),
                                                     Press(Res.rs_frmMain_Incorrect_Password, "OK"))
             Click(main, "msmConfiguration_AccessLevel_Maintenance")
             Assert.Equal(1S, Setting("modAppDefs", "shoCurrentAccessLevel").GetValue(Nothing))
@@ -52,8 +56,9 @@ Public Class OptionsAndSafeModeTests
             Assert.Single(refused)
         Finally
             password.SetValue(Nothing, oldPassword)
-            Microsoft.Win32.Registry.SetValue(FiberViewClassLib.clsBrandingStrings.BaseCurrentUserKey & FiberView.frmStart.LaserServerConnection.LaserData.strSerialNumber & "\Config", "MaintenancePassword", oldPassword)
+            If oldSaved Is Nothing Then config.DeleteValue("MaintenancePassword", False) Else config.SetValue("MaintenancePassword", oldSaved)
             main.Dispose()
+            desktop.Dispose()
         End Try
     End Sub
 
@@ -61,6 +66,7 @@ Public Class OptionsAndSafeModeTests
     Public Sub SafeModeRecoveryIsRefusedInOffAndRecoversInStandby()
         Dim main As FiberView.frmMain = MainOn("Cased")
         Assert.NotEqual(IntPtr.Zero, main.Handle)
+        Dim desktop As Form = VisibleWindow()
         Dim server As LaserServer = FiberView.frmStart.LaserServerConnection
         Dim laser As Object = Member(Member(Member(Member(server.SerialConnection.GetCommsController, "MINETRODLL"), "simLaser"), "SimLaserComms"), "laser")
         laser.SafeModeState = CByte(1)
@@ -81,8 +87,9 @@ Public Class OptionsAndSafeModeTests
         Click(main, "msmTools_SafeModeRecovery")
         Assert.Single(seen)
         Assert.Equal(0, CInt(laser.SafeModeState))
-        Assert.True(main.Enabled)
+        Assert.True(desktop.Enabled)
         main.Dispose()
+        desktop.Dispose()
     End Sub
 
 End Class

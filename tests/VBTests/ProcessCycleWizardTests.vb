@@ -11,6 +11,7 @@ Public Class ProcessCycleWizardTests
     Public Sub WizardSavesTheCycleToTheLaserAndLeavesTheEditorUsable()
         Dim main As FiberView.frmMain = MainOn("Cased")
         Assert.NotEqual(IntPtr.Zero, main.Handle)
+        Dim desktop As Form = VisibleWindow()
         Dim server As LaserServer = FiberView.frmStart.LaserServerConnection
         Dim editor As New FiberView.frmProcessCycleEditor
         ' Name, then step 1: set 3, 25 shots, auto-step; no other step; save to laser slot 7.
@@ -35,7 +36,7 @@ Public Class ProcessCycleWizardTests
             Act(Of FiberView.frmProcessCycleWizard)(Sub(w) Click(w, "btnExit"), Function(w) Member(w, "eCurrentWizardState").ToString() = "SaveComplete"))
         Click(editor, "tslbtnProcessCycleCreationWizard")
         Assert.Empty(seen)
-        Assert.True(main.Enabled)
+        Assert.True(desktop.Enabled)
         Dim cycle As Object = server.SerialConnection.GetCommsController.LaserStatus.ProcessCycle(7)
         cycle.CycleName.varValue = ""
         server.SerialConnection.ExecuteSingleCommunicationsTask("ReadProcessCycle,7")
@@ -43,6 +44,7 @@ Public Class ProcessCycleWizardTests
         Assert.Equal({1, 3, 25}, {CInt(cycle.NumberOfSteps.varValue), CInt(cycle.ProcessCycleStep(1).ParameterSetNumber.varValue), CInt(cycle.ProcessCycleStep(1).OutputData.varValue)})
         editor.Dispose()
         main.Dispose()
+        desktop.Dispose()
     End Sub
 
 End Class
