@@ -240,9 +240,8 @@ Partial Public Class FrmSoakAndCycle
                 Dim fileLineStrings As String()
 
                 Try
-                    ' Splitting on CR alone leaves the LF at the start of every later line. The
-                    ' row name is trimmed before comparing, which absorbs it.
-                    fileLineStrings = fileContents.Split(vbCr)
+                    ' The file's line ends are CR LF where it was saved on Windows, LF elsewhere.
+                    fileLineStrings = fileContents.Split(New String() {vbCrLf, vbLf}, StringSplitOptions.None)
                     ' If the first line differs, nothing is loaded and no message is shown.
                     If fileLineStrings(0) = "Fiber Laser Soak Test" Then
 
@@ -258,7 +257,7 @@ Partial Public Class FrmSoakAndCycle
                             ' matching line keep their current value.
                             For Each row As DataGridViewRow In soakDataGrid.Rows
                                 If row.Cells(0).Value.ToString.Trim = lineContents(0).Trim Then
-                                    row.Cells(1).Value = lineContents(1)
+                                    row.Cells(1).Value = CBool(lineContents(1))
                                 End If
                             Next
 
@@ -294,7 +293,7 @@ Partial Public Class FrmSoakAndCycle
                 Dim fileLineStrings As String()
 
                 Try
-                    fileLineStrings = fileContents.Split(vbCr)
+                    fileLineStrings = fileContents.Split(New String() {vbCrLf, vbLf}, StringSplitOptions.None)
                     If fileLineStrings(0) = "Fiber Laser Cycle Test" Then
 
                         ' The record count is taken from lines that trim to exactly "True" or
@@ -310,7 +309,7 @@ Partial Public Class FrmSoakAndCycle
                         Dim index1 As Byte = 2
 
                         For count As Byte = 0 To numberLines - 1
-                            cycleDataGrid.Item(6, count).Value = fileLineStrings(index1).Trim
+                            cycleDataGrid.Item(6, count).Value = CBool(fileLineStrings(index1).Trim)
                             cycleDataGrid.Item(1, count).Value = fileLineStrings(index1 + 1).Trim
                             Dim theFollowingIsHardCoded = fileLineStrings(index1 + 2).Trim
                             ' "Ready" and "Standby" are both loaded as "Standby".
