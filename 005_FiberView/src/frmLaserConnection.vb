@@ -13,8 +13,8 @@ Public Class frmLaserConnection
     ''' <summary>
     ''' Guards every edit handler, so that setting controls in code during load and display sends
     ''' nothing to the laser. It becomes True only at the end of a
-    ''' DisplayVariableCommunicationsParameters pass that throws nothing. Nothing here sets it back
-    ''' to False.
+    ''' DisplayVariableCommunicationsParameters pass that throws nothing; each pass sets it back to
+    ''' False while it fills the controls.
     ''' </summary>
     Dim booFormLoaded As Boolean = False
     ''' <summary>
@@ -291,6 +291,7 @@ Public Class frmLaserConnection
 
         ' Called before the shared values below are read.
         frmStart.ReadCommunicationsConfigurationStatusReport()
+        booFormLoaded = False
 
         Try
             If douSerialMessageRate = 0 Then
@@ -301,9 +302,8 @@ Public Class frmLaserConnection
                 labStatusVal.ForeColor = SystemColors.Highlight
             End If
 
-            ' Once booFormLoaded is True, these assignments fire the change handlers, which send
-            ' settings back to the laser. SelectedIndexChanged and ValueChanged fire only when the
-            ' value actually changes.
+            ' booFormLoaded is False here, so the change handlers these assignments fire send
+            ' nothing back to the laser.
             If booTCPIPWatchdogEnabledState = True Then
                 cboTCPIPWatchdog.SelectedIndex = 0
             Else
