@@ -68,7 +68,7 @@ Public Class frmStatusViewAdvanced
 
         WriteLanguageStringsAuto()      'update language neutral text fields
 
-        ' Static: the form keeps the collection, which a font drawn from it needs alive on Mono.
+        ' Static: the form keeps the collection, which a font drawn from it needs alive.
         Static pfc As New Drawing.Text.PrivateFontCollection()
         Dim FontFileStr As String
 
@@ -76,7 +76,9 @@ Public Class frmStatusViewAdvanced
         ' AddFontFile throws if arialn.ttf is missing from the application folder. Families(0) is
         ' the only family taken from the file.
         pfc.AddFontFile(FontFileStr)
-        Me.lblPowerDisplay.Font = New Drawing.Font(pfc.Families(0), 60, FontStyle.Regular)
+        ' Mono's libgdiplus draws no glyph of a private font; there the designer's Arial Narrow,
+        ' which fontconfig gives an installed face, stays.
+        If Type.GetType("Mono.Runtime") Is Nothing Then Me.lblPowerDisplay.Font = New Drawing.Font(pfc.Families(0), 60, FontStyle.Regular)
 
         UpdateShutterDisplays()
 
