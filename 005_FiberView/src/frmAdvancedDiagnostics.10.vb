@@ -5,8 +5,7 @@ Partial Public Class frmAdvancedDiagnostics
 
 
     Private Sub trvAdvancedDiagnostics_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles trvAdvancedDiagnostics.AfterSelect
-        ' Apart from the shutter status and serial-to-CAN entries, each case hides every panel
-        ' before showing its own.
+        ' Apart from the serial-to-CAN entry, each case hides every panel before showing its own.
         Select Case trvAdvancedDiagnostics.SelectedNode.Name
             Case "tv1LaserLimits"
                 Call HideAllPanels()
@@ -55,6 +54,7 @@ Partial Public Class frmAdvancedDiagnostics
                 Call HideAllPanels()
                 panMonitors.Visible = True
             Case "tv1ShutterStatus", "tv1Shutters"
+                Call HideAllPanels()
                 If shutterControl.booShutterFitted = True Then
                     panShutterStatus.Visible = True
                 End If
