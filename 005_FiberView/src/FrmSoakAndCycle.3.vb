@@ -322,10 +322,8 @@ Partial Public Class FrmSoakAndCycle
         Try
             If cycleDataGrid.CurrentCell IsNot Nothing Then
                 If cycleDataGrid.CurrentCell.ColumnIndex = 3 Or cycleDataGrid.CurrentCell.ColumnIndex = 4 Or cycleDataGrid.CurrentCell.ColumnIndex = 5 Or cycleDataGrid.CurrentCell.ColumnIndex = 6 Then
-                    ' The check box value is stored back as its text form, "True" or "False".
-                    If cycleDataGrid.CurrentCell.ColumnIndex = 6 Then           'on close down checkbox
-                        cycleDataGrid.CurrentCell.Value = Convert.ToString(cycleDataGrid.CurrentCell.Value)
-                    Else
+                    ' The check box keeps its own True or False: Mono's cell draws no text form of it.
+                    If cycleDataGrid.CurrentCell.ColumnIndex <> 6 Then
                         ' An emptied numeric cell becomes 0 instead of staying blank.
                         If cycleDataGrid.CurrentCell.Value = "" Then
                             cycleDataGrid.CurrentCell.Value = 0

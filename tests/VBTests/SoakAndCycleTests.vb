@@ -70,8 +70,14 @@ Public Class SoakAndCycleTests
         Try
             ' Step 1 Standby for 2 s, step 2 On for 2 s, then round again.
             Dim grid As DataGridView = Member(window, "cycleDataGrid")
-            grid(2, 0).Value = "Standby" : grid(5, 0).Value = "2" : grid(6, 0).Value = True
-            grid(2, 1).Value = "On" : grid(5, 1).Value = "2" : grid(6, 1).Value = True
+            grid(2, 0).Value = "Standby" : grid(5, 0).Value = "2"
+            grid(2, 1).Value = "On" : grid(5, 1).Value = "2"
+            For Each row As Integer In {0, 1}
+                ' Enabled as a click on the check box enables it, which shows it ticked.
+                grid.CurrentCell = grid(6, row)
+                grid(6, row).Value = True
+                Assert.Equal(Of Object)(True, grid(6, row).FormattedValue)
+            Next
             Press(window, "cyclePlay")
             Assert.True(WaitFor(Function() LaserState(server) = 2, 5000))
             Assert.True(WaitFor(Function() LaserState(server) = 3, 5000))
@@ -81,6 +87,7 @@ Public Class SoakAndCycleTests
             Press(window, "cycleStop")
             Assert.True(WaitFor(Function() LaserState(server) = 0, 5000))
         Finally
+            Press(window, "cycleStop")
             window.Close()
         End Try
     End Sub
@@ -119,16 +126,16 @@ Public Class SoakAndCycleTests
             Assert.True(saved(soak))
             soakGrid(1, 1).Value = True
             Press(window, "OpenSoakToolStripMenuItem")
-            Assert.Equal(False, soakGrid(1, 1).FormattedValue)
+            Assert.Equal(Of Object)(False, soakGrid(1, 1).FormattedValue)
 
             cycleGrid(2, 0).Value = "Standby" : cycleGrid(5, 0).Value = "7" : cycleGrid(6, 0).Value = True
             Press(window, "SaveCycleTestToolStripMenuItem")
             Assert.True(saved(cycle))
             cycleGrid(2, 0).Value = "Off" : cycleGrid(5, 0).Value = "1" : cycleGrid(6, 0).Value = False
             Press(window, "OpenCycleToolStripMenuItem")
-            Assert.Equal("Standby", cycleGrid(2, 0).Value)
-            Assert.Equal("7", cycleGrid(5, 0).Value)
-            Assert.Equal(True, cycleGrid(6, 0).FormattedValue)
+            Assert.Equal(Of Object)("Standby", cycleGrid(2, 0).Value)
+            Assert.Equal(Of Object)("7", cycleGrid(5, 0).Value)
+            Assert.Equal(Of Object)(True, cycleGrid(6, 0).FormattedValue)
         Finally
             answer.Stop()
             window.Close()
