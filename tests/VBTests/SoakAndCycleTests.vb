@@ -58,6 +58,7 @@ Public Class SoakAndCycleTests
             Assert.True(WaitFor(Function() lines() > resumedAt, 3000))
             Press(window, "soakStop")
             Assert.True(heldFor(2500))
+            IO.File.Delete(csv)
         Finally
             window.Close()
         End Try
