@@ -63,11 +63,15 @@ Public Class FrmMainMenuTests
         ' Modal forms are closed by this timer once they are up; it notes which ones it saw.
         Dim seen As New List(Of String)
         Dim closer As New Windows.Forms.Timer With {.Interval = 100}
+        ' The newest modal form is closed once the tick is over, so that a question it asks on closing
+        ' comes up as a window of its own, which the next tick answers Yes.
         AddHandler closer.Tick, Sub()
-                                    For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
-                                        seen.Add(f.GetType().Name)
-                                        f.Close()
-                                    Next
+                                    Dim open As List(Of Form) = Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                    If open.Count = 0 Then Exit Sub
+                                    seen.AddRange(open.Select(Function(x) x.GetType().Name))
+                                    Dim f As Form = open.Last()
+                                    Dim yes As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
+                                    f.BeginInvoke(If(yes Is Nothing, New MethodInvoker(AddressOf f.Close), New MethodInvoker(AddressOf yes.PerformClick)))
                                 End Sub
         closer.Start()
         For Each pair As String() In {New String() {"tsTempCompConfig", "frmTempCompConfig"}, New String() {"msmTools_PierceDetect", "frmPierceDetect"},

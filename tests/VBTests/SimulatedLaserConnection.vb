@@ -6,8 +6,6 @@ Imports Xunit
 ' report and capabilities taken into the laser spec as frmStart takes them, at Maintenance level.
 Friend Module SimulatedLaserConnection
 
-    Friend ReadOnly Fv As Assembly = GetType(FiberView.frmStart).Assembly
-
     Function ConnectSimulated(ByVal model As String) As LaserServer
         Dim server As New LaserServer
         server.SerialConnection.StartSimulator(model, server)
