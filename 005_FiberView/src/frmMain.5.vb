@@ -564,7 +564,7 @@ Partial Public Class frmMain
             EnableStartButton = False
             TCStartButtonCounter = 0
         Else
-
+            EnableStartButton = True
         End If
         ' Any non-zero vhpConfiguration also disables the start button, whatever the laser style.
         If clsLaserSpec.vhpConfiguration <> 0 Then
