@@ -1104,7 +1104,7 @@ Public Class frmMCIF
                 dialog.InitialDirectory = strFilePath
             End If
 
-            If dialog.ShowDialog Then
+            If dialog.ShowDialog = DialogResult.OK Then
                 Dim str As String = ""
                 Dim inputdemand() As Byte
 
@@ -1171,7 +1171,7 @@ Public Class frmMCIF
                 dialog.InitialDirectory = strFilePath
             End If
 
-            If dialog.ShowDialog Then
+            If dialog.ShowDialog = DialogResult.OK Then
                 If MessageBox.Show(LanguageStringsClass.rs_frmCycleTest_Confirm_Overwrite + " " + LanguageStringsClass.rs_frmAdvancedDiagnostics_MCIF) Then
                     Dim sr As IO.StreamReader = New IO.StreamReader(dialog.FileName)
                     Dim line As String
