@@ -404,8 +404,7 @@ Public Class frmSoftwareVersions
         Dim fileLocation As String
         Dim dispStrings() As String
 
-        Dim progFiles = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles)
-        Dim strSearchDir As String = progFiles & BrandString.GroupBrandDir + "\FiberView" + "\"
+        Dim strSearchDir As String = Application.StartupPath + "\"
 
         Try
             fileLocation = strSearchDir + fileName
