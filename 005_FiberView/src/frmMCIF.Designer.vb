@@ -245,6 +245,7 @@ Partial Class frmMCIF
         Me.tslbtnSave.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.tslbtnSave.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tslbtnSave.Name = "tslbtnSave"
+        Me.tslbtnSave.Overflow = System.Windows.Forms.ToolStripItemOverflow.Never
         Me.tslbtnSave.Size = New System.Drawing.Size(28, 37)
         Me.tslbtnSave.ToolTipText = "Save Data"
         '

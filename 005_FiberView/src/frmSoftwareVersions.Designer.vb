@@ -126,6 +126,7 @@ Partial Class frmSoftwareVersions
         Me.tslbtnSave.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.tslbtnSave.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tslbtnSave.Name = "tslbtnSave"
+        Me.tslbtnSave.Overflow = System.Windows.Forms.ToolStripItemOverflow.Never
         Me.tslbtnSave.Size = New System.Drawing.Size(28, 37)
         Me.tslbtnSave.ToolTipText = "Save Data"
         '
@@ -136,6 +137,7 @@ Partial Class frmSoftwareVersions
         Me.tslbtnPrint.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.tslbtnPrint.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tslbtnPrint.Name = "tslbtnPrint"
+        Me.tslbtnPrint.Overflow = System.Windows.Forms.ToolStripItemOverflow.Never
         Me.tslbtnPrint.Size = New System.Drawing.Size(28, 37)
         Me.tslbtnPrint.ToolTipText = "Print Data"
         '
