@@ -250,7 +250,7 @@ Public Class frmFibreViewSettings
 
         nudDiodeCalibrationInterval.Minimum = 30
         nudDiodeCalibrationInterval.Maximum = 500
-        nudDiodeCalibrationInterval.Value = 30
+        nudDiodeCalibrationInterval.Value = intDaysAllowedBetweenDiodeCalibrations
 
         chkEnableDiodeCalibrationWarning.Visible = booDiodeCalibrationWarningEnabled
         nudDiodeCalibrationInterval.Visible = booDiodeCalibrationWarningEnabled
@@ -566,6 +566,8 @@ Public Class frmFibreViewSettings
         frmPassword.ShowDialog(Me)
         If frmPassword.DialogResult = Windows.Forms.DialogResult.OK Then
             If (frmPassword.txtPassword.Text = "Ford Prefect") Then
+                HideAllPanels()
+                panMaintenance.Visible = True
                 chkShowDiodeLifeMeter.Visible = True
                 chkEnableDiodeCalibrationWarning.Visible = True
                 nudDiodeCalibrationInterval.Visible = True
