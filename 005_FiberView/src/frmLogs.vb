@@ -463,7 +463,7 @@ Public Class frmLogs
                             Else
                                 If lLoop1 = 1 Then
                                     'Fix date to 00:00:00 format
-                                    flxLogDisplay.TextMatrix(lLoop2, lLoop1) = Format(objRst.Fields(lLoop1).Value, "hh:mm:ss")
+                                    flxLogDisplay.TextMatrix(lLoop2, lLoop1) = Format(objRst.Fields(lLoop1).Value, "HH:mm:ss")
                                 Else
                                     'First, create a string for the whole field
                                     flxLogDisplay.TextMatrix(lLoop2, lLoop1) = objRst.Fields(lLoop1).Value
@@ -472,10 +472,10 @@ Public Class frmLogs
                         End If
                     Next    'Want to sort by date hidden string!
                     ' lLoop1 has run one past the last field here, so it equals Fields.Count,
-                    ' which is the hidden last column. The key is joined from two-character pieces
-                    ' of the date text (characters 7-8, then 4-5, then 1-2) and of the time text
-                    ' (characters 1-2, 4-5, 7-8). The sort on this column follows that order.
-                    flxLogDisplay.TextMatrix(lLoop2, lLoop1) = Mid(flxLogDisplay.TextMatrix(lLoop2, 0), 7, 2) & _
+                    ' which is the hidden last column. The key is joined from pieces of the date
+                    ' text (characters 7-10, then 4-5, then 1-2) and of the time text (characters
+                    ' 1-2, 4-5, 7-8). The sort on this column follows that order.
+                    flxLogDisplay.TextMatrix(lLoop2, lLoop1) = Mid(flxLogDisplay.TextMatrix(lLoop2, 0), 7, 4) & _
                                                            Mid(flxLogDisplay.TextMatrix(lLoop2, 0), 4, 2) & _
                                                            Mid(flxLogDisplay.TextMatrix(lLoop2, 0), 1, 2) & _
                                                            Mid(flxLogDisplay.TextMatrix(lLoop2, 1), 1, 2) & _
@@ -683,14 +683,14 @@ pErrorHandler:
                                 flxLogDisplay.TextMatrix(lLoop2, lLoop1) = Convert.ToDateTime(objRst.Fields(lLoop1).Value).ToString("dd/MM/yyyy")
                             Else
                                 If lLoop1 = 1 Then
-                                    flxLogDisplay.TextMatrix(lLoop2, lLoop1) = Format(objRst.Fields(lLoop1).Value, "hh:mm:ss")
+                                    flxLogDisplay.TextMatrix(lLoop2, lLoop1) = Format(objRst.Fields(lLoop1).Value, "HH:mm:ss")
                                 Else
                                     flxLogDisplay.TextMatrix(lLoop2, lLoop1) = objRst.Fields(lLoop1).Value
                                 End If
                             End If
                         End If
                     Next    'Want to sort by date hidden string!
-                    flxLogDisplay.TextMatrix(lLoop2, lLoop1) = Mid(flxLogDisplay.TextMatrix(lLoop2, 0), 7, 2) & _
+                    flxLogDisplay.TextMatrix(lLoop2, lLoop1) = Mid(flxLogDisplay.TextMatrix(lLoop2, 0), 7, 4) & _
                                                            Mid(flxLogDisplay.TextMatrix(lLoop2, 0), 4, 2) & _
                                                            Mid(flxLogDisplay.TextMatrix(lLoop2, 0), 1, 2) & _
                                                            Mid(flxLogDisplay.TextMatrix(lLoop2, 1), 1, 2) & _
@@ -871,7 +871,7 @@ pErrorHandler:
                             Else
                                 ' Fix date to 00:00:00 format
                                 If lLoop1 = 1 Then
-                                    flxLogDisplay.TextMatrix(lLoop2, lLoop1) = Format(objRst.Fields(lLoop1).Value, "hh:mm:ss")
+                                    flxLogDisplay.TextMatrix(lLoop2, lLoop1) = Format(objRst.Fields(lLoop1).Value, "HH:mm:ss")
                                 Else
                                     'First, create a string for the whole field .. (on one line listing.. .later parsed to fields)
                                     flxLogDisplay.TextMatrix(lLoop2, lLoop1) = objRst.Fields(lLoop1).Value
@@ -879,7 +879,7 @@ pErrorHandler:
                             End If
                         End If
                     Next    'Want to sort by date hidden string!
-                    flxLogDisplay.TextMatrix(lLoop2, lLoop1) = Mid(flxLogDisplay.TextMatrix(lLoop2, 0), 7, 2) & _
+                    flxLogDisplay.TextMatrix(lLoop2, lLoop1) = Mid(flxLogDisplay.TextMatrix(lLoop2, 0), 7, 4) & _
                                                            Mid(flxLogDisplay.TextMatrix(lLoop2, 0), 4, 2) & _
                                                            Mid(flxLogDisplay.TextMatrix(lLoop2, 0), 1, 2) & _
                                                            Mid(flxLogDisplay.TextMatrix(lLoop2, 1), 1, 2) & _
@@ -1062,7 +1062,7 @@ pErrorHandler:
                             Else
                                 ' Fix date to 00:00:00 format
                                 If lLoop1 = 1 Then
-                                    flxLogDisplay.TextMatrix(lLoop2, lLoop1) = Format(objRst.Fields(lLoop1).Value, "hh:mm:ss")
+                                    flxLogDisplay.TextMatrix(lLoop2, lLoop1) = Format(objRst.Fields(lLoop1).Value, "HH:mm:ss")
                                 Else
                                     'First, create a string for the whole field .. (on one line listing.. .later parsed to fields)
                                     flxLogDisplay.TextMatrix(lLoop2, lLoop1) = objRst.Fields(lLoop1).Value
@@ -1222,7 +1222,7 @@ pErrorHandler:
                             Else
                                 ' Fix date to 00:00:00 format
                                 If lLoop1 = 2 Then
-                                    flxLogDisplay.TextMatrix(lLoop2, lLoop1) = Format(objRst.Fields(lLoop1).Value, "hh:mm:ss")
+                                    flxLogDisplay.TextMatrix(lLoop2, lLoop1) = Format(objRst.Fields(lLoop1).Value, "HH:mm:ss")
                                 Else
                                     'First, create a string for the whole field .. (on one line listing.. .later parsed to fields)
                                     flxLogDisplay.TextMatrix(lLoop2, lLoop1) = objRst.Fields(lLoop1).Value

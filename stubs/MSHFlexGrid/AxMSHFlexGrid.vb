@@ -161,14 +161,21 @@ Public Class AxMSHFlexGrid
         End Set
     End Property
 
-    ''' <summary>The first non-fixed row in view; setting it scrolls that row to the top.</summary>
+    ''' <summary>
+    ''' The first non-fixed row in view; setting it scrolls that row into view. Mono's grid keeps a
+    ''' first displayed row without scrolling to it, so a cell of the row is made current first,
+    ''' which scrolls there too.
+    ''' </summary>
     Public Property TopRow As Integer
         Get
             Dim first As Integer = grid.FirstDisplayedScrollingRowIndex
             Return Math.Max(first, fixedRowCount)
         End Get
         Set(value As Integer)
-            If value >= fixedRowCount AndAlso value < grid.RowCount Then grid.FirstDisplayedScrollingRowIndex = value
+            If value >= fixedRowCount AndAlso value < grid.RowCount Then
+                grid.CurrentCell = grid.Rows(value).Cells(grid.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible).Index)
+                grid.FirstDisplayedScrollingRowIndex = value
+            End If
         End Set
     End Property
 
