@@ -1,0 +1,45 @@
+Imports PRIRIVIK
+Imports Xunit
+
+''' <summary>
+''' The main toolbar's Laser Off, Standby, On and Reset Alarm against the simulated laser (job 12).
+''' </summary>
+Public Class LaserStateToolbarTests
+
+    ' The state the simulated laser reports in its zone status: 0 off, 2 standby, 3 on.
+    Private Shared Function LaserState(ByVal server As LaserServer) As Integer
+        Dim status As FLSCTL2.StatusRecords = server.SerialConnection.GetCommsController.LaserStatus
+        status.LaserState.varValue = -1
+        server.SerialConnection.ExecuteSingleCommunicationsTask("ReadZoneStatus,1,1")
+        Assert.True(WaitFor(Function() status.LaserState.varValue <> -1, 3000))
+        Return CInt(status.LaserState.varValue)
+    End Function
+
+    ' The toolbar as the main window's display timer draws it from the status the start form reads.
+    Private Shared Function Offered(ByVal main As FiberView.frmMain, ByVal item As String) As Boolean
+        ReadStatus()
+        Run(main, "UpdateToolStrip")
+        Return DirectCast(Member(main, item), ToolStripItem).Enabled
+    End Function
+
+    ' Every laser but the TC build of style 129 and the VHP is offered Laser On in standby: the
+    ' Cased model (style 129, no TC name) goes on from the toolbar and off again, and Reset Alarm
+    ' reaches the laser, which answers the reset (0x05) by going back to off.
+    <Fact>
+    Public Sub ToolbarSwitchesTheLaserAndResetsIt()
+        Dim server As LaserServer = Connect("Cased", "I21ATOOLBAR")
+        Dim main As New FiberView.frmMain
+        For Each pair As Object() In {New Object() {"tsmbtnLaserStandby", 2}, New Object() {"tsmbtnLaserOn", 3},
+                                      New Object() {"tsmbtnLaserOff", 0}, New Object() {"tsmbtnLaserStandby", 2}}
+            Assert.True(WaitFor(Function() Offered(main, pair(0)), 5000), pair(0))
+            Click(main, pair(0))
+            Assert.True(WaitFor(Function() LaserState(server) = pair(1), 5000), pair(0))
+        Next
+        ' The simulated laser raises no alarm: one in the status the program holds offers the reset.
+        SetSetting("modAppDefs", "shoAlarmNum", "1")
+        Run(main, "UpdateToolStrip")
+        Click(main, "tsmbtnResetAlarm")
+        Assert.True(WaitFor(Function() LaserState(server) = 0, 5000))
+        main.Dispose()
+    End Sub
+End Class
