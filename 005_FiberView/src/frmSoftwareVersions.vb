@@ -404,10 +404,10 @@ Public Class frmSoftwareVersions
         Dim fileLocation As String
         Dim dispStrings() As String
 
-        Dim strSearchDir As String = Application.StartupPath + "\"
+        Dim strSearchDir As String = AppDomain.CurrentDomain.BaseDirectory
 
         Try
-            fileLocation = strSearchDir + fileName
+            fileLocation = IO.Path.Combine(strSearchDir, fileName)
             versionField = FileVersionInfo.GetVersionInfo(fileLocation).FileVersion
         Catch ex As Exception
             fileLocation = "-"
