@@ -43,7 +43,6 @@ Module SimulatedScreens
         Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "fv_" & serial & "_" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(IO.Path.Combine(folder, "Logs"))
         SetSetting("modAppDefs", "strApplicationFileFolder", folder)
-        ReadStatus()
         Return server
     End Function
 
@@ -79,8 +78,9 @@ Module SimulatedScreens
         Assert.InRange(button.Bounds.Right, 1, screen.ClientSize.Width)
     End Sub
 
-    ' Answers every modal window that opens (dialog, message box) with its button of the given text,
-    ' after typing the given text into its first text or file-name box; notes each window's type.
+    ' Answers every modal window that opens (dialog, message box) with its button of the given text
+    ' (or its first button), after typing the given text into its file-name box or first text box;
+    ' notes each window's type.
     Class Answerer
         Implements IDisposable
         Public ReadOnly Seen As New List(Of String)
@@ -92,8 +92,10 @@ Module SimulatedScreens
                                        For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso answered.Add(x)).ToList()
                                            Seen.Add(f.GetType().Name)
                                            Dim controls As List(Of Control) = AllControls(f)
-                                           If text IsNot Nothing Then controls.First(Function(c) TypeOf c Is TextBox OrElse c.GetType() Is GetType(ComboBox)).Text = text
-                                           Dim answer As Button = controls.OfType(Of Button).First(Function(b) b.Text = button)
+                                           Dim box As Control = If(controls.OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown), controls.FirstOrDefault(Function(c) TypeOf c Is TextBox))
+                                           If text IsNot Nothing Then box.Text = text
+                                           Dim buttons As List(Of Button) = controls.OfType(Of Button).ToList()
+                                           Dim answer As Button = If(buttons.FirstOrDefault(Function(b) b.Text = button), buttons.First())
                                            f.BeginInvoke(New Action(AddressOf answer.PerformClick))
                                        Next
                                    End Sub

@@ -1,0 +1,68 @@
+Imports PRIRIVIK
+Imports Xunit
+
+''' <summary>
+''' The Software and MCIF maintenance screens docked in the main window on the simulated laser
+''' (jobs 42 and 43): their icon-only toolbar buttons, the DLL versions, the saved report, a
+''' machine-interface function assigned and read back, and cancelled configuration files.
+''' </summary>
+Public Class MaintenanceScreensTests
+
+    <Fact>
+    Public Sub SoftwareVersionsListsTheDllsAndSavesTheReport()
+        Connect("Rack", "I21ASOFTWARE")
+        Dim screen As FiberView.frmSoftwareVersions = Docked(New FiberView.frmSoftwareVersions, New FiberView.frmMain)
+        AssertInView(screen, "tslbtnSave")
+        AssertInView(screen, "tslbtnPrint")
+        ' Rows 2 to 6 list the support DLLs with their versions, found in the folder the program runs from.
+        Dim list As ListView = Member(screen, "lvSoftwareVersions")
+        Assert.True(WaitFor(Function() list.Items(6).SubItems(3).Text <> "?", 5000))
+        Dim dlls() As String = {"PRIRIVIK", "FLSCTL2", "OBNENOR", "FLCONST2", "FLSIM2"}
+        For i As Integer = 0 To 4
+            Dim file As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, dlls(i) & ".dll")
+            Assert.Equal(file, list.Items(2 + i).SubItems(3).Text)
+            Assert.Equal(FileVersionInfo.GetVersionInfo(file).FileVersion, list.Items(2 + i).SubItems(2).Text)
+        Next
+        Dim report As String = Setting("modAppDefs", "strApplicationFileFolder") & "/Reports/versions.txt"
+        Using New Answerer("Save", report)
+            Click(screen, "tslbtnSave")
+        End Using
+        Assert.Contains(list.Items(2).SubItems(3).Text, IO.File.ReadAllText(report))
+        screen.Parent.Parent.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub McifFunctionReadsBackAndCancelWritesNoFile()
+        Dim server As LaserServer = Connect("Rack", "I21AMCIF")
+        Dim main As New FiberView.frmMain
+        Dim mcif As FiberView.frmMCIF = Docked(New FiberView.frmMCIF, main)
+        AssertInView(mcif, "tslbtnSave")
+        ' Cancel in the save and open dialogs writes no file (here or in the MCIF folder) and
+        ' reads none: nothing follows the dialogs.
+        Using dialogs As New Answerer("Cancel")
+            Click(mcif, "tsSaveConfig")
+            Click(mcif, "tsOpenConfig")
+            Assert.Equal({"DialogForm", "DialogForm"}, dialogs.Seen)
+        End Using
+        Assert.Empty(IO.Directory.GetFiles(Environment.CurrentDirectory, "MCIF*"))
+        Assert.Empty(IO.Directory.GetFiles(Setting("modAppDefs", "strApplicationFileFolder") & "/MCIF"))
+        ' A function assigned to input 1 with the laser off and saved shows on the screen opened
+        ' again, read from the laser.
+        Assert.True(WaitFor(Function()
+                                ReadStatus()
+                                Return Setting("modLaserDefs", "booLaserOFF")
+                            End Function, 5000))
+        Click(mcif, "tslbtnChangeConfig")
+        Dim input As ComboBox = Member(mcif, "cboInput1")
+        input.SelectedIndex = 6
+        Dim assigned As String = input.Text
+        Click(mcif, "tslbtnSave")
+        mcif.Parent.Parent.Dispose()
+        Dim again As FiberView.frmMCIF = Docked(New FiberView.frmMCIF, main)
+        Assert.True(WaitFor(Function()
+                                ReadStatus()
+                                Return DirectCast(Member(again, "cboInput1"), ComboBox).Text = assigned
+                            End Function, 10000), assigned)
+        again.Parent.Parent.Dispose()
+    End Sub
+End Class
