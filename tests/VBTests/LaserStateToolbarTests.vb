@@ -22,9 +22,10 @@ Public Class LaserStateToolbarTests
         Return DirectCast(Member(main, item), ToolStripItem).Enabled
     End Function
 
-    ' Every laser but the TC build of style 129 and the VHP is offered Laser On in standby: the
-    ' Cased model (style 129, no TC name) goes on from the toolbar and off again, and Reset Alarm
-    ' reaches the laser, which answers the reset (0x05) by going back to off.
+    ' Every laser but the TC build of style 129 (configuration 0 or 3) and the VHP is offered Laser
+    ' On in standby: the Cased model (style 129, named TC_Cased, configuration 2) goes on from the
+    ' toolbar and off again, and Reset Alarm reaches the laser, which answers the reset (0x05) by
+    ' going back to off.
     <Fact>
     Public Sub ToolbarSwitchesTheLaserAndResetsIt()
         Dim server As LaserServer = Connect("Cased", "I21ATOOLBAR")

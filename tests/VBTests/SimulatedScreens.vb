@@ -35,10 +35,8 @@ Module SimulatedScreens
         server.SerialConnection.ExecuteSingleCommunicationsTask("ReadVersionNumber,2,1,2")
         Assert.True(WaitFor(Function() server.LaserData.FLCC_DSP_Software(1).strVersion IsNot Nothing AndAlso server.LaserData.FLCC_DSP_Software(1).strVersion <> "0", 5000))
         FiberView.frmStart.LaserServerConnection = server
-        Dim spec As Object = Setting("modLaserDefs", "clsLaserSpec")
-        spec.byLaserStyle = server.LaserData.byLaserStyle
-        spec.strSerialNumber = serial
-        SetSetting("modLaserDefs", "strLaserName", model)
+        Run(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FiberView.frmStart)), "ReadConfigurationReport")
+        Setting("modLaserDefs", "clsLaserSpec").strSerialNumber = serial
         SetSetting("modAppDefs", "shoCurrentAccessLevel", CShort(3))
         Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "fv_" & serial & "_" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(IO.Path.Combine(folder, "Logs"))
