@@ -29,7 +29,7 @@ Public Class LogsScreenTests
         Next
         events.Close()
 
-        Dim logs As FiberView.frmLogs = Docked(New FiberView.frmLogs, New FiberView.frmMain)
+        Dim logs As FiberView.frmLogs = Docked(New FiberView.frmLogs)
         Assert.True(WaitFor(Function() Not DirectCast(Member(logs, "tmrLoadLogAfterFormDisplays"), Windows.Forms.Timer).Enabled, 5000))
         Click(logs, "tslbtnEvent")
         Click(logs, "tslbtnExpandLog")

@@ -1,4 +1,3 @@
-Imports PRIRIVIK
 Imports Xunit
 
 ''' <summary>
@@ -11,7 +10,7 @@ Public Class MaintenanceScreensTests
     <Fact>
     Public Sub SoftwareVersionsListsTheDllsAndSavesTheReport()
         Connect("Rack", "I21ASOFTWARE")
-        Dim screen As FiberView.frmSoftwareVersions = Docked(New FiberView.frmSoftwareVersions, New FiberView.frmMain)
+        Dim screen As FiberView.frmSoftwareVersions = Docked(New FiberView.frmSoftwareVersions)
         AssertInView(screen, "tslbtnSave")
         AssertInView(screen, "tslbtnPrint")
         ' Rows 2 to 6 list the support DLLs with their versions, found in the folder the program runs from.
@@ -33,9 +32,8 @@ Public Class MaintenanceScreensTests
 
     <Fact>
     Public Sub McifFunctionReadsBackAndCancelWritesNoFile()
-        Dim server As LaserServer = Connect("Rack", "I21AMCIF")
-        Dim main As New FiberView.frmMain
-        Dim mcif As FiberView.frmMCIF = Docked(New FiberView.frmMCIF, main)
+        Connect("Rack", "I21AMCIF")
+        Dim mcif As FiberView.frmMCIF = Docked(New FiberView.frmMCIF)
         AssertInView(mcif, "tslbtnSave")
         ' Cancel in the save and open dialogs writes no file (here or in the MCIF folder) and
         ' reads none: nothing follows the dialogs.
@@ -58,7 +56,7 @@ Public Class MaintenanceScreensTests
         Dim assigned As String = input.Text
         Click(mcif, "tslbtnSave")
         mcif.Parent.Parent.Dispose()
-        Dim again As FiberView.frmMCIF = Docked(New FiberView.frmMCIF, main)
+        Dim again As FiberView.frmMCIF = Docked(New FiberView.frmMCIF)
         Assert.True(WaitFor(Function()
                                 ReadStatus()
                                 Return DirectCast(Member(again, "cboInput1"), ComboBox).Text = assigned

@@ -28,6 +28,8 @@ Module SimulatedScreens
     ' The model connected as the start form's laser server at Maintenance level, under a serial and
     ' an application folder of the test's own (logs, reports and settings stay apart from other runs).
     Function Connect(ByVal model As String, ByVal serial As String) As LaserServer
+        ' The connection before it is closed, as the start form closes it before another.
+        FiberView.frmStart.LaserServerConnection?.SerialConnection.CloseConnection()
         Dim server As New LaserServer
         server.SerialConnection.StartSimulator(model, server)
         Assert.True(WaitFor(Function() server.LaserData.byLaserStyle <> 0, 10000))
@@ -50,9 +52,12 @@ Module SimulatedScreens
     End Sub
 
     ' The screen docked as frmMain docks it: borderless, the size of the main window's view panel.
-    Function Docked(Of T As Form)(ByVal screen As T, ByVal main As FiberView.frmMain) As T
+    Function Docked(Of T As Form)(ByVal screen As T) As T
         Dim host As New Form With {.ClientSize = New Size(800, 500)}
-        Dim panel As New Panel With {.Size = DirectCast(Member(main, "panMainView"), Control).Size}
+        Dim panel As New Panel
+        Using main As New FiberView.frmMain
+            panel.Size = DirectCast(Member(main, "panMainView"), Control).Size
+        End Using
         host.Controls.Add(panel)
         host.Show()
         screen.Size = panel.Size
@@ -109,8 +114,14 @@ Module SimulatedScreens
             Return all
         End Function
 
+        ' The answered windows are closed; they are disposed with the timer, so that no later test
+        ' finds them open.
         Sub Dispose() Implements IDisposable.Dispose
+            timer.Stop()
             timer.Dispose()
+            For Each f As Form In answered
+                f.Dispose()
+            Next
         End Sub
     End Class
 
