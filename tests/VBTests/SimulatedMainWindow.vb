@@ -1,0 +1,86 @@
+Imports Microsoft.Win32
+Imports Xunit
+
+' FiberView started as the user starts it and connected to a simulated laser through the start
+' form's Simulation button, for the tests of the jobs of its screens.
+Module SimulatedMainWindow
+
+    Friend ReadOnly FvAssembly As Reflection.Assembly = GetType(FiberView.frmMain).Assembly
+
+    ' A property of one of FiberView's modules (they are Friend).
+    Function FvModule(ByVal moduleName As String, ByVal name As String) As Reflection.PropertyInfo
+        Return FvAssembly.GetType("FiberView." & moduleName).GetProperty(name, AnyMember)
+    End Function
+
+    ' The main window on the simulated model picked from the start form's Simulation list, at
+    ' Maintenance level. The search's Ethernet stage broadcasts on every adapter: it is turned off
+    ' through the setting that frmStart's load reads, and the serial search is stopped.
+    Function MainWindowOnSimulator(ByVal model As String) As FiberView.frmMain
+        CloseFiberView()
+        Registry.CurrentUser.CreateSubKey(FiberViewClassLib.clsBrandingStrings.SoftwareSubKey & "Config").SetValue("SearchEthernetEnabled", False)
+        ' My.Application.Info as in the program, whose folder holds the status view's font.
+        Dim app As Object = FvAssembly.GetType("FiberView.My.MyProject").GetProperty("Application", AnyMember).GetValue(Nothing)
+        GetType(ApplicationServices.ApplicationBase).GetField("m_AssemblyInfo", AnyMember).SetValue(app, New ApplicationServices.AssemblyInfo(FvAssembly))
+        Dim start As FiberView.frmStart = FvAssembly.GetType("FiberView.My.MyProject").GetProperty("Forms", AnyMember).GetValue(Nothing).frmStart
+        start.Show()
+        DirectCast(Member(start, "btnStopLaserSearch"), Button).PerformClick()
+        Dim simulation As Button = Member(start, "btnSimulation")
+        Assert.True(WaitFor(Function() simulation.Enabled, 20000))
+        Dim pick As New Timer With {.Interval = 100}
+        AddHandler pick.Tick, Sub()
+                                  For Each f As Form In Application.OpenForms.OfType(Of FiberView.frmSimulationSelection).ToList()
+                                      For Each item As ListViewItem In DirectCast(Member(f, "lstViewSimLaser"), ListView).Items
+                                          item.Selected = item.Text = model
+                                      Next
+                                  Next
+                              End Sub
+        pick.Start()
+        simulation.PerformClick()
+        pick.Dispose()
+        Assert.True(WaitFor(Function() Application.OpenForms.OfType(Of FiberView.frmMain).Any(), 30000), model)
+        FvModule("modAppDefs", "shoCurrentAccessLevel").SetValue(Nothing, CShort(3))
+        Return Application.OpenForms.OfType(Of FiberView.frmMain).Single()
+    End Function
+
+    ' Closes every window of FiberView and its laser connection. Several forms (frmMain among
+    ' them) have no Dispose of their components, so their timers are disposed here. The main
+    ' window's closing ends the application (Application.Exit, which ends the next modal loop): a
+    ' modal window that closes itself once shown takes that end, so that later dialogs run.
+    Sub CloseFiberView()
+        FiberView.frmStart.LaserServerConnection?.SerialConnection.CloseConnection()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Namespace = "FiberView").ToList()
+            DirectCast(f.GetType().GetField("components", AnyMember)?.GetValue(f), IDisposable)?.Dispose()
+            f.Dispose()
+        Next
+        Using drain As New Form With {.ShowInTaskbar = False}, closer As New Timer With {.Interval = 200, .Enabled = True}
+            AddHandler closer.Tick, Sub() drain.Close()
+            drain.ShowDialog()
+        End Using
+    End Sub
+
+    ' Answers the dialogs that open until the returned timer is disposed: a file dialog takes the
+    ' file name given, a message box Yes (or OK).
+    Function AnswerDialogs(ByVal fileName As String) As IDisposable
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.Visible).ToList()
+                                       Select Case f.GetType().Name
+                                           Case "DialogForm"
+                                               Dim dialog As Object = Member(f, "owner")
+                                               DirectCast(Member(dialog, "fileNameComboBox"), ComboBox).Text = fileName
+                                               DirectCast(Member(dialog, "openSaveButton"), Button).PerformClick()
+                                           Case "MessageBoxForm"
+                                               f.DialogResult = If(f.AcceptButton?.DialogResult = DialogResult.OK, DialogResult.OK, DialogResult.Yes)
+                                       End Select
+                                   Next
+                               End Sub
+        timer.Start()
+        Return timer
+    End Function
+
+    ' The simulated laser's state (013's Laser) that the program is connected to.
+    Function SimulatedLaserState() As Object
+        Return Member(Member(Member(FiberView.frmStart.LaserServerConnection.SerialConnection.GetCommsController, "MINETRODLL"), "simLaser"), "laser")
+    End Function
+
+End Module
