@@ -13,7 +13,7 @@ Module SimulatedMainWindow
     End Function
 
     ' The main window on the simulated model picked from the start form's Simulation list, at
-    ' Maintenance level. The search's Ethernet stage broadcasts on every adapter: it is turned off
+    ' Maintenance level (Nothing when the display mode opens the tray window instead). The search's Ethernet stage broadcasts on every adapter: it is turned off
     ' through the setting that frmStart's load reads, and the serial search is stopped.
     Function MainWindowOnSimulator(ByVal model As String) As FiberView.frmMain
         CloseFiberView()
@@ -37,16 +37,20 @@ Module SimulatedMainWindow
         pick.Start()
         simulation.PerformClick()
         pick.Dispose()
-        Assert.True(WaitFor(Function() Application.OpenForms.OfType(Of FiberView.frmMain).Any(), 30000), model)
+        Assert.True(WaitFor(Function() Application.OpenForms.OfType(Of FiberView.frmMain).Any() OrElse Application.OpenForms.Cast(Of Form).Any(Function(f) f.Name = "frmSysTray"), 30000), model)
         FvModule("modAppDefs", "shoCurrentAccessLevel").SetValue(Nothing, CShort(3))
-        Return Application.OpenForms.OfType(Of FiberView.frmMain).Single()
+        Return Application.OpenForms.OfType(Of FiberView.frmMain).SingleOrDefault()
     End Function
 
-    ' Closes every window of FiberView and its laser connection. Several forms (frmMain among
-    ' them) have no Dispose of their components, so their timers are disposed here. The main
+    ' Closes every window of FiberView and its laser connection; the start form no longer hears the
+    ' laser events of a later connection. Several forms (frmMain among them) have no Dispose of
+    ' their components, so their timers are disposed here. The main
     ' window's closing ends the application (Application.Exit, which ends the next modal loop): a
     ' modal window that closes itself once shown takes that end, so that later dialogs run.
     Sub CloseFiberView()
+        For Each start As FiberView.frmStart In Application.OpenForms.OfType(Of FiberView.frmStart).ToList()
+            FiberView.frmStart.LaserServerConnection?.CancelNotify(start.LaserServerEvents)
+        Next
         FiberView.frmStart.LaserServerConnection?.SerialConnection.CloseConnection()
         For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Namespace = "FiberView").ToList()
             DirectCast(f.GetType().GetField("components", AnyMember)?.GetValue(f), IDisposable)?.Dispose()
