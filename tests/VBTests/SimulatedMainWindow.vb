@@ -7,6 +7,17 @@ Module SimulatedMainWindow
 
     Friend ReadOnly FvAssembly As Reflection.Assembly = GetType(FiberView.frmMain).Assembly
 
+    ' A message box that no step of a test answers (a read that timed out when a job fails) is
+    ' closed after a few seconds, so that the test goes on to fail instead of waiting for ever.
+    Private WithEvents StuckDialogs As New Timer With {.Interval = 3000}
+    Private ReadOnly Seen As New HashSet(Of Form)
+
+    Private Sub StuckDialogs_Tick() Handles StuckDialogs.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.GetType().Name = "MessageBoxForm").ToList()
+            If Not Seen.Add(f) Then f.DialogResult = DialogResult.Cancel
+        Next
+    End Sub
+
     ' A property of one of FiberView's modules (they are Friend).
     Function FvModule(ByVal moduleName As String, ByVal name As String) As Reflection.PropertyInfo
         Return FvAssembly.GetType("FiberView." & moduleName).GetProperty(name, AnyMember)
@@ -39,6 +50,7 @@ Module SimulatedMainWindow
         pick.Dispose()
         Assert.True(WaitFor(Function() Application.OpenForms.OfType(Of FiberView.frmMain).Any() OrElse Application.OpenForms.Cast(Of Form).Any(Function(f) f.Name = "frmSysTray"), 30000), model)
         FvModule("modAppDefs", "shoCurrentAccessLevel").SetValue(Nothing, CShort(3))
+        StuckDialogs.Start()
         Return Application.OpenForms.OfType(Of FiberView.frmMain).SingleOrDefault()
     End Function
 
@@ -56,6 +68,8 @@ Module SimulatedMainWindow
             DirectCast(f.GetType().GetField("components", AnyMember)?.GetValue(f), IDisposable)?.Dispose()
             f.Dispose()
         Next
+        StuckDialogs.Stop()
+        Seen.Clear()
         Using drain As New Form With {.ShowInTaskbar = False}, closer As New Timer With {.Interval = 200, .Enabled = True}
             AddHandler closer.Tick, Sub() drain.Close()
             drain.ShowDialog()
