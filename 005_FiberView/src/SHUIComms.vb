@@ -7,7 +7,6 @@
 Public Class SHUIComms
 
     Private Const cDelimiter As Char = ","c
-    Private Const cNumberOfParameterSets As Integer = 50
 
     Public byTransferringCycleNumber As Byte
     Public processCycleTransferFailed As Boolean
@@ -65,18 +64,12 @@ Public Class SHUIComms
     End Sub
 
     ''' <summary>
-    ''' The parameter set most recently read back from the laser (the latest datLastUpdated of sets
-    ''' 1 to 50), as "set number,name,shape ID,mean power,peak power,energy,mean current,peak
-    ''' current,width,frequency,ramp up,ramp down".
+    ''' The parameter set SHUI asked for, as read back from the laser, as "set number,name,shape
+    ''' ID,mean power,peak power,energy,mean current,peak current,width,frequency,ramp up,ramp down".
     ''' </summary>
-    Public Function SendParameterSetDataToShui() As String
-        Dim bytLatestSet As Byte = 1
-        For bytSet As Byte = 2 To cNumberOfParameterSets
-            If frmStart.LaserServerConnection.LaserData.clsParameterSetData(bytSet).datLastUpdated > frmStart.LaserServerConnection.LaserData.clsParameterSetData(bytLatestSet).datLastUpdated Then bytLatestSet = bytSet
-        Next
-
-        With clsParameterSetData(bytLatestSet)
-            Return String.Join(cDelimiter, New String() {bytLatestSet.ToString, Convert.ToString(.clsSaveName.objActual), _
+    Public Function SendParameterSetDataToShui(ByVal bytSet As Byte) As String
+        With clsParameterSetData(bytSet)
+            Return String.Join(cDelimiter, New String() {bytSet.ToString, Convert.ToString(.clsSaveName.objActual), _
                 Convert.ToString(.clsShapeLibraryID.objActual), Convert.ToString(.clsMeanPowerTarget.objActual), _
                 Convert.ToString(.clsPeakPowerTarget.objActual), Convert.ToString(.clsEnergyTarget.objActual), _
                 Convert.ToString(.clsMeanCurrentDemand.objActual), Convert.ToString(.clsPeakCurrentDemand.objActual), _

@@ -250,7 +250,7 @@ Partial Public Class frmMain
         If (timeChange.Seconds > 0 Or timeChange.Minutes > 0) Then
             frmStart.ReadParameterSetStatus((parameterIndex))
             readParameterSet = False
-            parameterSetData = shuiCommunications.SendParameterSetDataToShui()
+            parameterSetData = shuiCommunications.SendParameterSetDataToShui(parameterIndex)
 
         End If
 
