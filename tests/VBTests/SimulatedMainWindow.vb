@@ -7,8 +7,9 @@ Module SimulatedMainWindow
 
     Friend ReadOnly FvAssembly As Reflection.Assembly = GetType(FiberView.frmMain).Assembly
 
-    ' A message box that no step of a test answers (a read that timed out when a job fails) is
-    ' closed after a few seconds, so that the test goes on to fail instead of waiting for ever.
+    ' A message box that no step of a test answers (a read that timed out when a job fails, or the
+    ' lost-connection message of a window's timer that outlives its test) is closed after a few
+    ' seconds, so that the tests go on instead of waiting for ever. It runs from the first start.
     Private WithEvents StuckDialogs As New Timer With {.Interval = 3000}
     Private ReadOnly Seen As New HashSet(Of Form)
 
@@ -68,8 +69,6 @@ Module SimulatedMainWindow
             DirectCast(f.GetType().GetField("components", AnyMember)?.GetValue(f), IDisposable)?.Dispose()
             f.Dispose()
         Next
-        StuckDialogs.Stop()
-        Seen.Clear()
         Using drain As New Form With {.ShowInTaskbar = False}, closer As New Timer With {.Interval = 200, .Enabled = True}
             AddHandler closer.Tick, Sub() drain.Close()
             drain.ShowDialog()

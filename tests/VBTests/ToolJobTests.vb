@@ -83,9 +83,12 @@ Public Class ToolJobTests
         Dim laser As Object = SimulatedLaserState()
         Click(main, "msmConfiguration_Laser")
         Dim settings As FiberView.frmLaserSettings = Opened(Of FiberView.frmLaserSettings)()
+        Dim tree As TreeView = Member(settings, "trvLaserSettings")
+        tree.SelectedNode = tree.Nodes("tv1PointingDiode")
         DirectCast(Member(settings, "nudPDBrightness"), NumericUpDown).Value = 60
         Assert.True(WaitFor(Function() laser.AlignmentBrightness = 60, 5000))
         Dim state As Label = Member(settings, "lblCurrentSolenoidState")
+        tree.SelectedNode = tree.Nodes("tv1SolenoidSettings")
         Assert.True(WaitFor(Function() DirectCast(Member(settings, "btnOpenSolenoid"), Button).Enabled, 10000))
         DirectCast(Member(settings, "btnOpenSolenoid"), Button).PerformClick()
         Assert.True(WaitFor(Function() state.Text.Contains(Global.My.Resources.FiberViewResource.rs_Open), 10000), state.Text)
@@ -93,7 +96,7 @@ Public Class ToolJobTests
         DirectCast(Member(settings, "numUpDnSolenoidSetPoint"), NumericUpDown).Value = 23.5D
         DirectCast(Member(settings, "btnUpdateSetPoint"), Button).PerformClick()
         Assert.True(WaitFor(Function() laser.SolenoidSetPoint = 235, 5000))
-        settings.Dispose()
+        settings.Close()
         ' A new window reads the brightness back from the laser.
         Click(main, "msmConfiguration_Laser")
         settings = Opened(Of FiberView.frmLaserSettings)()
@@ -169,38 +172,57 @@ Public Class ToolJobTests
     ' back with what the laser holds.
     <Fact>
     Public Sub RemoteControlCommandsTheLaserAndReadsAParameterSet()
-        Dim main As FiberView.frmMain = MainWindowOnSimulator("Cased")
+        Dim main As FiberView.frmMain = MainWindowOnSimulator("JK200FL")
         Dim laser As Object = SimulatedLaserState()
         laser.ParameterSets(4).MeanCurrentDemand = New Byte() {1, 44}
-        ' Tools > Scan Head Interface opens the remoting channel (and says the program is missing).
-        Using AnswerDialogs("")
-            Click(main, "tsmbtnScanner")
-        End Using
-        Dim port As Integer = Member(main, "remotingControl").PortNumber
-        Dim remote As FiberView.LaserControlByRemoting.RemoteLaserControl = Activator.GetObject(GetType(FiberView.LaserControlByRemoting.RemoteLaserControl), "tcp://localhost:" & port & "/" & FiberView.LaserControlByRemoting.RemoteObjectUri)
-        Dim remoteCall As Func(Of Func(Of Object), Object) = Function(request)
-                                                            Dim task As Threading.Tasks.Task(Of Object) = Threading.Tasks.Task.Run(request)
-                                                            Assert.True(WaitFor(Function() task.IsCompleted, 10000))
-                                                            Return task.Result
-                                                        End Function
-        Assert.True(remoteCall(Function() remote.IsFiberViewReady()))
-        remoteCall(Function()
-                 remote.SendLaserCommand("Standby")
-                 Return Nothing
-             End Function)
-        Assert.True(WaitFor(Function() laser.LaserState = 2, 5000))
-        remoteCall(Function()
-                 remote.SetParameterIndex(4)
-                 Return Nothing
-             End Function)
-        Dim parameterSet As String = ""
-        Assert.True(WaitFor(Function()
-                                parameterSet = remoteCall(Function() remote.GetParameterSet(4))
-                                Return parameterSet <> ""
-                            End Function, 10000))
-        ' Set number, name, shape, targets, then the mean current demand (tenths on the laser).
-        Assert.Equal("4", parameterSet.Split(","c)(0))
-        Assert.Equal("30", parameterSet.Split(","c)(6))
+        ' Configuration > Laser > Beam Delivery Scanner: Scanner Fitted, Set. Tools > Scan Head
+        ' Interface then opens the remoting channel (and says the scan-head program is missing).
+        Click(main, "msmConfiguration_Laser")
+        Dim settings As FiberView.frmLaserSettings = Opened(Of FiberView.frmLaserSettings)()
+        Dim tree As TreeView = Member(settings, "trvLaserSettings")
+        tree.SelectedNode = tree.Nodes("tv1BeamDelivery_Scanner")
+        DirectCast(Member(settings, "chkScannerFitted"), CheckBox).Checked = True
+        DirectCast(Member(settings, "btnSaveScannerSettings"), Button).PerformClick()
+        settings.Close()
+        Try
+            Dim scanHead As ToolStripItem = Member(main, "msmTools_ScanHeadInterface")
+            Assert.True(WaitFor(Function() scanHead.Available, 3000))
+            Using AnswerDialogs("")
+                scanHead.PerformClick()
+            End Using
+            Dim port As Integer = Member(main, "remotingControl").PortNumber
+            Dim remote As FiberView.LaserControlByRemoting.RemoteLaserControl = Activator.GetObject(GetType(FiberView.LaserControlByRemoting.RemoteLaserControl), "tcp://localhost:" & port & "/" & FiberView.LaserControlByRemoting.RemoteObjectUri)
+            Dim remoteCall As Func(Of Func(Of Object), Object) = Function(request)
+                                                                Dim task As Threading.Tasks.Task(Of Object) = Threading.Tasks.Task.Run(request)
+                                                                Assert.True(WaitFor(Function() task.IsCompleted, 10000))
+                                                                Return task.Result
+                                                            End Function
+            Assert.True(remoteCall(Function() remote.IsFiberViewReady()))
+            remoteCall(Function()
+                     remote.SendLaserCommand("Standby")
+                     Return Nothing
+                 End Function)
+            Assert.True(WaitFor(Function() laser.LaserState = 2, 5000))
+            remoteCall(Function()
+                     remote.SetParameterIndex(4)
+                     Return Nothing
+                 End Function)
+            Dim parameterSet As String = ""
+            Assert.True(WaitFor(Function()
+                                    parameterSet = remoteCall(Function() remote.GetParameterSet(4))
+                                    Return parameterSet <> ""
+                                End Function, 10000))
+            ' Set number, name, shape, targets, then the mean current demand as the laser holds it. The
+            ' set asked for comes back, also once FiberView has read the active set 1 again since.
+            For Each attempt As Integer In {1, 2}
+                Assert.Equal("4", parameterSet.Split(","c)(0))
+                Assert.Equal("300", parameterSet.Split(","c)(6))
+                WaitFor(Function() False, 1500)
+                parameterSet = remoteCall(Function() remote.GetParameterSet(4))
+            Next
+        Finally
+            Registry.SetValue(FiberViewClassLib.clsBrandingStrings.BaseCurrentUserKey & laser.SerialNumber & "\Config", "ScannerFitted", False)
+        End Try
     End Sub
 
 End Class
