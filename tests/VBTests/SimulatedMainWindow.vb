@@ -7,15 +7,16 @@ Module SimulatedMainWindow
 
     Friend ReadOnly FvAssembly As Reflection.Assembly = GetType(FiberView.frmMain).Assembly
 
-    ' A message box that no step of a test answers (a read that timed out when a job fails, or the
-    ' lost-connection message of a window's timer that outlives its test) is closed after a few
-    ' seconds, so that the tests go on instead of waiting for ever. It runs from the first start.
+    ' A message box that no step of a test answers gets its default button after a few seconds, so
+    ' that the tests go on instead of waiting for ever: a read that timed out when a job fails, or
+    ' a window's closing question asked inside a form timer's tick (Mono does not run that timer
+    ' again until the tick ends). It runs from the first start on.
     Private WithEvents StuckDialogs As New Timer With {.Interval = 3000}
     Private ReadOnly Seen As New HashSet(Of Form)
 
     Private Sub StuckDialogs_Tick() Handles StuckDialogs.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.GetType().Name = "MessageBoxForm").ToList()
-            If Not Seen.Add(f) Then f.DialogResult = DialogResult.Cancel
+            If Not Seen.Add(f) Then f.DialogResult = If(f.AcceptButton?.DialogResult, DialogResult.Cancel)
         Next
     End Sub
 
@@ -28,6 +29,17 @@ Module SimulatedMainWindow
     ' Maintenance level (Nothing when the display mode opens the tray window instead). The search's Ethernet stage broadcasts on every adapter: it is turned off
     ' through the setting that frmStart's load reads, and the serial search is stopped.
     Function MainWindowOnSimulator(ByVal model As String) As FiberView.frmMain
+        ' A laser that another test connected without the start form can leave the comms form
+        ' reporting a connection at once, before the new laser's configuration (serial number) is
+        ' read: the start is then made again.
+        For attempt As Integer = 1 To 2
+            Dim main As FiberView.frmMain = StartOnSimulator(model)
+            If CStr(FvModule("modLaserDefs", "clsLaserSpec").GetValue(Nothing).strSerialNumber) <> "" Then Return main
+        Next
+        Throw New Xunit.Sdk.XunitException("no serial number read from the simulated " & model)
+    End Function
+
+    Private Function StartOnSimulator(ByVal model As String) As FiberView.frmMain
         CloseFiberView()
         Registry.CurrentUser.CreateSubKey(FiberViewClassLib.clsBrandingStrings.SoftwareSubKey & "Config").SetValue("SearchEthernetEnabled", False)
         ' My.Application.Info as in the program, whose folder holds the status view's font.
@@ -49,10 +61,10 @@ Module SimulatedMainWindow
         pick.Start()
         simulation.PerformClick()
         pick.Dispose()
-        Assert.True(WaitFor(Function() Application.OpenForms.OfType(Of FiberView.frmMain).Any() OrElse Application.OpenForms.Cast(Of Form).Any(Function(f) f.Name = "frmSysTray"), 30000), model)
+        Assert.True(WaitFor(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.Visible AndAlso (TypeOf f Is FiberView.frmMain OrElse f.Name = "frmSysTray")), 30000), model)
         FvModule("modAppDefs", "shoCurrentAccessLevel").SetValue(Nothing, CShort(3))
         StuckDialogs.Start()
-        Return Application.OpenForms.OfType(Of FiberView.frmMain).SingleOrDefault()
+        Return Application.OpenForms.OfType(Of FiberView.frmMain).SingleOrDefault(Function(f) f.Visible)
     End Function
 
     ' Closes every window of FiberView and its laser connection; the start form no longer hears the
@@ -65,6 +77,8 @@ Module SimulatedMainWindow
             FiberView.frmStart.LaserServerConnection?.CancelNotify(start.LaserServerEvents)
         Next
         FiberView.frmStart.LaserServerConnection?.SerialConnection.CloseConnection()
+        ' The start form makes its own laser server when it loads, as at the program's start.
+        FiberView.frmStart.LaserServerConnection = Nothing
         For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Namespace = "FiberView").ToList()
             DirectCast(f.GetType().GetField("components", AnyMember)?.GetValue(f), IDisposable)?.Dispose()
             f.Dispose()
