@@ -75,13 +75,11 @@ Partial Public Class frmStart
                 shoWarningNumbers(i + 1) = strSplit(i)
             Next i
 
-            ' In simulator mode only the power is simulated, and only for percentage-based lasers.
-            ' The energy values are left untouched.
-            If booSimulatorOn Then
-                If clsLaserSpec.booPowerInPercentage = True Then
-                    SimulateLaserPower()
-                End If
-            Else 'NOT SIMULATOR
+            ' In simulator mode the power of a percentage-based laser is simulated here and its
+            ' energy values are left untouched; any other laser reports them as a laser does.
+            If booSimulatorOn And clsLaserSpec.booPowerInPercentage = True Then
+                SimulateLaserPower()
+            Else 'NOT SIMULATED
                 ' Only power goes through getLaserPower. The two pulse energies are copied as
                 ' reported.
                 clsLaserPower.objActual = getLaserPower(objData(LaserConstants.StatusReportArrayIndexes.LaserPower))

@@ -682,8 +682,9 @@ Public Class frmStatusViewAdvanced
 
     Private Sub UpdatePowerDisplay()
 
-        ' The simulator runs first, so the simulated value is shown in the same call.
-        If booSimulatorOn Then
+        ' The simulator runs first, so the simulated value is shown in the same call; as in
+        ' ReadVariableStatus, only a percentage-based laser's power is simulated.
+        If booSimulatorOn And clsLaserSpec.booPowerInPercentage Then
             SimulateLaserPower()
         End If
 

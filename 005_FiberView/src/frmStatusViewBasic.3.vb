@@ -513,7 +513,7 @@ Partial Public Class frmStatusViewBasic
     ''' </summary>
     Private Sub UpdatePowerDisplay()
 
-        If booSimulatorOn Then
+        If booSimulatorOn And clsLaserSpec.booPowerInPercentage Then
             SimulateLaserPower()
         End If
 

@@ -90,11 +90,11 @@ Partial Class frmTempCompConfig
         'lblTempCompVal
         '
         Me.lblTempCompVal.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom), System.Windows.Forms.AnchorStyles)
-        Me.lblTempCompVal.AutoSize = True
+        Me.lblTempCompVal.AutoSize = False
         Me.lblTempCompVal.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblTempCompVal.Location = New System.Drawing.Point(407, 0)
         Me.lblTempCompVal.Name = "lblTempCompVal"
-        Me.lblTempCompVal.Size = New System.Drawing.Size(62, 15)
+        Me.lblTempCompVal.Size = New System.Drawing.Size(62, 20)
         Me.lblTempCompVal.TabIndex = 2
         Me.lblTempCompVal.Text = "DISABLED"
         Me.lblTempCompVal.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -172,7 +172,7 @@ Partial Class frmTempCompConfig
         Me.LblPowerCalOffset.Location = New System.Drawing.Point(370, 3)
         Me.LblPowerCalOffset.Margin = New System.Windows.Forms.Padding(3)
         Me.LblPowerCalOffset.Name = "LblPowerCalOffset"
-        Me.LblPowerCalOffset.Padding = New System.Windows.Forms.Padding(0, 3, 13, 3)
+        Me.LblPowerCalOffset.Padding = New System.Windows.Forms.Padding(0, 0, 13, 0)
         Me.LblPowerCalOffset.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.LblPowerCalOffset.Size = New System.Drawing.Size(65, 20)
         Me.LblPowerCalOffset.TabIndex = 11
@@ -228,7 +228,7 @@ Partial Class frmTempCompConfig
         Me.lblUserSimmerVal.Location = New System.Drawing.Point(369, 3)
         Me.lblUserSimmerVal.Margin = New System.Windows.Forms.Padding(3)
         Me.lblUserSimmerVal.Name = "lblUserSimmerVal"
-        Me.lblUserSimmerVal.Padding = New System.Windows.Forms.Padding(0, 3, 13, 3)
+        Me.lblUserSimmerVal.Padding = New System.Windows.Forms.Padding(0, 0, 13, 0)
         Me.lblUserSimmerVal.Size = New System.Drawing.Size(65, 20)
         Me.lblUserSimmerVal.TabIndex = 6
         Me.lblUserSimmerVal.Text = "5.5"
@@ -275,7 +275,7 @@ Partial Class frmTempCompConfig
         Me.lbl_HighestTemp.Location = New System.Drawing.Point(370, 3)
         Me.lbl_HighestTemp.Margin = New System.Windows.Forms.Padding(3)
         Me.lbl_HighestTemp.Name = "lbl_HighestTemp"
-        Me.lbl_HighestTemp.Padding = New System.Windows.Forms.Padding(0, 3, 3, 3)
+        Me.lbl_HighestTemp.Padding = New System.Windows.Forms.Padding(0, 0, 3, 0)
         Me.lbl_HighestTemp.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lbl_HighestTemp.Size = New System.Drawing.Size(65, 20)
         Me.lbl_HighestTemp.TabIndex = 14

@@ -165,7 +165,10 @@ namespace LaserSimulator
         }
 
         /// <summary>
-        /// Runs the on-time counters (minutes) and the output power from the laser state.
+        /// Runs the on-time counters (minutes) and the output power from the laser state: while on,
+        /// the power follows the active set's mean current demand (A x 100) along the diode
+        /// calibration line (gradient W/A and intercept W, both x 100), in the units FiberView reads
+        /// for the style (watts for 0x81, tenths of a watt for the others).
         /// </summary>
         void Tick()
         {
@@ -180,18 +183,20 @@ namespace LaserSimulator
             laser.SystemOnTime = laser.sysStartTime + (int)(systemSeconds / 60);
             laser.LaserOnTime = laser.lasStartTime + (int)(laserSeconds / 60);
             laser.DiodeOnTime = laser.dioStartTime + (int)(diodeSeconds / 60);
-            laser.LaserPower = laser.LaserState == 3 ? Get2(ActiveSet.MeanPowerTarget, 0) : 0;
+            laser.LaserPower = laser.LaserState == 3 ? Math.Max(0, (laser.DiodeCalibrationGraphGradient * Get2(ActiveSet.MeanCurrentDemand, 0) / 100
+                + laser.DiodeCalibrationGraphYAxisIntercept) / (laser.LaserStyle == 0x81 ? 100 : 10)) : 0;
         }
 
         /// <summary>
-        /// Adds an entry to the 60-entry event log at LogPointer and moves the pointer on.
+        /// Adds an entry to the 60-entry event log at LogPointer and moves the pointer on. The state
+        /// is logged as the flag frmEventLogs reads: 1 off, 2 starting, 4 standby, 8 on.
         /// </summary>
         void LogEvent(int code)
         {
             DateTime now = DateTime.Now;
             List<byte> entry = new List<byte> { (byte)now.Minute, (byte)now.Hour, (byte)now.Day, (byte)now.Month, (byte)(now.Year % 100) };
             entry.AddRange(B2(code));
-            entry.Add(laser.LaserState);
+            entry.Add((byte)(1 << laser.LaserState));
             entry.AddRange(B2(laser.ActiveParamSet));
             int slot = laser.LogPointer < 1 || laser.LogPointer > 60 ? 1 : laser.LogPointer;
             eventLog[slot] = entry.ToArray();
@@ -424,7 +429,7 @@ namespace LaserSimulator
                         byte[] value = Part(d, 0, 4);
                         if (h2 == 5) laser.CalibrationFactor = value;
                         else if (h2 == 6) laser.CalibrationOffset = value;
-                        else if (h2 == 13) laser.TemperaureCompensation = value;
+                        else if (h2 == 13) laser.TemperaureCompensation = PulseToSimmer() ? value : value.Select(n => (byte)(n + SimmerBase())).ToArray();
                         else store["248," + h0 + "," + h1 + "," + h2] = value;
                         break;
                     }
@@ -686,11 +691,16 @@ namespace LaserSimulator
             return Encoding.ASCII.GetBytes(item >= 1 && item <= 6 ? versions[item - 1] ?? "" : "");
         }
 
+        /// <summary>
+        /// Zone 1 parameters 1 (primary user, 255 FiberView) and 2 (lockout) set bits 1 and 0 of the
+        /// primary comms status that the zone status reports; the lock status, which opens the
+        /// interlocks, is not theirs.
+        /// </summary>
         void SetDiscrete(byte zone, byte index, byte parameter, byte value)
         {
-            int bit = 1 << (index & 7);
-            if (zone == 1 && parameter == 1) laser.PrimaryStatus = value;
-            else if (zone == 1 && parameter == 2) laser.LockStatus = value;
+            int bit = 1 << (index & 7), flag = parameter == 1 ? 2 : 1;
+            if (zone == 1 && (parameter == 1 || parameter == 2))
+                laser.PrimaryCommsChannelStatus = (byte)(laser.PrimaryCommsChannelStatus & ~flag | Bit(value != 0, flag));
             else if (zone == 3) laser.LaserModulatorEnabled = (byte)(value > 0 ? laser.LaserModulatorEnabled | bit : laser.LaserModulatorEnabled & ~bit);
             else if (zone == 4 && parameter == 1) laser.AlignmentBrightnessTimeoutDisable = value;
             else if (zone == 7 && parameter == 1) laser.PsuEnableState = value;
@@ -700,14 +710,29 @@ namespace LaserSimulator
 
         byte ReadDiscrete(byte zone, byte index, byte parameter, string key)
         {
-            int bit = 1 << (index & 7);
-            if (zone == 1 && parameter == 1) return laser.PrimaryStatus;
-            if (zone == 1 && parameter == 2) return laser.LockStatus;
+            int bit = 1 << (index & 7), flag = parameter == 1 ? 2 : 1;
+            if (zone == 1 && (parameter == 1 || parameter == 2)) return (byte)Bit((laser.PrimaryCommsChannelStatus & flag) != 0, 255);
             if (zone == 3) return (byte)Bit((laser.LaserModulatorEnabled & bit) != 0, 1);
             if (zone == 4 && parameter == 1) return laser.AlignmentBrightnessTimeoutDisable;
             if (zone == 7 && parameter == 1) return laser.PsuEnableState;
             if (zone == 8 && parameter == 1) return (byte)Bit((laser.LaserModuleEnabled & bit) != 0, 1);
             return Stored(key, 1)[0];
+        }
+
+        /// <summary>
+        /// Firmware 9A7 and later keep the temperature compensation points as the pulse numbers
+        /// (0-19) FiberView sends; earlier firmware keeps them as simmer levels in tenths, from
+        /// 5.8 % (8.0 % on a "-006" laser) up.
+        /// </summary>
+        bool PulseToSimmer()
+        {
+            string version = laser.DspVersion ?? "";
+            return string.CompareOrdinal(version.Substring(Math.Max(0, version.Length - 3)), "9A7") >= 0;
+        }
+
+        int SimmerBase()
+        {
+            return (laser.LaserType ?? "").Contains("-006") ? 80 : 58;
         }
 
         /// <summary>

@@ -86,7 +86,8 @@ public class SimLaserTests
         Send(sim, 0x02);
         byte[] status = Send(sim, 0x69, 1, 1);
         Assert.Equal(7, status[21]);
-        Assert.Equal(Get2(data, 18), Get2(status, 9));
+        // The set's mean current (bytes 24-25) drives the power along Cased's 0.02 W/A, -0.01 W line.
+        Assert.Equal((2 * Get2(data, 24) / 100 - 1) / 100, Get2(status, 9));
     }
 
     [Fact]
@@ -116,7 +117,7 @@ public class SimLaserTests
         Assert.Equal(new byte[] { 1, 0xA6, 0, 2, 1 }, log.Take(5));
         Assert.Equal(System.DateTime.Now.Year % 100, log[9]);
         Assert.Equal(2, Get2(log, 10));
-        Assert.Equal(3, log[12]);
+        Assert.Equal(8, log[12]);
     }
 
     [Fact]

@@ -1,0 +1,189 @@
+Imports System.IO
+Imports System.Reflection
+Imports PRIRIVIK
+Imports Xunit
+Imports Res = My.Resources.FiberViewResource
+
+''' <summary>
+''' Jobs that rest on what the simulated laser answers (issue 19): the power test, the controller
+''' event log, lockout and primary user, temperature compensation.
+''' </summary>
+Public Class SimulatedLaserJobTests
+
+    Private Shared ReadOnly Fv As Assembly = GetType(FiberView.frmStart).Assembly
+
+    Friend Shared Function Prop(ByVal moduleName As String, ByVal name As String) As PropertyInfo
+        Return Fv.GetType("FiberView." & moduleName).GetProperty(name, AnyMember)
+    End Function
+
+    ' The start form the program runs (its default instance).
+    Friend Shared Function Start() As Object
+        Return Prop("My.MyProject", "Forms").GetValue(Nothing).frmStart
+    End Function
+
+    ' A simulated laser of the model, connected as the start form connects one: scheduler and zone
+    ' status started, limits, configuration and capability read, its variables kept up to date.
+    Friend Shared Function Connect(ByVal model As String) As LaserServer
+        Dim server As New LaserServer
+        server.SerialConnection.StartSimulator(model, server)
+        Assert.True(WaitFor(Function() server.LaserData.clsParameterLimits.clsMeanCurrentDemand.lonScaleFactor <> 0, 10000))
+        FiberView.frmStart.LaserServerConnection = server
+        Prop("modAppDefs", "booSimulatorOn").SetValue(Nothing, True)
+        Dim frm As Object = Start()
+        frm.StartScheduler()
+        frm.AddSchedulerTask("ReadZoneStatusEx,1,1")
+        frm.ExecuteSingleCommunicationsTask("ReadVersionNumber,2,1,2")
+        Assert.True(WaitFor(Function() server.LaserData.FLCC_DSP_Software(1).strVersion IsNot Nothing AndAlso server.LaserData.FLCC_DSP_Software(1).strVersion <> "0", 5000))
+        For Each routine As String In {"ReadParameterLimits", "ReadConfigurationReport"}
+            frm.GetType().GetMethod(routine, AnyMember).Invoke(frm, Nothing)
+        Next
+        Fv.GetType("FiberView.modSubroutines").GetMethod("DetermineLaserCapability").Invoke(Nothing, {server.LaserData.FLCC_DSP_Software(1).strVersion})
+        Member(frm, "tmrUpdateVariables").Enabled = True
+        Return server
+    End Function
+
+    Friend Shared Sub Disconnect(ByVal server As LaserServer)
+        Answering(Sub()
+                      For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Namespace = "FiberView").ToList()
+                          f.Dispose()
+                      Next
+                  End Sub)
+        Member(Start(), "tmrUpdateVariables").Enabled = False
+        server.SerialConnection.CloseConnection()
+    End Sub
+
+    ' Runs the action while a timer answers each message box with its first button (Yes or OK)
+    ' and hands any other modal window to the given handler.
+    Friend Shared Sub Answering(ByVal action As Action, Optional ByVal dialog As Action(Of Form) = Nothing)
+        Dim answer As New Windows.Forms.Timer With {.Interval = 200}
+        AddHandler answer.Tick, Sub()
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                        If f.GetType().Name = "MessageBoxForm" Then
+                                            f.Controls.OfType(Of Button).First().PerformClick()
+                                        ElseIf dialog IsNot Nothing Then
+                                            dialog(f)
+                                        End If
+                                    Next
+                                End Sub
+        answer.Start()
+        Try
+            action()
+        Finally
+            answer.Stop()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PowerTestReadingsRiseWithTheCurrent()
+        Dim server As LaserServer = Connect("JK1000FL")
+        Try
+            ' The parameter editor, the main panel's first form, keeps the set it edits read.
+            Start().AddSchedulerTask("ReadParameterSet,1")
+            Dim test As New FiberView.frmPowerTest_New
+            test.Show()
+            Member(test, "tmrPowerTest").Interval = 500
+            Dim results As ListView = Member(test, "lvPowerTestResults")
+            Answering(Sub()
+                          Member(test, "tabTestType").SelectedIndex = 0
+                          Assert.True(WaitFor(Function() Member(test, "tslbtnStartTest").Enabled, 3000))
+                          Member(test, "tslbtnStartTest").PerformClick()
+                          Assert.True(WaitFor(Function() results.Items.Count >= 3 AndAlso results.Items(2).SubItems.Count = 3, 60000), Member(test, "sslabStatus").Text & " " & results.Items.Count)
+                      End Sub)
+            Dim watts As Double() = Enumerable.Range(0, 3).Select(Function(i) CDbl(results.Items(i).SubItems(2).Text)).ToArray()
+            Assert.True(watts(0) > 0 AndAlso watts(1) > watts(0) AndAlso watts(2) > watts(1), String.Join(" ", watts))
+            Member(test, "tslbtnStopTest").PerformClick()
+        Finally
+            Disconnect(server)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ControllerEventLogNamesTheLaserStatesAndSavesThemAsCsv()
+        Dim server As LaserServer = Connect("Cased")
+        Dim csv As String = Path.Combine(Path.GetTempPath(), "i19_controller_log.csv")
+        Try
+            For Each task As String In {"SetLaserStandby", "SetLaserOn", "SetLaserOff"}
+                Start().ExecuteSingleCommunicationsTask(task)
+            Next
+            Dim logs As New FiberView.frmEventLogs
+            logs.Show()
+            Dim grid As DataGridView = Member(logs, "dgLogs")
+            Assert.True(WaitFor(Function() grid.Rows.Count = 60, 20000))
+            Dim states As List(Of String) = grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(3).Value)).ToList()
+            Assert.Contains(Res.rs_Standby, states)
+            Assert.Contains(Res.rs_ON, states)
+            Assert.Contains(Res.rs_OFF, states)
+            File.Delete(csv)
+            Answering(Sub() Member(logs, "tsSave").PerformClick(),
+                      Sub(dialog)
+                          dialog.Controls.OfType(Of ComboBox).First(Function(c) c.Text.StartsWith("LaserEventLogs_")).Text = csv
+                          dialog.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
+                      End Sub)
+            ' The file is written in the background.
+            Assert.True(WaitFor(Function() File.Exists(csv) AndAlso File.ReadAllLines(csv).Length = 61, 5000))
+            Assert.Contains(File.ReadAllLines(csv), Function(l) l.Split(","c)(3) = Res.rs_Standby)
+        Finally
+            Disconnect(server)
+            File.Delete(csv)
+        End Try
+    End Sub
+
+    ' The lock status that opens the simulated laser's interlocks stays as it is.
+    Private Shared Function AnInterlockIsOpen(ByVal server As LaserServer) As Boolean
+        Start().ExecuteSingleCommunicationsTask("ReadLaserHPFLInterlockStatus")
+        WaitFor(Function() False, 1000)
+        Start().GetType().GetMethod("ReadInterlockStatus", AnyMember).Invoke(Start(), Nothing)
+        Return CBool(Fv.GetType("FiberView.modFunctions").GetMethod("AnInterlockIsOpen").Invoke(Nothing, Nothing))
+    End Function
+
+    <Fact>
+    Public Sub LockoutAndPrimaryUserFollowTheLaserAndLeaveTheInterlocksClosed()
+        Dim server As LaserServer = Connect("Cased")
+        Try
+            Dim main As New FiberView.frmMain
+            Member(main, "tmrOneSecond").Enabled = True
+            Dim lockout As ToolStripItem = Member(main, "tsmbtnLockout"), primary As ToolStripItem = Member(main, "tsmbtnPrimaryUser")
+            Assert.True(WaitFor(Function() lockout.Text = Res.rs_Unlocked AndAlso primary.Text = Res.rs_Primary_User, 5000))
+            lockout.PerformClick()
+            Assert.True(WaitFor(Function() lockout.Text = Res.rs_Locked, 5000))
+            Assert.False(AnInterlockIsOpen(server))
+            primary.PerformClick()
+            Assert.True(WaitFor(Function() primary.Text = Res.rs_Secondary_User AndAlso lockout.Text = Res.rs_Locked, 5000))
+            lockout.PerformClick()
+            primary.PerformClick()
+            Assert.True(WaitFor(Function() lockout.Text = Res.rs_Unlocked AndAlso primary.Text = Res.rs_Primary_User, 5000))
+        Finally
+            Disconnect(server)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TempCompSettingsAndPointsReadBackAndShow()
+        Dim server As LaserServer = Connect("200WAC")
+        ' FiberView's application start renders text as GDI does.
+        Application.SetCompatibleTextRenderingDefault(False)
+        Try
+            Dim config As New FiberView.frmTempCompConfig
+            config.Show()
+            Dim shown As Func(Of String, Label) = Function(name) Member(config, name)
+            Assert.True(WaitFor(Function() shown("lblTempCompVal").Text = Res.rs_Disabled, 5000))
+            ' Each read-back fits inside its label (Mono draws no text that does not).
+            For Each name As String In {"lblTempCompVal", "lblUserSimmerVal", "LblPowerCalOffset", "lbl_HighestTemp"}
+                Dim value As Label = shown(name)
+                Assert.True(value.Text <> "" AndAlso value.ClientSize.Height - value.Padding.Vertical >= value.Font.Height, name & " " & value.Size.ToString())
+            Next
+            Member(config, "cmdTempCompOn").PerformClick()
+            Assert.True(WaitFor(Function() shown("lblTempCompVal").Text = Res.rs_Enabled, 5000))
+            Dim points As Decimal() = {6.0D, 6.5D, 7.0D, 7.5D}
+            For i As Integer = 1 To 4
+                Member(config, "SimVal" & i).Value = points(i - 1)
+            Next
+            Member(config, "cmdSetTemp").PerformClick()
+            Assert.True(WaitFor(Function() Enumerable.Range(1, 4).All(Function(i) shown("lblTemp" & i & "SimVal").Text = Format(points(i - 1), "0.0") & "%"), 5000))
+        Finally
+            Disconnect(server)
+            Application.SetCompatibleTextRenderingDefault(True)
+        End Try
+    End Sub
+
+End Class
