@@ -43,16 +43,28 @@ namespace LaserSimulator
             byte[] request = Unframe(framedCommand);
             if (request == null)
                 return;
-            byte[] reply;
+            byte[] reply, readBack = null;
+            byte read;
             lock (laser)
             {
                 Tick();
                 reply = Answer(request);
+                if (reply != null && ReadBack.TryGetValue(request[1], out read))
+                    readBack = Answer(new byte[] { request[0], read, request[2] });
             }
             DataReceived handler = LaserRxData;
             if (reply != null && handler != null)
                 handler(reply);
+            if (readBack != null && handler != null)
+                handler(readBack);
         }
+
+        /// <summary>
+        /// A library write or delete is followed by the entry as it now reads (0x57 shape, 0x64
+        /// cycle): the decoder keeps a library entry only from those read replies, and PRIRIVIK
+        /// takes the kept entry back once the update delay of a write has run out.
+        /// </summary>
+        static readonly Dictionary<byte, byte> ReadBack = new Dictionary<byte, byte> { { 0x56, 0x57 }, { 0x62, 0x57 }, { 0x63, 0x64 } };
 
         #region Framing
         /// <summary>
@@ -320,7 +332,11 @@ namespace LaserSimulator
                     laser.ShpDataDict[h0] = d;
                     LogEvent(cmd);
                     break;
-                case 0x57: r.AddRange(laser.ShpDataDict.ContainsKey(h0) ? laser.ShpDataDict[h0] : laser.ShapeData); break;
+                case 0x57:
+                    // A slot with no shape reads as an unnamed entry with no segments, as a
+                    // deleted shape is (zero segments deletes a shape).
+                    r.AddRange(laser.ShpDataDict.ContainsKey(h0) ? laser.ShpDataDict[h0] : new byte[16]);
+                    break;
                 case 0x5A:
                     if (h0 > 50) r[statusIndex] = 1; else SetParameterSet(h0, d);
                     break;

@@ -22,11 +22,11 @@ public class SimLaserTests
         return frame.ToArray();
     }
 
-    // Sends [1, request...] and returns the reply raised on LaserRxData (null when none).
+    // Sends [1, request...] and returns the first reply raised on LaserRxData (null when none).
     static byte[] Send(SimLaser sim, params byte[] request)
     {
         byte[] reply = null;
-        SimulationLaserComms.DataReceived handler = data => reply = data;
+        SimulationLaserComms.DataReceived handler = data => reply = reply ?? data;
         sim.SimLaserComms.LaserRxData += handler;
         sim.SimLaserComms.SendCommand(Frame(new byte[] { 1 }.Concat(request).ToArray()));
         sim.SimLaserComms.LaserRxData -= handler;
