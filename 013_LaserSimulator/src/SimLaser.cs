@@ -10,19 +10,26 @@ namespace LaserSimulator
     /// </summary>
     public class SimLaser
     {
-        Laser laser = new Laser();
+        Laser laser;
         SimLaserConfig simLaserConfig;
         public SimulationLaserComms SimLaserComms;
 
         public SimLaser(string laserConf)
         {
-            // The configuration saved for this model, under the key SimLaserConfig saves it to;
-            // it carries ConfigSaved, so the window keeps it instead of applying the defaults.
-            string saved = SavedConfig(laserConf);
-            if (!string.IsNullOrEmpty(saved))
-                laser = JsonConvert.DeserializeObject<Laser>(saved);
+            laser = SavedLaser(laserConf);
             simLaserConfig = new SimLaserConfig(laserConf, laser);
             SimLaserComms = new SimulationLaserComms(laser);
+        }
+
+        /// <summary>
+        /// The configuration saved for this model, under the key SimLaserConfig saves it to, or a
+        /// new Laser when none is saved; a saved one carries ConfigSaved, so the window keeps it
+        /// instead of applying the defaults.
+        /// </summary>
+        public static Laser SavedLaser(string laserConf)
+        {
+            string saved = SavedConfig(laserConf);
+            return string.IsNullOrEmpty(saved) ? new Laser() : JsonConvert.DeserializeObject<Laser>(saved);
         }
 
         static string SavedConfig(string laserConf)

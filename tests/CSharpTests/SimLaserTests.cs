@@ -23,7 +23,7 @@ public class SimLaserTests
     }
 
     // Sends [1, request...] and returns the first reply raised on LaserRxData (null when none).
-    static byte[] Send(SimLaser sim, params byte[] request)
+    internal static byte[] Send(SimLaser sim, params byte[] request)
     {
         byte[] reply = null;
         SimulationLaserComms.DataReceived handler = data => reply = reply ?? data;
