@@ -49,6 +49,9 @@ Public Class SimulatedLaserJobTests
                       Next
                   End Sub)
         Member(Start(), "tmrUpdateVariables").Enabled = False
+        ' Back to no laser known, as before a connection.
+        Prop("modAppDefs", "booSimulatorOn").SetValue(Nothing, False)
+        Prop("modLaserDefs", "strLaserName").SetValue(Nothing, Nothing)
         server.SerialConnection.CloseConnection()
     End Sub
 
@@ -139,8 +142,8 @@ Public Class SimulatedLaserJobTests
     <Fact>
     Public Sub LockoutAndPrimaryUserFollowTheLaserAndLeaveTheInterlocksClosed()
         Dim server As LaserServer = Connect("Cased")
+        Dim main As New FiberView.frmMain
         Try
-            Dim main As New FiberView.frmMain
             Member(main, "tmrOneSecond").Enabled = True
             Dim lockout As ToolStripItem = Member(main, "tsmbtnLockout"), primary As ToolStripItem = Member(main, "tsmbtnPrimaryUser")
             Assert.True(WaitFor(Function() lockout.Text = Res.rs_Unlocked AndAlso primary.Text = Res.rs_Primary_User, 5000))
@@ -153,6 +156,8 @@ Public Class SimulatedLaserJobTests
             primary.PerformClick()
             Assert.True(WaitFor(Function() lockout.Text = Res.rs_Unlocked AndAlso primary.Text = Res.rs_Primary_User, 5000))
         Finally
+            Member(main, "tmrOneSecond").Enabled = False
+            main.Dispose()
             Disconnect(server)
         End Try
     End Sub
