@@ -25,7 +25,7 @@ Public Class AdvancedDiagnosticsTests
 
     <Fact>
     Public Sub ShutterStatusShowsItsPanelInPlaceOfThePreviousNodes()
-        Dim server As LaserServer = ConnectSimulated("JK1000FL")
+        Dim server As LaserServer = Connect("JK1000FL")
         Assert.True(WaitFor(Function() server.LaserData.boolShuttersFitted, 3000))
         ' The main window takes the laser's shutters on loading (frmMain.3.vb).
         GetType(FiberView.frmMain).GetMethod("CheckShutterSettings", AnyMember).Invoke(New FiberView.frmMain, Nothing)
@@ -43,7 +43,7 @@ Public Class AdvancedDiagnosticsTests
 
     <Fact>
     Public Sub CoolingNodeShowsTheFanSpeedSetOnTheLaser()
-        Dim server As LaserServer = ConnectSimulated("200WAC")
+        Dim server As LaserServer = Connect("200WAC")
         Dim window As FiberView.frmAdvancedDiagnostics = Diagnostics()
         Try
             SelectNode(window, "tv1LaserCooling")

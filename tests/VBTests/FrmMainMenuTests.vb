@@ -9,37 +9,11 @@ Imports Xunit
 ''' </summary>
 Public Class FrmMainMenuTests
 
-    Private Shared ReadOnly Fv As Assembly = GetType(FiberView.frmMain).Assembly
-
-    ' A property of one of FiberView's modules (they are Friend).
-    Private Shared Function Prop(ByVal moduleName As String, ByVal name As String) As PropertyInfo
-        Return Fv.GetType("FiberView." & moduleName).GetProperty(name, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static)
-    End Function
-
-    Private Shared Sub Click(ByVal main As FiberView.frmMain, ByVal item As String)
-        CType(GetType(FiberView.frmMain).GetProperty(item, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(main), ToolStripItem).PerformClick()
-    End Sub
-
-    ' frmMain on the simulated 200WAC (style 130), at Maintenance level.
-    Private Shared Function MainOnSimulator() As FiberView.frmMain
-        Dim server As New LaserServer
-        server.SerialConnection.StartSimulator("200WAC", server)
-        Assert.True(WaitFor(Function() server.SerialConnection.GetCommsController.LaserStatus.ConnectedLaserNumber.varValue = 1, 5000))
-        server.SerialConnection.ExecuteSingleCommunicationsTask("ReadVersionNumber,2,1,2")
-        Assert.True(WaitFor(Function() server.LaserData.FLCC_DSP_Software(1).strVersion IsNot Nothing AndAlso server.LaserData.FLCC_DSP_Software(1).strVersion <> "0", 5000))
-        FiberView.frmStart.LaserServerConnection = server
-        Dim spec As Object = Prop("modLaserDefs", "clsLaserSpec").GetValue(Nothing)
-        spec.byLaserStyle = 130
-        spec.strSerialNumber = "SIM130"
-        Prop("modAppDefs", "shoCurrentAccessLevel").SetValue(Nothing, CShort(3))
-        Return New FiberView.frmMain
-    End Function
-
     <Fact>
     Public Sub DisplayChoicesChangeTheStatusScreen()
-        Dim main As FiberView.frmMain = MainOnSimulator()
-        Prop("modLaserDefs", "clsLaserPower").GetValue(Nothing).objActual = 12.34F
-        Prop("modLaserDefs", "clsLaserEnergy1").GetValue(Nothing).objActual = 0.5F
+        Dim main As FiberView.frmMain = MainOn("200WAC")
+        Setting("modLaserDefs", "clsLaserPower").objActual = 12.34F
+        Setting("modLaserDefs", "clsLaserEnergy1").objActual = 0.5F
         Dim status As New FiberView.frmStatusViewAdvanced
         Dim shown As Func(Of String) = Function()
                                            GetType(FiberView.frmStatusViewAdvanced).GetMethod("UpdatePowerDisplay", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(status, Nothing)
@@ -59,7 +33,7 @@ Public Class FrmMainMenuTests
 
     <Fact>
     Public Sub MenuItemsOpenTheirForms()
-        Dim main As FiberView.frmMain = MainOnSimulator()
+        Dim main As FiberView.frmMain = MainOn("200WAC")
         ' Modal forms are closed by this timer once they are up; it notes which ones it saw.
         Dim seen As New List(Of String)
         Dim closer As New Windows.Forms.Timer With {.Interval = 100}
@@ -90,18 +64,9 @@ Public Class FrmMainMenuTests
         Next
     End Sub
 
-    ' The state the simulated laser reports in its zone status.
-    Private Shared Function LaserState(ByVal server As LaserServer) As Integer
-        Dim status As FLSCTL2.StatusRecords = server.SerialConnection.GetCommsController.LaserStatus
-        status.LaserState.varValue = -1
-        server.SerialConnection.ExecuteSingleCommunicationsTask("ReadZoneStatus,1,1")
-        Assert.True(WaitFor(Function() status.LaserState.varValue <> -1, 3000))
-        Return CInt(status.LaserState.varValue)
-    End Function
-
     <Fact>
     Public Sub InterlockResetReachesTheLaser()
-        Dim main As FiberView.frmMain = MainOnSimulator()
+        Dim main As FiberView.frmMain = MainOn("200WAC")
         Dim server As LaserServer = FiberView.frmStart.LaserServerConnection
         server.SerialConnection.ExecuteSingleCommunicationsTask("SetLaserStandby")
         Assert.True(WaitFor(Function() LaserState(server) = 2, 3000))

@@ -15,7 +15,7 @@ Public Class LaserConnectionTests
 
     <Fact>
     Public Sub WatchdogAndAddressReadBackFromTheLaserAndABadMaskSendsNothing()
-        Dim server As LaserServer = ConnectSimulated("200WAC")
+        Dim server As LaserServer = Connect("200WAC")
         Dim window As New FiberView.frmLaserConnection
         ' The window's messages are closed as a user closes them.
         Dim closer As New Windows.Forms.Timer With {.Interval = 100}

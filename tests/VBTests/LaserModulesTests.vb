@@ -21,7 +21,7 @@ Public Class LaserModulesTests
         Assert.True(WaitFor(Function() server.LaserData.lmCount > 0, 3000))
         ' What frmMain's Load sets up: its tab strip, Advanced display, the modules form.
         Dim tabs As New FiberView.frmSelectMainView
-        Setting("modAppDefs", "eProgramDisplayMode").SetValue(Nothing, [Enum].Parse(Setting("modAppDefs", "eProgramDisplayMode").PropertyType, "Advanced"))
+        SetSetting("modAppDefs", "eProgramDisplayMode", [Enum].Parse(Setting("modAppDefs", "eProgramDisplayMode").GetType(), "Advanced"))
         Dim modules As New FiberView.frmLaserModules
         GetType(FiberView.frmMain).GetProperty("frmNewLaserModules", AnyMember).SetValue(main, modules)
         Assert.NotEqual(IntPtr.Zero, main.Handle)

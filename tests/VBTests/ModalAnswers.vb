@@ -7,28 +7,6 @@ Imports Xunit
 ' dialogs are windows of the program too).
 Module ModalAnswers
 
-    Friend ReadOnly Fv As Assembly = GetType(FiberView.frmMain).Assembly
-
-    ' A property of one of FiberView's modules (they are Friend).
-    Friend Function Setting(ByVal moduleName As String, ByVal name As String) As PropertyInfo
-        Return Fv.GetType("FiberView." & moduleName).GetProperty(name, AnyMember)
-    End Function
-
-    ' frmMain on a simulated laser model, at Maintenance level, as the start form leaves it.
-    Friend Function MainOn(ByVal model As String) As FiberView.frmMain
-        Dim server As New LaserServer
-        server.SerialConnection.StartSimulator(model, server)
-        Assert.True(WaitFor(Function() server.SerialConnection.GetCommsController.LaserStatus.ConnectedLaserNumber.varValue = 1, 5000))
-        server.SerialConnection.ExecuteSingleCommunicationsTask("ReadVersionNumber,2,1,2")
-        Assert.True(WaitFor(Function() server.LaserData.FLCC_DSP_Software(1).strVersion IsNot Nothing AndAlso server.LaserData.FLCC_DSP_Software(1).strVersion <> "0", 5000))
-        FiberView.frmStart.LaserServerConnection = server
-        Dim spec As Object = Setting("modLaserDefs", "clsLaserSpec").GetValue(Nothing)
-        spec.byLaserStyle = server.LaserData.byLaserStyle
-        spec.strSerialNumber = server.LaserData.strSerialNumber
-        Setting("modAppDefs", "shoCurrentAccessLevel").SetValue(Nothing, CShort(3))
-        Return New FiberView.frmMain
-    End Function
-
     ' A visible window beside the main window, which the tests leave hidden: under Mono a modal
     ' window disables every visible window while it is up, and they must be usable again once it
     ' closes.
@@ -38,9 +16,10 @@ Module ModalAnswers
         Return f
     End Function
 
-    ' Clicks a menu or toolbar item or a button of a form, by its name.
+    ' Clicks a menu or toolbar item or a button of a form, by its name, once the form offers it.
     Friend Sub Click(ByVal owner As Object, ByVal name As String)
         Dim item As Object = Member(owner, name)
+        Assert.True(item.Enabled, name)
         If TypeOf item Is ToolStripItem Then DirectCast(item, ToolStripItem).PerformClick() Else DirectCast(item, Button).PerformClick()
     End Sub
 
@@ -88,6 +67,14 @@ Module ModalAnswers
                    Later(f, Sub() action(f))
                    Return True
                End Function
+    End Function
+
+    ' A step: types the password into the password window and presses OK.
+    Friend Function Enter(ByVal password As String) As Func(Of Form, Boolean)
+        Return Act(Of FiberView.frmPassword)(Sub(p)
+                                                 Member(p, "txtPassword").Text = password
+                                                 Click(p, "cmdOk")
+                                             End Sub)
     End Function
 
     ' A step: types a path into the file dialog that has this button ("Save", "Open") and presses it.

@@ -8,24 +8,15 @@ Imports Res = My.Resources.FiberViewResource
 ''' </summary>
 Public Class OptionsAndSafeModeTests
 
-    ' A step: types the password into the password window and presses OK.
-    Private Shared Function Enter(ByVal password As String) As Func(Of Form, Boolean)
-        Return Act(Of FiberView.frmPassword)(Sub(p)
-                                                 Member(p, "txtPassword").Text = password
-                                                 Click(p, "cmdOk")
-                                             End Sub)
-    End Function
-
     <Fact>
     Public Sub OptionsChangeTheMaintenancePasswordThatAccessLevelAccepts()
         Dim main As FiberView.frmMain = MainOn("Cased")
         Assert.NotEqual(IntPtr.Zero, main.Handle)
         Dim desktop As Form = VisibleWindow()
-        Dim password As Reflection.PropertyInfo = Setting("modAppDefs", "strMaintenancePassword")
-        Dim oldPassword As Object = password.GetValue(Nothing)
+        Dim oldPassword As Object = Setting("modAppDefs", "strMaintenancePassword")
         Dim config As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(FiberViewClassLib.clsBrandingStrings.SoftwareSubKey & FiberView.frmStart.LaserServerConnection.LaserData.strSerialNumber & "\Config")
         Dim oldSaved As Object = config.GetValue("MaintenancePassword")
-        password.SetValue(Nothing, "Maint-old")
+        SetSetting("modAppDefs", "strMaintenancePassword", "Maint-old")
         Try
             Answer(Act(Of FiberView.frmFibreViewSettings)(Sub(f) Click(f, "btnCancel")))
             Click(main, "msmTools_Options")
@@ -45,17 +36,17 @@ Public Class OptionsAndSafeModeTests
             Assert.True(desktop.Enabled)
             ' Access Level > Maintenance asks for the password: the old one is refused, the new one
             ' accepted.
-            Setting("modAppDefs", "shoCurrentAccessLevel").SetValue(Nothing, CShort(1))
+            SetSetting("modAppDefs", "shoCurrentAccessLevel", CShort(1))
             Dim refused As List(Of String) = Answer(Enter("Maint-old"),
                                                     Press(Res.rs_frmMain_Incorrect_Password, "OK"))
             Click(main, "msmConfiguration_AccessLevel_Maintenance")
-            Assert.Equal(1S, Setting("modAppDefs", "shoCurrentAccessLevel").GetValue(Nothing))
+            Assert.Equal(1S, Setting("modAppDefs", "shoCurrentAccessLevel"))
             Answer(Enter("Maint-20"))
             Click(main, "msmConfiguration_AccessLevel_Maintenance")
-            Assert.Equal(3S, Setting("modAppDefs", "shoCurrentAccessLevel").GetValue(Nothing))
+            Assert.Equal(3S, Setting("modAppDefs", "shoCurrentAccessLevel"))
             Assert.Single(refused)
         Finally
-            password.SetValue(Nothing, oldPassword)
+            SetSetting("modAppDefs", "strMaintenancePassword", oldPassword)
             If oldSaved Is Nothing Then config.DeleteValue("MaintenancePassword", False) Else config.SetValue("MaintenancePassword", oldSaved)
             main.Dispose()
             desktop.Dispose()
@@ -70,17 +61,17 @@ Public Class OptionsAndSafeModeTests
         Dim server As LaserServer = FiberView.frmStart.LaserServerConnection
         Dim laser As Object = Member(Member(Member(Member(server.SerialConnection.GetCommsController, "MINETRODLL"), "simLaser"), "SimLaserComms"), "laser")
         laser.SafeModeState = CByte(1)
-        Setting("modAppDefs", "shutterControl").GetValue(Nothing).booShutterFitted = False
-        Setting("modLaserDefs", "booLaserInStandby").SetValue(Nothing, False)
+        Setting("modAppDefs", "shutterControl").booShutterFitted = False
+        SetSetting("modLaserDefs", "booLaserInStandby", False)
         Dim seen As List(Of String) = Answer(Press(Res.rs_frmMain_Not_in_Standby, "OK"))
         Click(main, "msmTools_SafeModeRecovery")
         Assert.Equal({Res.rs_frmMain_Not_in_Standby & ": " & Res.rs_frmMain_The_Laser_must_be_in_Standby_to_run_the_Safe_Mode_recovery_utility_}, seen)
 
         server.SerialConnection.ExecuteSingleCommunicationsTask("SetLaserStandby")
         Assert.True(WaitFor(Function() CInt(laser.LaserState) = 2, 3000))
-        Setting("modLaserDefs", "booLaserInStandby").SetValue(Nothing, True)
+        SetSetting("modLaserDefs", "booLaserInStandby", True)
         ' The active set that frmMain copies from the laser; 0 stands for safe mode.
-        Setting("modLaserDefs", "clsActiveSet").GetValue(Nothing).objActual = 1
+        Setting("modLaserDefs", "clsActiveSet").objActual = 1
         seen = Answer(Act(Of FiberView.frmSafeModeRecovery)(Sub(f) Click(f, "btnRecover")),
                       Press(Res.rs_frmSafeModeRecovery_Laser_Turning_ON_, "OK"),
                       Act(Of FiberView.frmSafeModeRecovery)(Sub(f) Click(f, "btnExit"), Function(f) Member(f, "labStatus").Text = Res.rs_Recovered_from_safe_mode))

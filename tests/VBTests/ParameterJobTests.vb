@@ -27,7 +27,7 @@ Public Class ParameterJobTests
         ' Save the active set to a .pps file, clear the set on the laser, open the file: the set on
         ' the laser is the saved one again.
         laser.ParameterSets(7).MeanCurrentDemand = New Byte() {1, 44}
-        Dim set7 As Object = FvModule("modLaserDefs", "clsParameterSetData").GetValue(Nothing, {7}).clsMeanCurrentDemand
+        Dim set7 As Object = Setting("modLaserDefs", "clsParameterSetData", 7).clsMeanCurrentDemand
         Assert.True(WaitFor(Function() Val(set7.objActual) = 30, 10000))
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "i23b_set7.pps")
         IO.File.Delete(file)
@@ -83,7 +83,7 @@ Public Class ParameterJobTests
     Public Sub OldParameterEditorEditReachesTheLaserAndItsSetNumberMakesTheSetActive()
         Dim main As FiberView.frmMain = MainWindowOnSimulator("Cased")
         Dim laser As Object = SimulatedLaserState()
-        FvModule("modLaserDefs", "clsLaserSpec").GetValue(Nothing).booLibraryShapesSupported = False
+        Setting("modLaserDefs", "clsLaserSpec").booLibraryShapesSupported = False
         Dim edit As Form = Editor(main)
         Assert.IsType(Of FiberView.frmOldParameterEditor)(edit)
         Dim setNumber As NumericUpDown = Member(edit, "nudParameterSetNumber"), mean As NumericUpDown = Member(edit, "nudMeanDemand")

@@ -8,7 +8,7 @@ Public Class PowerFigureTests
 
     <Fact>
     Public Sub PowerFigureDrawsItsDigits()
-        ConnectSimulated("200WAC")
+        Connect("200WAC")
         ' The font file that the build puts beside the program, put beside the copy the tests load.
         Dim folder As String = Fv.GetType("FiberView.My.MyProject").GetProperty("Application", AnyMember).GetValue(Nothing).Info.DirectoryPath
         IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "arialn.ttf"), IO.Path.Combine(folder, "arialn.ttf"), True)

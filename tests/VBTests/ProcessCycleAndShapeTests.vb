@@ -30,8 +30,8 @@ Public Class ProcessCycleAndShapeTests
 
     ' The cycle FiberView holds for slot n, as the forms read it from the server.
     Private Shared Function HeldCycle(ByVal n As Byte) As Object
-        SimulatedLaserJobTests.Start().ReadProcessCycleStatus(n)
-        Return SimulatedLaserJobTests.Prop("modLaserDefs", "clsProcessCycleData").GetValue(Nothing, {CInt(n)})
+        Start().ReadProcessCycleStatus(n)
+        Return Setting("modLaserDefs", "clsProcessCycleData", CInt(n))
     End Function
 
     ' Waits past the update delay after a write (ten ticks of 250 ms).
@@ -43,7 +43,7 @@ Public Class ProcessCycleAndShapeTests
     Public Sub ProcessCycleSavedToTheLaserStaysAndReadsBack()
         Dim server As LaserServer = SimulatedLaserJobTests.Connect("Cased")
         Try
-            SimulatedLaserJobTests.Prop("modAppDefs", "shoCurrentAccessLevel").SetValue(Nothing, CShort(3))
+            SetSetting("modAppDefs", "shoCurrentAccessLevel", CShort(3))
             Dim editor As New FiberView.frmProcessCycleEditor
             editor.Show()
             Dim grid As DataGridView = Member(editor, "dgvProcessCycle")
@@ -72,7 +72,7 @@ Public Class ProcessCycleAndShapeTests
         Dim laser As Object = Member(Member(Member(server.SerialConnection.GetCommsController, "MINETRODLL"), "simLaser"), "laser")
         Dim cycle As Func(Of String, Byte()) = Function(name) System.Text.Encoding.ASCII.GetBytes(name.PadRight(16, Chr(0))).Concat(New Byte() {2, 0, 0, 100, 3, 0, 0, 200}).ToArray()
         Try
-            SimulatedLaserJobTests.Prop("modAppDefs", "shoCurrentAccessLevel").SetValue(Nothing, CShort(3))
+            SetSetting("modAppDefs", "shoCurrentAccessLevel", CShort(3))
             laser.ProcessCycleDataDict(11) = cycle("Weld")
             Dim cycles As New FiberView.frmProcessCycles
             cycles.Show()
@@ -81,11 +81,11 @@ Public Class ProcessCycleAndShapeTests
             Member(cycles, "tslbtnRun").PerformClick()
             Assert.True(WaitFor(Function() CBool(server.LaserData.booProcessCycleActiveState.varActual) AndAlso laser.ProcessCycleActiveState <> 0, 5000))
             Member(cycles, "tslbtnStop").PerformClick()
-            Assert.True(WaitFor(Function() laser.ProcessCycleActiveState = 0 AndAlso Not SimulatedLaserJobTests.Prop("modLaserDefs", "booProcessCycleActiveState").GetValue(Nothing), 5000))
+            Assert.True(WaitFor(Function() laser.ProcessCycleActiveState = 0 AndAlso Not Setting("modLaserDefs", "booProcessCycleActiveState"), 5000))
             File.Delete(fpc)
             SimulatedLaserJobTests.Answering(Sub() Member(cycles, "tslbtnSaveToLocal").PerformClick(), FileDialog(fpc))
             laser.ProcessCycleDataDict(11) = cycle("Other")
-            SimulatedLaserJobTests.Start().ExecuteSingleCommunicationsTask("ReadProcessCycle,11")
+            Start().ExecuteSingleCommunicationsTask("ReadProcessCycle,11")
             Assert.True(WaitFor(Function() CStr(HeldCycle(11).clsSaveName.objActual).StartsWith("Other"), 5000))
             SimulatedLaserJobTests.Answering(Sub() Member(cycles, "tslbtnOpenFromLocal").PerformClick(), FileDialog(fpc))
             PastTheUpdateDelay()
@@ -102,7 +102,7 @@ Public Class ProcessCycleAndShapeTests
         Dim server As LaserServer = SimulatedLaserJobTests.Connect("Cased")
         Dim laser As Object = Member(Member(Member(server.SerialConnection.GetCommsController, "MINETRODLL"), "simLaser"), "laser")
         Try
-            SimulatedLaserJobTests.Prop("modAppDefs", "shoCurrentAccessLevel").SetValue(Nothing, CShort(3))
+            SetSetting("modAppDefs", "shoCurrentAccessLevel", CShort(3))
             laser.ShpDataDict(10) = System.Text.Encoding.ASCII.GetBytes("Ramp".PadRight(16, Chr(0))).Concat(New Byte() {0, 100, 0, 10, 0, 50, 0, 20}).ToArray()
             Dim editor As New FiberView.frmShapeEditor
             editor.Show()

@@ -6,15 +6,6 @@ Imports Xunit
 ''' </summary>
 Public Class QuitDialogTests
 
-    ' The state the simulated laser reports in its zone status (0 off, 2 standby).
-    Private Shared Function LaserState(ByVal server As LaserServer) As Integer
-        Dim status As FLSCTL2.StatusRecords = server.SerialConnection.GetCommsController.LaserStatus
-        status.LaserState.varValue = -1
-        server.SerialConnection.ExecuteSingleCommunicationsTask("ReadZoneStatus,1,1")
-        Assert.True(WaitFor(Function() status.LaserState.varValue <> -1, 3000))
-        Return CInt(status.LaserState.varValue)
-    End Function
-
     <Fact>
     Public Sub QuitDialogCancelsLeavesTheLaserOrTurnsItOff()
         For Each choice As String() In {New String() {"cancelBut", "open", "2"}, New String() {"onButton", "closed", "2"}, New String() {"offButton", "closed", "0"}}
@@ -24,8 +15,8 @@ Public Class QuitDialogTests
             Assert.True(WaitFor(Function() LaserState(server) = 2, 3000))
             ' A window of its own (Close raises FormClosing), without the Load that needs the status font.
             Assert.NotEqual(IntPtr.Zero, main.Handle)
-            Setting("modLaserDefs", "booLaserOFF").SetValue(Nothing, False)
-            Setting("modLaserDefs", "booLaserInStandby").SetValue(Nothing, True)
+            SetSetting("modLaserDefs", "booLaserOFF", False)
+            SetSetting("modLaserDefs", "booLaserInStandby", True)
             Answer(Act(Of FiberView.DiaFrmQuitFiberView)(Sub(d) Click(d, choice(0))))
             Click(main, "msmFile_Exit")
             Assert.Equal(choice(1), If(main.IsDisposed, "closed", "open"))
@@ -33,6 +24,8 @@ Public Class QuitDialogTests
             Assert.True(WaitFor(Function() CInt(Member(Member(sim, "laser"), "LaserState")) = CInt(choice(2)), 3000), choice(0))
             If Not main.IsDisposed Then main.Dispose()
         Next
+        ' The main window's closing ended the application's message loop.
+        CloseFiberView()
     End Sub
 
 End Class

@@ -10,35 +10,12 @@ Imports Res = My.Resources.FiberViewResource
 ''' </summary>
 Public Class SimulatedLaserJobTests
 
-    Private Shared ReadOnly Fv As Assembly = GetType(FiberView.frmStart).Assembly
-
-    Friend Shared Function Prop(ByVal moduleName As String, ByVal name As String) As PropertyInfo
-        Return Fv.GetType("FiberView." & moduleName).GetProperty(name, AnyMember)
-    End Function
-
-    ' The start form the program runs (its default instance).
-    Friend Shared Function Start() As Object
-        Return Prop("My.MyProject", "Forms").GetValue(Nothing).frmStart
-    End Function
-
-    ' A simulated laser of the model, connected as the start form connects one: scheduler and zone
-    ' status started, limits, configuration and capability read, its variables kept up to date.
+    ' A simulated laser of the model, connected as the start form connects one, its variables kept
+    ' up to date by the start form's update timer.
     Friend Shared Function Connect(ByVal model As String) As LaserServer
-        Dim server As New LaserServer
-        server.SerialConnection.StartSimulator(model, server)
-        Assert.True(WaitFor(Function() server.LaserData.clsParameterLimits.clsMeanCurrentDemand.lonScaleFactor <> 0, 10000))
-        FiberView.frmStart.LaserServerConnection = server
-        Prop("modAppDefs", "booSimulatorOn").SetValue(Nothing, True)
-        Dim frm As Object = Start()
-        frm.StartScheduler()
-        frm.AddSchedulerTask("ReadZoneStatusEx,1,1")
-        frm.ExecuteSingleCommunicationsTask("ReadVersionNumber,2,1,2")
-        Assert.True(WaitFor(Function() server.LaserData.FLCC_DSP_Software(1).strVersion IsNot Nothing AndAlso server.LaserData.FLCC_DSP_Software(1).strVersion <> "0", 5000))
-        For Each routine As String In {"ReadParameterLimits", "ReadConfigurationReport"}
-            frm.GetType().GetMethod(routine, AnyMember).Invoke(frm, Nothing)
-        Next
-        Fv.GetType("FiberView.modSubroutines").GetMethod("DetermineLaserCapability").Invoke(Nothing, {server.LaserData.FLCC_DSP_Software(1).strVersion})
-        Member(frm, "tmrUpdateVariables").Enabled = True
+        Dim server As LaserServer = SimulatedLaserConnection.Connect(model)
+        SetSetting("modAppDefs", "booSimulatorOn", True)
+        Member(Start(), "tmrUpdateVariables").Enabled = True
         Return server
     End Function
 
@@ -50,8 +27,8 @@ Public Class SimulatedLaserJobTests
                   End Sub)
         Member(Start(), "tmrUpdateVariables").Enabled = False
         ' Back to no laser known, as before a connection.
-        Prop("modAppDefs", "booSimulatorOn").SetValue(Nothing, False)
-        Prop("modLaserDefs", "strLaserName").SetValue(Nothing, Nothing)
+        SetSetting("modAppDefs", "booSimulatorOn", False)
+        SetSetting("modLaserDefs", "strLaserName", Nothing)
         server.SerialConnection.CloseConnection()
     End Sub
 
@@ -135,8 +112,8 @@ Public Class SimulatedLaserJobTests
     Private Shared Function AnInterlockIsOpen(ByVal server As LaserServer) As Boolean
         Start().ExecuteSingleCommunicationsTask("ReadLaserHPFLInterlockStatus")
         WaitFor(Function() False, 1000)
-        Start().GetType().GetMethod("ReadInterlockStatus", AnyMember).Invoke(Start(), Nothing)
-        Return CBool(Fv.GetType("FiberView.modFunctions").GetMethod("AnInterlockIsOpen").Invoke(Nothing, Nothing))
+        Run(Start(), "ReadInterlockStatus")
+        Return CBool(Run("modFunctions", "AnInterlockIsOpen"))
     End Function
 
     <Fact>

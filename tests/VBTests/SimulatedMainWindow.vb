@@ -5,8 +5,6 @@ Imports Xunit
 ' form's Simulation button, for the tests of the jobs of its screens.
 Module SimulatedMainWindow
 
-    Friend ReadOnly FvAssembly As Reflection.Assembly = GetType(FiberView.frmMain).Assembly
-
     ' A message box that no step of a test answers gets its default button after a few seconds, so
     ' that the tests go on instead of waiting for ever: a read that timed out when a job fails, or
     ' a window's closing question asked inside a form timer's tick (Mono does not run that timer
@@ -20,11 +18,6 @@ Module SimulatedMainWindow
         Next
     End Sub
 
-    ' A property of one of FiberView's modules (they are Friend).
-    Function FvModule(ByVal moduleName As String, ByVal name As String) As Reflection.PropertyInfo
-        Return FvAssembly.GetType("FiberView." & moduleName).GetProperty(name, AnyMember)
-    End Function
-
     ' The main window on the simulated model picked from the start form's Simulation list, at
     ' Maintenance level (Nothing when the display mode opens the tray window instead). The search's Ethernet stage broadcasts on every adapter: it is turned off
     ' through the setting that frmStart's load reads, and the serial search is stopped.
@@ -34,20 +27,32 @@ Module SimulatedMainWindow
         ' read: the start is then made again.
         For attempt As Integer = 1 To 2
             Dim main As FiberView.frmMain = StartOnSimulator(model)
-            If CStr(FvModule("modLaserDefs", "clsLaserSpec").GetValue(Nothing).strSerialNumber) <> "" Then Return main
+            If CStr(Setting("modLaserDefs", "clsLaserSpec").strSerialNumber) <> "" Then Return main
         Next
         Throw New Xunit.Sdk.XunitException("no serial number read from the simulated " & model)
     End Function
 
-    Private Function StartOnSimulator(ByVal model As String) As FiberView.frmMain
+    ' The start form as the program shows it (My.Forms' default instance) for a laser of the
+    ' program's first start, its search stopped by the user before its first stage. The search's
+    ' Ethernet stage broadcasts on every adapter: it is off unless asked for, through the setting
+    ' that frmStart's load reads.
+    Function StartForm(Optional ByVal ethernetSearch As Boolean = False) As FiberView.frmStart
         CloseFiberView()
-        Registry.CurrentUser.CreateSubKey(FiberViewClassLib.clsBrandingStrings.SoftwareSubKey & "Config").SetValue("SearchEthernetEnabled", False)
+        Dim spec As Object = Setting("modLaserDefs", "clsLaserSpec")
+        SetSetting("modLaserDefs", "clsLaserSpec", Activator.CreateInstance(spec.GetType()))
+        Registry.CurrentUser.CreateSubKey(FiberViewClassLib.clsBrandingStrings.SoftwareSubKey & "Config").SetValue("SearchEthernetEnabled", ethernetSearch)
         ' My.Application.Info as in the program, whose folder holds the status view's font.
-        Dim app As Object = FvAssembly.GetType("FiberView.My.MyProject").GetProperty("Application", AnyMember).GetValue(Nothing)
-        GetType(ApplicationServices.ApplicationBase).GetField("m_AssemblyInfo", AnyMember).SetValue(app, New ApplicationServices.AssemblyInfo(FvAssembly))
-        Dim start As FiberView.frmStart = FvAssembly.GetType("FiberView.My.MyProject").GetProperty("Forms", AnyMember).GetValue(Nothing).frmStart
+        Dim app As Object = Setting("My.MyProject", "Application")
+        GetType(ApplicationServices.ApplicationBase).GetField("m_AssemblyInfo", AnyMember).SetValue(app, New ApplicationServices.AssemblyInfo(Fv))
+        Dim start As FiberView.frmStart = SimulatedLaserConnection.Start()
         start.Show()
         DirectCast(Member(start, "btnStopLaserSearch"), Button).PerformClick()
+        StuckDialogs.Start()
+        Return start
+    End Function
+
+    Private Function StartOnSimulator(ByVal model As String) As FiberView.frmMain
+        Dim start As FiberView.frmStart = StartForm()
         Dim simulation As Button = Member(start, "btnSimulation")
         Assert.True(WaitFor(Function() simulation.Enabled, 20000))
         Dim pick As New Timer With {.Interval = 100}
@@ -59,12 +64,17 @@ Module SimulatedMainWindow
                                   Next
                               End Sub
         pick.Start()
+        ' The hidden comms form checks for the laser's first replies after this time (3 s).
+        Member(GetType(PRIRIVIK.SerialConnection).GetProperty("SerialCommsForm", AnyMember).GetValue(Nothing), "tmrCommunicationsConnection").Interval = 300
         simulation.PerformClick()
         pick.Dispose()
         Assert.True(WaitFor(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.Visible AndAlso (TypeOf f Is FiberView.frmMain OrElse f.Name = "frmSysTray")), 30000), model)
-        FvModule("modAppDefs", "shoCurrentAccessLevel").SetValue(Nothing, CShort(3))
-        StuckDialogs.Start()
-        Return Application.OpenForms.OfType(Of FiberView.frmMain).SingleOrDefault(Function(f) f.Visible)
+        SetSetting("modAppDefs", "shoCurrentAccessLevel", CShort(3))
+        Dim main As FiberView.frmMain = Application.OpenForms.OfType(Of FiberView.frmMain).SingleOrDefault(Function(f) f.Visible)
+        ' As a user sees it settle: the active set read and shown in the main panel's first form.
+        If main IsNot Nothing Then Assert.True(WaitFor(Function() Setting("modLaserDefs", "clsActiveSet").objActual <> 0 AndAlso
+                                                       DirectCast(Member(main, "frmPanMainView"), Form).Controls.Find("nudParameterSetNumber", True).Single().Enabled, 10000), model)
+        Return main
     End Function
 
     ' Closes every window of FiberView and its laser connection; the start form no longer hears the

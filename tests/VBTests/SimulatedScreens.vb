@@ -7,50 +7,6 @@ Imports Xunit
 ' as the main window docks them and modal windows answered as a user answers them.
 Module SimulatedScreens
 
-    Private ReadOnly Fv As Assembly = GetType(FiberView.frmMain).Assembly
-
-    ' A property or field of one of FiberView's modules (they are Friend).
-    Function Setting(ByVal moduleName As String, ByVal name As String) As Object
-        Dim t As Type = Fv.GetType("FiberView." & moduleName)
-        Return If(t.GetField(name, AnyMember)?.GetValue(Nothing), t.GetProperty(name, AnyMember).GetValue(Nothing))
-    End Function
-
-    Sub SetSetting(ByVal moduleName As String, ByVal name As String, ByVal value As Object)
-        Fv.GetType("FiberView." & moduleName).GetProperty(name, AnyMember).SetValue(Nothing, value)
-    End Sub
-
-    ' Runs a routine of a form or module (owner Nothing: the module's) as its timer or click runs it.
-    Function Run(ByVal owner As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
-        Dim t As Type = If(TypeOf owner Is String, Fv.GetType("FiberView." & owner), owner.GetType())
-        Return t.GetMethod(name, AnyMember).Invoke(If(TypeOf owner Is String, Nothing, owner), args)
-    End Function
-
-    ' The model connected as the start form's laser server at Maintenance level, under a serial and
-    ' an application folder of the test's own (logs, reports and settings stay apart from other runs).
-    Function Connect(ByVal model As String, ByVal serial As String) As LaserServer
-        ' The connection before it is closed, as the start form closes it before another.
-        FiberView.frmStart.LaserServerConnection?.SerialConnection.CloseConnection()
-        Dim server As New LaserServer
-        server.SerialConnection.StartSimulator(model, server)
-        Assert.True(WaitFor(Function() server.LaserData.byLaserStyle <> 0, 10000))
-        ' LaserData takes the laser's status once the DSP version has been read.
-        server.SerialConnection.ExecuteSingleCommunicationsTask("ReadVersionNumber,2,1,2")
-        Assert.True(WaitFor(Function() server.LaserData.FLCC_DSP_Software(1).strVersion IsNot Nothing AndAlso server.LaserData.FLCC_DSP_Software(1).strVersion <> "0", 5000))
-        FiberView.frmStart.LaserServerConnection = server
-        Run(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FiberView.frmStart)), "ReadConfigurationReport")
-        Setting("modLaserDefs", "clsLaserSpec").strSerialNumber = serial
-        SetSetting("modAppDefs", "shoCurrentAccessLevel", CShort(3))
-        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "fv_" & serial & "_" & Guid.NewGuid().ToString("N"))
-        IO.Directory.CreateDirectory(IO.Path.Combine(folder, "Logs"))
-        SetSetting("modAppDefs", "strApplicationFileFolder", folder)
-        Return server
-    End Function
-
-    ' The laser's status read into the program as the start form's update timer reads it.
-    Sub ReadStatus()
-        Run(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FiberView.frmStart)), "ReadVariableStatus")
-    End Sub
-
     ' The screen docked as frmMain docks it: borderless, the size of the main window's view panel.
     Function Docked(Of T As Form)(ByVal screen As T) As T
         Dim host As New Form With {.ClientSize = New Size(800, 500)}
@@ -66,13 +22,6 @@ Module SimulatedScreens
         screen.Show()
         Return screen
     End Function
-
-    ' A toolbar item of a form clicked, once the form offers it.
-    Sub Click(ByVal form As Form, ByVal item As String)
-        Dim button As ToolStripItem = Member(form, item)
-        Assert.True(button.Enabled, item)
-        button.PerformClick()
-    End Sub
 
     ' The toolbar button is on its docked screen's toolbar and inside the screen's width.
     Sub AssertInView(ByVal screen As Form, ByVal item As String)

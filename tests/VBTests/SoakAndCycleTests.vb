@@ -29,7 +29,7 @@ Public Class SoakAndCycleTests
 
     <Fact>
     Public Sub SoakLogsToItsCsvWhilePlayingAndTheWindowShowsItsButtonsAndRows()
-        ConnectSimulated("200WAC")
+        Connect("200WAC")
         Dim window As FiberView.FrmSoakAndCycle = SoakAndCycleWindow()
         Try
             ' The play button draws its symbol, and both grids show rows below their headers.
@@ -66,7 +66,7 @@ Public Class SoakAndCycleTests
 
     <Fact>
     Public Sub CycleRunsItsStepsOnTheLaserUntilPausedOrStopped()
-        Dim server As LaserServer = ConnectSimulated("200WAC")
+        Dim server As LaserServer = Connect("200WAC")
         Dim window As FiberView.FrmSoakAndCycle = SoakAndCycleWindow()
         Try
             ' Step 1 Standby for 2 s, step 2 On for 2 s, then round again.
@@ -114,7 +114,7 @@ Public Class SoakAndCycleTests
 
     <Fact>
     Public Sub SavedSoakAndCycleTestsOpenAgain()
-        ConnectSimulated("200WAC")
+        Connect("200WAC")
         Dim window As FiberView.FrmSoakAndCycle = SoakAndCycleWindow()
         Dim folder As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())).FullName
         Dim soak As String = IO.Path.Combine(folder, "test.fst"), cycle As String = IO.Path.Combine(folder, "test.fct")

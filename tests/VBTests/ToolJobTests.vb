@@ -49,7 +49,7 @@ Public Class ToolJobTests
     <Fact>
     Public Sub SystemTrayDisplayModeOpensTheTrayWindow()
         MainWindowOnSimulator("Cased")
-        Dim key As String = FiberViewClassLib.clsBrandingStrings.BaseCurrentUserKey & FvModule("modLaserDefs", "clsLaserSpec").GetValue(Nothing).strSerialNumber & "\Config"
+        Dim key As String = FiberViewClassLib.clsBrandingStrings.BaseCurrentUserKey & Setting("modLaserDefs", "clsLaserSpec").strSerialNumber & "\Config"
         Dim old As Object = Registry.GetValue(key, "ProgramDisplayMode", "Advanced")
         Try
             Registry.SetValue(key, "ProgramDisplayMode", "SystemTray")
