@@ -72,6 +72,12 @@ Partial Public Class frmMain
 
         Dim CloseTheForm As Boolean = eventArgs.Cancel
         If MakeSafeBeforeContinuing(Me) Then
+            ' A laser-off answer is sent at the next comms update: the connection stays until the
+            ' laser reports off (or 5 s pass).
+            Dim offBy As Date = Now.AddSeconds(5)
+            Do While frmStart.LaserServerConnection.LaserData.booLaserOff.varDemand = True And Not booLaserOFF And Now < offBy
+                Application.DoEvents()
+            Loop
 
             frmStart.StopScheduler()
             tmrOneMinute.Enabled = False

@@ -37,7 +37,7 @@ Public Class AdvancedDiagnosticsTests
             Assert.True(Shown(window, "panShutterStatus"))
             Assert.False(Shown(window, "panTimers"))
         Finally
-            window.Close()
+            CloseFiberView()
         End Try
     End Sub
 
@@ -54,7 +54,7 @@ Public Class AdvancedDiagnosticsTests
             Assert.True(WaitFor(Function() DirectCast(Member(window, "labFanSpeedDemandVal"), Label).Text = "40%", 5000))
             Assert.Equal(40, CInt(server.SerialConnection.GetCommsController.LaserStatus.FanSpeedActual.varValue))
         Finally
-            window.Close()
+            CloseFiberView()
         End Try
     End Sub
 End Class

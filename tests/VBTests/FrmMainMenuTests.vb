@@ -12,10 +12,11 @@ Public Class FrmMainMenuTests
     <Fact>
     Public Sub DisplayChoicesChangeTheStatusScreen()
         Dim main As FiberView.frmMain = MainOn("200WAC")
-        Setting("modLaserDefs", "clsLaserPower").objActual = 12.34F
-        Setting("modLaserDefs", "clsLaserEnergy1").objActual = 0.5F
         Dim status As New FiberView.frmStatusViewAdvanced
+        ' The figures as the laser's status gives them (the status poll runs beside).
         Dim shown As Func(Of String) = Function()
+                                           Setting("modLaserDefs", "clsLaserPower").objActual = 12.34F
+                                           Setting("modLaserDefs", "clsLaserEnergy1").objActual = 0.5F
                                            GetType(FiberView.frmStatusViewAdvanced).GetMethod("UpdatePowerDisplay", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(status, Nothing)
                                            Return status.Controls.Find("lblPowerDisplay", True)(0).Text.Trim()
                                        End Function

@@ -6,15 +6,6 @@ Imports Xunit
 ''' </summary>
 Public Class LaserStateToolbarTests
 
-    ' The state the simulated laser reports in its zone status: 0 off, 2 standby, 3 on.
-    Private Shared Function LaserState(ByVal server As LaserServer) As Integer
-        Dim status As FLSCTL2.StatusRecords = server.SerialConnection.GetCommsController.LaserStatus
-        status.LaserState.varValue = -1
-        server.SerialConnection.ExecuteSingleCommunicationsTask("ReadZoneStatus,1,1")
-        Assert.True(WaitFor(Function() status.LaserState.varValue <> -1, 3000))
-        Return CInt(status.LaserState.varValue)
-    End Function
-
     ' The toolbar as the main window's display timer draws it from the status the start form reads.
     Private Shared Function Offered(ByVal main As FiberView.frmMain, ByVal item As String) As Boolean
         ReadStatus()

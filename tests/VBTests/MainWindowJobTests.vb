@@ -64,7 +64,7 @@ Public Class MainWindowJobTests
         Dim main As FiberView.frmMain = MainWindowOnSimulator("JK1000FL")
         Dim laser As Object = SimulatedLaserState()
         Dim source As ToolStripItem = Member(main, "tsmbtnControlSource")
-        Dim reported As Func(Of String, Boolean) = Function(name) CBool(Setting("modLaserDefs", name).GetValue(Nothing))
+        Dim reported As Func(Of String, Boolean) = Function(name) CBool(Setting("modLaserDefs", name))
         For Each remote As Boolean In {True, False}
             source.PerformClick()
             Assert.True(WaitFor(Function() (laser.ControlMode <> 0) = remote AndAlso reported("booRemoteControlOn") = remote, 10000))

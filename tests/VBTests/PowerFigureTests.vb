@@ -10,8 +10,8 @@ Public Class PowerFigureTests
     Public Sub PowerFigureDrawsItsDigits()
         Connect("200WAC")
         ' The font file that the build puts beside the program, put beside the copy the tests load.
-        Dim folder As String = Fv.GetType("FiberView.My.MyProject").GetProperty("Application", AnyMember).GetValue(Nothing).Info.DirectoryPath
-        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "arialn.ttf"), IO.Path.Combine(folder, "arialn.ttf"), True)
+        Dim font As String = IO.Path.Combine(Setting("My.MyProject", "Application").Info.DirectoryPath, "arialn.ttf")
+        If Not IO.File.Exists(font) Then IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "arialn.ttf"), font)
         Dim status As New FiberView.frmStatusViewAdvanced
         Try
             status.Show()

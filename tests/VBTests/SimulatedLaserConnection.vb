@@ -2,7 +2,7 @@ Imports PRIRIVIK
 Imports Xunit
 
 ' The simulated laser of a model connected as the start form connects it (frmStart.4.vb): the
-' connection before it closed, the scheduler and the status poll started, its limits, configuration
+' program's windows and connection before it closed, the scheduler and the status poll started, its limits, configuration
 ' report and capabilities taken into the program as frmStart takes them, at Maintenance level.
 Friend Module SimulatedLaserConnection
 
@@ -14,7 +14,7 @@ Friend Module SimulatedLaserConnection
     ' A serial given puts the laser under that serial and an application folder of the test's own
     ' (logs, reports and settings stay apart from other runs).
     Function Connect(ByVal model As String, Optional ByVal serial As String = Nothing) As LaserServer
-        FiberView.frmStart.LaserServerConnection?.SerialConnection.CloseConnection()
+        CloseFiberView()
         Dim server As New LaserServer
         server.SerialConnection.StartSimulator(model, server)
         Assert.True(WaitFor(Function() server.LaserData.byLaserStyle <> 0 AndAlso server.LaserData.clsParameterLimits.clsMeanCurrentDemand.lonScaleFactor <> 0, 10000))

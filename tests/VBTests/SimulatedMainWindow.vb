@@ -38,8 +38,9 @@ Module SimulatedMainWindow
     ' that frmStart's load reads.
     Function StartForm(Optional ByVal ethernetSearch As Boolean = False) As FiberView.frmStart
         CloseFiberView()
-        Dim spec As Object = Setting("modLaserDefs", "clsLaserSpec")
-        SetSetting("modLaserDefs", "clsLaserSpec", Activator.CreateInstance(spec.GetType()))
+        ' The laser's specification and shutters as a fresh program has them (other tests set some).
+        SetSetting("modLaserDefs", "clsLaserSpec", Activator.CreateInstance(Setting("modLaserDefs", "clsLaserSpec").GetType()))
+        SetSetting("modAppDefs", "shutterControl", Activator.CreateInstance(Setting("modAppDefs", "shutterControl").GetType(), True))
         Registry.CurrentUser.CreateSubKey(FiberViewClassLib.clsBrandingStrings.SoftwareSubKey & "Config").SetValue("SearchEthernetEnabled", ethernetSearch)
         ' My.Application.Info as in the program, whose folder holds the status view's font.
         Dim app As Object = Setting("My.MyProject", "Application")
@@ -79,24 +80,42 @@ Module SimulatedMainWindow
 
     ' Closes every window of FiberView and its laser connection; the start form no longer hears the
     ' laser events of a later connection. Several forms (frmMain among them) have no Dispose of
-    ' their components, so their timers are disposed here. The main
+    ' their components, so their timers are stopped here. The main
     ' window's closing ends the application (Application.Exit, which ends the next modal loop): a
     ' modal window that closes itself once shown takes that end, so that later dialogs run.
     Sub CloseFiberView()
-        For Each start As FiberView.frmStart In Application.OpenForms.OfType(Of FiberView.frmStart).ToList()
-            FiberView.frmStart.LaserServerConnection?.CancelNotify(start.LaserServerEvents)
+        ' The tests' own windows go too, with the screens docked in them, and the start form, which
+        ' hides itself once the main window is up.
+        Dim forms As List(Of Form) = Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Namespace = "FiberView" OrElse x.GetType() Is GetType(Form)).ToList()
+        Dim start As FiberView.frmStart = Member(Setting("My.MyProject", "Forms"), "m_frmStart")
+        If start IsNot Nothing AndAlso Not forms.Contains(start) Then forms.Add(start)
+        For Each f As FiberView.frmStart In forms.OfType(Of FiberView.frmStart).Where(Function(x) x.LaserServerEvents IsNot Nothing)
+            FiberView.frmStart.LaserServerConnection?.CancelNotify(f.LaserServerEvents)
+        Next
+        StopFiberViewTimers()
+        ' Their handlers read the connection while they go.
+        For Each f As Form In forms
+            f.Dispose()
         Next
         FiberView.frmStart.LaserServerConnection?.SerialConnection.CloseConnection()
         ' The start form makes its own laser server when it loads, as at the program's start.
         FiberView.frmStart.LaserServerConnection = Nothing
-        For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Namespace = "FiberView").ToList()
-            DirectCast(f.GetType().GetField("components", AnyMember)?.GetValue(f), IDisposable)?.Dispose()
-            f.Dispose()
-        Next
         Using drain As New Form With {.ShowInTaskbar = False}, closer As New Timer With {.Interval = 200, .Enabled = True}
             AddHandler closer.Tick, Sub() drain.Close()
             drain.ShowDialog()
         End Using
+    End Sub
+
+    ' The timers of FiberView's forms stop with it, also those of the forms that closed without
+    ' disposing them (Mono keeps a thread's timers in its message queue).
+    Private Sub StopFiberViewTimers()
+        Dim driver As Object = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetField("driver", AnyMember).GetValue(Nothing)
+        For Each queue As Object In DirectCast(Member(driver, "MessageQueues"), Hashtable).Values
+            For Each t As Timer In DirectCast(Member(queue, "timer_list"), ArrayList).ToArray()
+                Dim tick As [Delegate] = Member(t, "Tick")
+                If tick IsNot Nothing AndAlso tick.GetInvocationList().Any(Function(d) d.Target?.GetType().Namespace = "FiberView") Then t.Stop()
+            Next
+        Next
     End Sub
 
     ' Answers the dialogs that open until the returned timer is disposed: a file dialog takes the

@@ -18,15 +18,6 @@ Public Class SoakAndCycleTests
         DirectCast(Member(window, button), ToolStripItem).PerformClick()
     End Sub
 
-    ' The state the simulated laser reports in its zone status.
-    Private Shared Function LaserState(ByVal server As LaserServer) As Integer
-        Dim status As FLSCTL2.StatusRecords = server.SerialConnection.GetCommsController.LaserStatus
-        status.LaserState.varValue = -1
-        server.SerialConnection.ExecuteSingleCommunicationsTask("ReadZoneStatus,1,1")
-        Assert.True(WaitFor(Function() status.LaserState.varValue <> -1, 3000))
-        Return CInt(status.LaserState.varValue)
-    End Function
-
     <Fact>
     Public Sub SoakLogsToItsCsvWhilePlayingAndTheWindowShowsItsButtonsAndRows()
         Connect("200WAC")

@@ -42,7 +42,8 @@ Module TestHelpers
         Do Until t.GetField(name, AnyMember) IsNot Nothing OrElse t.GetProperty(name, AnyMember) IsNot Nothing
             t = t.BaseType
         Loop
-        Return If(t.GetField(name, AnyMember)?.GetValue(owner), t.GetProperty(name, AnyMember).GetValue(owner))
+        Dim field As FieldInfo = t.GetField(name, AnyMember)
+        Return If(field IsNot Nothing, field.GetValue(owner), t.GetProperty(name, AnyMember).GetValue(owner))
     End Function
 
 End Module
