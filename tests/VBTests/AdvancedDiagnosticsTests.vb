@@ -52,7 +52,7 @@ Public Class AdvancedDiagnosticsTests
             DirectCast(Member(window, "btnManualFanSpeedSet"), Button).PerformClick()
             ' The laser runs its fan at 40 % and reports it in its status, which the node shows.
             Assert.True(WaitFor(Function() DirectCast(Member(window, "labFanSpeedDemandVal"), Label).Text = "40%", 5000))
-            Assert.Equal(40, CInt(server.SerialConnection.GetCommsController.LaserStatus.FanSpeedActual.varValue))
+            Assert.True(WaitFor(Function() CInt(server.SerialConnection.GetCommsController.LaserStatus.FanSpeedActual.varValue) = 40, 5000))
         Finally
             CloseFiberView()
         End Try

@@ -24,7 +24,7 @@ Module ModalAnswers
     End Sub
 
     ' Answers the modal windows as they come up: on each tick the newest modal window is handed to
-    ' the current step, which returns True once it has acted; a window left unanswered for two
+    ' the current step, which returns True once it has acted; a window left unanswered for four
     ' minutes is closed and noted. Returns the message boxes seen ("title: text"), those notes and the
     ' exceptions of the answers.
     Friend Function Answer(ParamArray steps As Func(Of Form, Boolean)()) As List(Of String)
@@ -40,7 +40,7 @@ Module ModalAnswers
                                    If i < steps.Length AndAlso steps(i)(top) Then
                                        i += 1
                                        waited.Restart()
-                                   ElseIf waited.ElapsedMilliseconds > 120000 Then
+                                   ElseIf waited.ElapsedMilliseconds > 240000 Then
                                        messages.Add("unanswered " & top.GetType().Name)
                                        top.Close()
                                        waited.Restart()

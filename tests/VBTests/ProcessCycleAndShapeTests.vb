@@ -61,7 +61,7 @@ Public Class ProcessCycleAndShapeTests
             Assert.Equal("Weld", Member(editor, "txtProductNameVal").Text.TrimEnd(Chr(0)))
             Assert.Equal(100, CInt(grid.Rows(0).Cells(4).Value))
         Finally
-            SimulatedLaserJobTests.Disconnect(server)
+            CloseFiberView()
         End Try
     End Sub
 
@@ -76,6 +76,8 @@ Public Class ProcessCycleAndShapeTests
             laser.ProcessCycleDataDict(11) = cycle("Weld")
             Dim cycles As New FiberView.frmProcessCycles
             cycles.Show()
+            ' As a user waits for the window to show the laser's active cycle before picking another.
+            Assert.True(WaitFor(Function() Not Member(cycles, "tmrDelayUpdate").Enabled AndAlso Member(cycles, "nudProcessCycleNumber").Enabled, 10000))
             Member(cycles, "nudProcessCycleNumber").Value = 11
             Assert.True(WaitFor(Function() Member(cycles, "labProductNameVal").Text.TrimEnd(Chr(0)) = "Weld", 10000))
             Member(cycles, "tslbtnRun").PerformClick()
@@ -92,7 +94,7 @@ Public Class ProcessCycleAndShapeTests
             Assert.Equal(cycle("Weld"), CType(laser.ProcessCycleDataDict(11), Byte()))
             Assert.Equal("Weld", CStr(HeldCycle(11).clsSaveName.objActual).TrimEnd(Chr(0)))
         Finally
-            SimulatedLaserJobTests.Disconnect(server)
+            CloseFiberView()
             File.Delete(fpc)
         End Try
     End Sub
@@ -107,13 +109,13 @@ Public Class ProcessCycleAndShapeTests
             Dim editor As New FiberView.frmShapeEditor
             editor.Show()
             SimulatedLaserJobTests.Answering(Sub() Member(editor, "tslbtnOpenFromLaser").PerformClick(), AddressOf PickSlot)
-            Assert.True(WaitFor(Function() CStr(server.LaserData.clsLibraryShape(10).ShapeName.varActual).StartsWith("Ramp") AndAlso Not Member(editor, "tmrLoadLibraryShape").Enabled, 10000))
+            Assert.True(WaitFor(Function() CStr(server.LaserData.clsLibraryShape(10).ShapeName.varActual).StartsWith("Ramp") AndAlso Not Member(editor, "tmrLoadLibraryShape").Enabled, 10000), CStr(server.LaserData.clsLibraryShape(10).ShapeName.varActual) & " " & CStr(Member(editor, "tmrLoadLibraryShape").Enabled))
             SimulatedLaserJobTests.Answering(Sub() Member(editor, "tslbtnDeleteLaserShape").PerformClick())
             PastTheUpdateDelay()
             Assert.False(laser.ShpDataDict.ContainsKey(10))
             Assert.False(CStr(server.LaserData.clsLibraryShape(10).ShapeName.varActual).StartsWith("Ramp"))
         Finally
-            SimulatedLaserJobTests.Disconnect(server)
+            CloseFiberView()
         End Try
     End Sub
 

@@ -19,19 +19,6 @@ Public Class SimulatedLaserJobTests
         Return server
     End Function
 
-    Friend Shared Sub Disconnect(ByVal server As LaserServer)
-        Answering(Sub()
-                      For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Namespace = "FiberView").ToList()
-                          f.Dispose()
-                      Next
-                  End Sub)
-        Member(Start(), "tmrUpdateVariables").Enabled = False
-        ' Back to no laser known, as before a connection.
-        SetSetting("modAppDefs", "booSimulatorOn", False)
-        SetSetting("modLaserDefs", "strLaserName", Nothing)
-        server.SerialConnection.CloseConnection()
-    End Sub
-
     ' Runs the action while a timer answers each message box with its first button (Yes or OK)
     ' and hands any other modal window to the given handler.
     Friend Shared Sub Answering(ByVal action As Action, Optional ByVal dialog As Action(Of Form) = Nothing)
@@ -73,7 +60,7 @@ Public Class SimulatedLaserJobTests
             Assert.True(watts(0) > 0 AndAlso watts(1) > watts(0) AndAlso watts(2) > watts(1), String.Join(" ", watts))
             Member(test, "tslbtnStopTest").PerformClick()
         Finally
-            Disconnect(server)
+            CloseFiberView()
         End Try
     End Sub
 
@@ -103,7 +90,7 @@ Public Class SimulatedLaserJobTests
             Assert.True(WaitFor(Function() File.Exists(csv) AndAlso File.ReadAllLines(csv).Length = 61, 5000))
             Assert.Contains(File.ReadAllLines(csv), Function(l) l.Split(","c)(3) = Res.rs_Standby)
         Finally
-            Disconnect(server)
+            CloseFiberView()
             File.Delete(csv)
         End Try
     End Sub
@@ -135,7 +122,7 @@ Public Class SimulatedLaserJobTests
         Finally
             Member(main, "tmrOneSecond").Enabled = False
             main.Dispose()
-            Disconnect(server)
+            CloseFiberView()
         End Try
     End Sub
 
@@ -163,7 +150,7 @@ Public Class SimulatedLaserJobTests
             Member(config, "cmdSetTemp").PerformClick()
             Assert.True(WaitFor(Function() Enumerable.Range(1, 4).All(Function(i) shown("lblTemp" & i & "SimVal").Text = Format(points(i - 1), "0.0") & "%"), 5000))
         Finally
-            Disconnect(server)
+            CloseFiberView()
             Application.SetCompatibleTextRenderingDefault(True)
         End Try
     End Sub

@@ -100,6 +100,10 @@ Module SimulatedMainWindow
         FiberView.frmStart.LaserServerConnection?.SerialConnection.CloseConnection()
         ' The start form makes its own laser server when it loads, as at the program's start.
         FiberView.frmStart.LaserServerConnection = Nothing
+        ' Back to no laser known and no edits pending, as before a connection.
+        SetSetting("modAppDefs", "booSimulatorOn", False)
+        SetSetting("modLaserDefs", "strLaserName", Nothing)
+        SetSetting("modAppDefs", "booFormActionsPending", False)
         Using drain As New Form With {.ShowInTaskbar = False}, closer As New Timer With {.Interval = 200, .Enabled = True}
             AddHandler closer.Tick, Sub() drain.Close()
             drain.ShowDialog()
