@@ -386,7 +386,7 @@ Public Class frmProcessCycleEditor
 
             Case ProcessCycleLoadStates.WaitState
                 frmStart.ReadProcessCycleStatus(bytRequiredProcessCycleNumber)
-                If frmStart.LaserServerConnection.LaserData.clsProcessCycleData(bytRequiredProcessCycleNumber).datLastUpdated.Subtract(datTimeLastUpdatedBeforeDataRequest).Seconds > 0 Then
+                If frmStart.LaserServerConnection.LaserData.clsProcessCycleData(bytRequiredProcessCycleNumber).datLastUpdated.Subtract(datTimeLastUpdatedBeforeDataRequest).TotalSeconds > 0 Then
                     pbLoad.Position = pbLoad.PositionMax
                     eLoadingState = ProcessCycleLoadStates.LastState
                 Else

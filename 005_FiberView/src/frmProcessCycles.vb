@@ -293,7 +293,7 @@ Public Class frmProcessCycles
                 '----------------------------------------------
                 frmStart.ReadProcessCycleStatus(CByte(clsActiveProcessCycle.objActual))
                 datLastUpdated = frmStart.LaserServerConnection.LaserData.clsProcessCycleData(CByte(clsActiveProcessCycle.objActual)).datLastUpdated
-                If datLastUpdated.Subtract(datPreviousUpdate).Seconds > 0 Then
+                If datLastUpdated.Subtract(datPreviousUpdate).TotalSeconds > 0 Then
                     pbLoad.Position = pbLoad.PositionMax
                     enmState = ProcessCycleLoadStates.LastState
                 Else

@@ -245,10 +245,9 @@ Partial Public Class frmShapeEditor
 
 				frmStart.ReadLibraryShapeStatus(bytRequiredLibraryShapeNumber)
 
-				' Seconds is only the seconds part of the time difference, not the total. An
-				' update has to land at least one whole second after the snapshot to count, and
-				' until then the timer keeps polling.
-				If frmStart.LaserServerConnection.LaserData.clsLibraryShape(bytRequiredLibraryShapeNumber).datLastUpdated.Subtract(udtLastStartTime).Seconds > 0 Then
+				' Any update after the snapshot counts (the whole time difference, so a reply that
+				' lands a whole number of minutes later is seen too); until then the timer keeps polling.
+				If frmStart.LaserServerConnection.LaserData.clsLibraryShape(bytRequiredLibraryShapeNumber).datLastUpdated.Subtract(udtLastStartTime).TotalSeconds > 0 Then
 					'New values have been delivered for library shape
 					pbLoad.Position = pbLoad.PositionMax
 					' Plotting happens on the next tick, in the LastState case.
@@ -344,7 +343,7 @@ Partial Public Class frmShapeEditor
 
 				' With the simulator on, the timestamp test is bypassed, so the set is accepted on
 				' the first WaitState tick.
-				If frmStart.LaserServerConnection.LaserData.clsParameterSetData(bytRequiredRelativeParameterSet).datLastUpdated.Subtract(udtLastStartTime).Seconds > 0 _
+				If frmStart.LaserServerConnection.LaserData.clsParameterSetData(bytRequiredRelativeParameterSet).datLastUpdated.Subtract(udtLastStartTime).TotalSeconds > 0 _
 					Or booSimulatorOn = True Then
 					'New values have been delivered for laser status in serial/parallel setup, and parameter range limits, rev-code
 					pbLoad.Position = pbLoad.PositionMax

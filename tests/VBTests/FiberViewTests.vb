@@ -10,9 +10,6 @@ Imports Xunit
 ''' </summary>
 Public Class FiberViewTests
 
-    Private Shared ReadOnly Fv As Assembly = GetType(FiberView.frmStart).Assembly
-
-
     <Fact>
     Public Sub StartFormSearchesForLasersAndFindsNone()
         ' The search's Ethernet stage broadcasts on every adapter: it is turned off through the
@@ -21,43 +18,25 @@ Public Class FiberViewTests
         Dim oldSetting As Object = config.GetValue("SearchEthernetEnabled")
         config.SetValue("SearchEthernetEnabled", False)
         ' The default instance that the program's start shows (My.MyApplication's MainForm).
-        Dim start As FiberView.frmStart = Fv.GetType("FiberView.My.MyProject").GetProperty("Forms", AnyMember).GetValue(Nothing).frmStart
+        CloseFiberView()
+        Dim start As FiberView.frmStart = SimulatedLaserConnection.Start()
         Try
-            FiberView.frmStart.LaserServerConnection = Nothing
             start.Show()
             Assert.NotNull(FiberView.frmStart.LaserServerConnection)
-            Assert.False(Fv.GetType("FiberView.modAppDefs").GetProperty("SearchEthernetEnabled", AnyMember).GetValue(Nothing))
+            Assert.False(Setting("modAppDefs", "SearchEthernetEnabled"))
             Dim status As TextBox = Member(start, "txBxConStatus")
             Assert.True(WaitFor(Function() status.Text = Global.My.Resources.FiberViewResource.rs_No_Lasers_Found & "...", 20000), status.Text)
             Assert.Equal(0, DirectCast(Member(start, "listVwLasersFound"), ListView).Items.Count)
             Assert.False(DirectCast(Member(start, "tmrSearchForLaser"), Windows.Forms.Timer).Enabled)
         Finally
-            ' Closing the start form would end the application: its teardown is undone by hand, so
-            ' that its handlers hear no later test's laser.
-            FiberView.frmStart.LaserServerConnection?.CancelNotify(start.LaserServerEvents)
-            start.Dispose()
+            CloseFiberView()
             If oldSetting Is Nothing Then config.DeleteValue("SearchEthernetEnabled") Else config.SetValue("SearchEthernetEnabled", oldSetting)
         End Try
     End Sub
 
-    ' The simulated rack laser (style 129), connected as the start form's laser server, as the
-    ' program has it before any other form opens.
-    Private Shared Function SimulatedLaser() As LaserServer
-        Dim server As New LaserServer
-        server.SerialConnection.StartSimulator("Rack", server)
-        Assert.True(WaitFor(Function() server.LaserData.byLaserStyle = 129, 10000))
-        ' LaserData takes the laser's status once the DSP version has been read.
-        server.SerialConnection.ExecuteSingleCommunicationsTask("ReadVersionNumber,2,1,2")
-        Assert.True(WaitFor(Function() server.LaserData.FLCC_DSP_Software(1).strVersion IsNot Nothing AndAlso server.LaserData.FLCC_DSP_Software(1).strVersion <> "0", 5000))
-        FiberView.frmStart.LaserServerConnection = server
-        ' The serial that the start form takes from the laser's configuration report (frmStart.8.vb).
-        Fv.GetType("FiberView.modLaserDefs").GetProperty("clsLaserSpec", AnyMember).GetValue(Nothing).strSerialNumber = server.LaserData.strSerialNumber
-        Return server
-    End Function
-
     <Fact>
     Public Sub EveryFormAndImageResourceLoads()
-        SimulatedLaser()
+        Connect("Rack")
         Dim failed As New List(Of String)
         ' A dialog that a constructor opens is closed and counted as a failure.
         Dim closer As New Windows.Forms.Timer With {.Interval = 200}
@@ -110,7 +89,7 @@ Public Class FiberViewTests
 
     <Fact>
     Public Sub InterlockScreenShowsAnInterlockTheLaserReportsOpen()
-        Dim server As LaserServer = SimulatedLaser()
+        Dim server As LaserServer = Connect("Rack")
         Dim screen As New FiberView.frmInterlockStatus
         screen.Show()
         Dim rows As ListView.ListViewItemCollection = DirectCast(screen.Controls.Find("lvInterlocks", True).Single(), ListView).Items

@@ -9,8 +9,6 @@ Imports Xunit
 ''' </summary>
 Public Class InterlockAlertTests
 
-    Private Shared ReadOnly Fv As Assembly = GetType(FiberView.frmStart).Assembly
-
     ' Reads the laser's interlocks as the start form's timer does, until the ALERT check gives open.
     Private Shared Function AlertBecomes(ByVal server As LaserServer, ByVal task As String, ByVal open As Boolean) As Boolean
         Dim start As Object = Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FiberView.frmStart))
@@ -19,8 +17,8 @@ Public Class InterlockAlertTests
             server.SerialConnection.ExecuteSingleCommunicationsTask(task)
             Thread.Sleep(300)
             Application.DoEvents()
-            GetType(FiberView.frmStart).GetMethod("ReadInterlockStatus", AnyMember).Invoke(start, Nothing)
-            If CBool(Fv.GetType("FiberView.modFunctions").GetMethod("AnInterlockIsOpen").Invoke(Nothing, Nothing)) = open Then Return True
+            Run(start, "ReadInterlockStatus")
+            If CBool(Run("modFunctions", "AnInterlockIsOpen")) = open Then Return True
         Loop While watch.ElapsedMilliseconds < 5000
         Return False
     End Function
@@ -31,17 +29,8 @@ Public Class InterlockAlertTests
     <InlineData("JK1000FL", "ReadLaserHPFLInterlockStatus")>
     <InlineData("200WAC", "ReadInterlockStatus,0")>
     Public Sub NoInterlockAlertUntilTheLaserLocks(ByVal model As String, ByVal task As String)
-        Dim server As New LaserServer
-        server.SerialConnection.StartSimulator(model, server)
-        Dim watch As Stopwatch = Stopwatch.StartNew()
-        Do Until server.LaserData.byLaserStyle <> 0 OrElse watch.ElapsedMilliseconds > 10000
-            Application.DoEvents()
-            Thread.Sleep(10)
-        Loop
-        ' LaserData takes the laser's status once the DSP version has been read.
-        server.SerialConnection.ExecuteSingleCommunicationsTask("ReadVersionNumber,2,1,2")
-        FiberView.frmStart.LaserServerConnection = server
-        Dim spec As Object = Fv.GetType("FiberView.modLaserDefs").GetProperty("clsLaserSpec", AnyMember).GetValue(Nothing)
+        Dim server As LaserServer = Connect(model)
+        Dim spec As Object = Setting("modLaserDefs", "clsLaserSpec")
         spec.byLaserStyle = server.LaserData.byLaserStyle
         spec.vhpConfiguration = server.LaserData.vhpConfiguration
         Assert.True(AlertBecomes(server, task, False))

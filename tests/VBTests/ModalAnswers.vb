@@ -33,9 +33,14 @@ Module ModalAnswers
         Dim i As Integer = 0
         Dim waited As Stopwatch = Stopwatch.StartNew()
         Dim timer As New Windows.Forms.Timer With {.Interval = 150}
+        ' A window is answered from the tick after the one that first sees it, once its modal loop
+        ' runs (Mono can tick while ShowDialog is still making the window).
+        Dim previous As Form = Nothing
         AddHandler timer.Tick, Sub()
                                    Dim top As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
-                                   If top Is Nothing Then Exit Sub
+                                   Dim seenBefore As Boolean = top IsNot Nothing AndAlso top Is previous
+                                   previous = top
+                                   If Not seenBefore Then Exit Sub
                                    If top.GetType().Name = "MessageBoxForm" AndAlso Not messages.Contains(top.Text & ": " & Member(top, "msgbox_text")) Then messages.Add(top.Text & ": " & Member(top, "msgbox_text"))
                                    If i < steps.Length AndAlso steps(i)(top) Then
                                        i += 1
@@ -48,8 +53,12 @@ Module ModalAnswers
                                    If i = steps.Length Then timer.Stop()
                                End Sub
         timer.Start()
+        AnswerTimers.Add(timer)
         Return messages
     End Function
+
+    ' The answers still waiting for their windows; a test's clean-up ends them.
+    Friend ReadOnly AnswerTimers As New List(Of Windows.Forms.Timer)
 
     ' A step: presses the button of the modal window of this title (or of this form type).
     Friend Function Press(ByVal title As String, ByVal button As String) As Func(Of Form, Boolean)

@@ -8,16 +8,6 @@ Imports Xunit
 ''' </summary>
 Public Class PRIRIVIKTests
 
-    ' A server on the simulated laser whose DSP version has been read, so the tick updates.
-    Private Shared Function StartSimulatedLaser() As LaserServer
-        Dim server As New LaserServer
-        server.SerialConnection.StartSimulator("Rack", server)
-        Assert.True(WaitFor(Function() server.SerialConnection.GetCommsController.LaserStatus.ConnectedLaserNumber.varValue = 1, 5000))
-        server.SerialConnection.ExecuteSingleCommunicationsTask("ReadVersionNumber,2,1,2")
-        Assert.True(WaitFor(Function() server.LaserData.FLCC_DSP_Software(1).strVersion IsNot Nothing AndAlso server.LaserData.FLCC_DSP_Software(1).strVersion <> "0", 5000))
-        Return server
-    End Function
-
     ' Reads the brightness the laser reports into its status record.
     Private Shared Function ReadBrightness(ByVal server As LaserServer) As Object
         Dim status As FLSCTL2.StatusRecords = server.SerialConnection.GetCommsController.LaserStatus
@@ -29,7 +19,7 @@ Public Class PRIRIVIKTests
 
     <Fact>
     Public Sub DemandSetThroughLaserDataReachesTheLaserAndReadsBack()
-        Dim server As LaserServer = StartSimulatedLaser()
+        Dim server As LaserServer = Connect("Rack")
         Assert.NotEqual(77, CInt(ReadBrightness(server)))
 
         server.LaserData.byPointingDiodeBrightness.varDemand = 77
@@ -45,7 +35,7 @@ Public Class PRIRIVIKTests
 
     <Fact>
     Public Sub UpdateDelayKeepsAFreshDemandFromAnOlderReadBack()
-        Dim server As LaserServer = StartSimulatedLaser()
+        Dim server As LaserServer = Connect("Rack")
         Dim intOld As Integer = CInt(ReadBrightness(server))
         Dim intNew As Integer = If(intOld = 50, 60, 50)
 
@@ -70,5 +60,6 @@ Public Class PRIRIVIKTests
 
         Assert.True(WaitFor(Function() bytEstablished <> 0, 10000))
         Assert.Equal(1, CInt(bytEstablished))
+        server.SerialConnection.CloseConnection()
     End Sub
 End Class

@@ -5,16 +5,23 @@ Imports Xunit
 ' form's Simulation button, for the tests of the jobs of its screens.
 Module SimulatedMainWindow
 
-    ' A message box that no step of a test answers gets its default button after a few seconds, so
-    ' that the tests go on instead of waiting for ever: a read that timed out when a job fails, or
-    ' a window's closing question asked inside a form timer's tick (Mono does not run that timer
-    ' again until the tick ends). It runs from the first start on.
+    ' A message box that no step of a test answers gets its default button after a few seconds, and
+    ' any other modal window is closed after five minutes, so that the tests go on instead of
+    ' waiting for ever: a read that timed out when a job fails, or a window's closing question
+    ' asked inside a form timer's tick (Mono does not run that timer again until the tick ends).
+    ' It runs from the first clean-up on.
     Private WithEvents StuckDialogs As New Timer With {.Interval = 3000}
-    Private ReadOnly Seen As New HashSet(Of Form)
+    Private ReadOnly Seen As New Dictionary(Of Form, Date)
 
     Private Sub StuckDialogs_Tick() Handles StuckDialogs.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.GetType().Name = "MessageBoxForm").ToList()
-            If Not Seen.Add(f) Then f.DialogResult = If(f.AcceptButton?.DialogResult, DialogResult.Cancel)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+            If Not Seen.ContainsKey(f) Then
+                Seen(f) = Date.Now
+            ElseIf f.GetType().Name = "MessageBoxForm" Then
+                f.DialogResult = If(f.AcceptButton?.DialogResult, DialogResult.Cancel)
+            ElseIf (Date.Now - Seen(f)).TotalMinutes > 5 Then
+                f.Close()
+            End If
         Next
     End Sub
 
@@ -48,7 +55,6 @@ Module SimulatedMainWindow
         Dim start As FiberView.frmStart = SimulatedLaserConnection.Start()
         start.Show()
         DirectCast(Member(start, "btnStopLaserSearch"), Button).PerformClick()
-        StuckDialogs.Start()
         Return start
     End Function
 
@@ -84,6 +90,11 @@ Module SimulatedMainWindow
     ' window's closing ends the application (Application.Exit, which ends the next modal loop): a
     ' modal window that closes itself once shown takes that end, so that later dialogs run.
     Sub CloseFiberView()
+        StuckDialogs.Start()
+        For Each t As Timer In AnswerTimers
+            t.Dispose()
+        Next
+        AnswerTimers.Clear()
         ' The tests' own windows go too, with the screens docked in them, and the start form, which
         ' hides itself once the main window is up.
         Dim forms As List(Of Form) = Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Namespace = "FiberView" OrElse x.GetType() Is GetType(Form)).ToList()
@@ -97,6 +108,12 @@ Module SimulatedMainWindow
         For Each f As Form In forms
             f.Dispose()
         Next
+        ' The scheduler stopped first, as frmStart's BreakServerCommunicationsConnection stops it
+        ' (a connection whose comms were never made has none).
+        Try
+            FiberView.frmStart.LaserServerConnection?.SerialConnection.StopScheduler()
+        Catch ex As NullReferenceException
+        End Try
         FiberView.frmStart.LaserServerConnection?.SerialConnection.CloseConnection()
         ' The start form makes its own laser server when it loads, as at the program's start.
         FiberView.frmStart.LaserServerConnection = Nothing

@@ -37,9 +37,9 @@ Public Class StartFormJobTests
                                                   ethernet.Checked = False
                                                   DirectCast(Member(f, "btnOK"), Button).PerformClick()
                                               End Sub
-        Answer(Act(configure), Act(configure))
         Try
             Dim start As FiberView.frmStart = StartForm(ethernetSearch:=True)
+            Answer(Act(configure))
             DirectCast(Member(start, "btnConfig"), Button).PerformClick()
             DirectCast(Member(start, "btnSearchForLasers"), Button).PerformClick()
             Dim status As TextBox = Member(start, "txBxConStatus")
@@ -48,6 +48,7 @@ Public Class StartFormJobTests
             Assert.Equal("19200", FiberView.frmStart.LaserServerConnection.SerialConnection.GetBaudRate)
             ' FiberView started again shows what was kept.
             start = StartForm(ethernetSearch:=CBool(config.GetValue("SearchEthernetEnabled")))
+            Answer(Act(configure))
             DirectCast(Member(start, "btnConfig"), Button).PerformClick()
             Assert.Equal({"9600;57600 True", "19200 False"}, shown)
         Finally
