@@ -19,7 +19,7 @@ Module ModalAnswers
     ' Clicks a menu or toolbar item or a button of a form, by its name, once the form offers it.
     Friend Sub Click(ByVal owner As Object, ByVal name As String)
         Dim item As Object = Member(owner, name)
-        Assert.True(item.Enabled, name)
+        Assert.True(WaitFor(Function() item.Enabled, 5000), name)
         If TypeOf item Is ToolStripItem Then DirectCast(item, ToolStripItem).PerformClick() Else DirectCast(item, Button).PerformClick()
     End Sub
 

@@ -33,7 +33,7 @@ Public Class ProcessCycleWizardTests
                                                         Member(w, "nudLaserStorageLocation").Value = 7
                                                         Click(w, "btnNext")
                                                     End Sub),
-            Act(Of FiberView.frmProcessCycleWizard)(Sub(w) Click(w, "btnExit"), Function(w) Member(w, "eCurrentWizardState").ToString() = "SaveComplete"))
+            Act(Of FiberView.frmProcessCycleWizard)(Sub(w) Click(w, "btnExit"), Function(w) Member(w, "eCurrentWizardState").ToString() = "SaveComplete" AndAlso Member(w, "btnExit").Enabled))
         Click(editor, "tslbtnProcessCycleCreationWizard")
         Assert.Empty(seen)
         Assert.True(desktop.Enabled)
