@@ -9,11 +9,12 @@ Module SimulatedMainWindow
     ' any other modal window is closed after five minutes, so that the tests go on instead of
     ' waiting for ever: a read that timed out when a job fails, or a window's closing question
     ' asked inside a form timer's tick (Mono does not run that timer again until the tick ends).
-    ' It runs from the first clean-up on.
-    Private WithEvents StuckDialogs As New Timer With {.Interval = 3000}
+    ' It runs from the first clean-up on, on the thread of the test (a form timer ticks only on the
+    ' thread that made it).
+    Private StuckDialogs As Timer
     Private ReadOnly Seen As New Dictionary(Of Form, Date)
 
-    Private Sub StuckDialogs_Tick() Handles StuckDialogs.Tick
+    Private Sub StuckDialogs_Tick(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
             If Not Seen.ContainsKey(f) Then
                 Seen(f) = Date.Now
@@ -90,7 +91,12 @@ Module SimulatedMainWindow
     ' window's closing ends the application (Application.Exit, which ends the next modal loop): a
     ' modal window that closes itself once shown takes that end, so that later dialogs run.
     Sub CloseFiberView()
-        StuckDialogs.Start()
+        If StuckDialogs Is Nothing OrElse StuckDialogs.Tag IsNot Threading.Thread.CurrentThread Then
+            StuckDialogs?.Dispose()
+            StuckDialogs = New Timer With {.Interval = 3000, .Tag = Threading.Thread.CurrentThread}
+            AddHandler StuckDialogs.Tick, AddressOf StuckDialogs_Tick
+            StuckDialogs.Start()
+        End If
         For Each t As Timer In AnswerTimers
             t.Dispose()
         Next
