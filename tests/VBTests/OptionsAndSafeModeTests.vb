@@ -11,6 +11,8 @@ Public Class OptionsAndSafeModeTests
     <Fact>
     Public Sub OptionsChangeTheMaintenancePasswordThatAccessLevelAccepts()
         Dim main As FiberView.frmMain = MainOn("Cased")
+        ' The start's loading of the laser's saved settings, which Options shows.
+        Run("modSubroutines", "OpenNewLaserType", False)
         Assert.NotEqual(IntPtr.Zero, main.Handle)
         Dim desktop As Form = VisibleWindow()
         Dim oldPassword As Object = Setting("modAppDefs", "strMaintenancePassword")
@@ -81,6 +83,48 @@ Public Class OptionsAndSafeModeTests
         Assert.True(desktop.Enabled)
         main.Dispose()
         desktop.Dispose()
+    End Sub
+
+    ' The diode-calibration reminder is set on the Maintenance panel that the secure-features
+    ' double-click opens, and the main window's minute tick shows it once a calibration is due.
+    <Fact>
+    Public Sub DiodeCalibrationReminderSetInOptionsAppearsWhenDue()
+        Connect("Rack", "REMINDER")
+        Run("modSubroutines", "OpenNewLaserType", False)
+        Dim main As New FiberView.frmMain
+        Assert.NotEqual(IntPtr.Zero, main.Handle)
+        Try
+            Dim seen As List(Of String) = Answer(Act(Of FiberView.frmFibreViewSettings)(Sub(f) Run(f, "picSecureFeatures_DoubleClick", f, EventArgs.Empty)),
+                                                 Enter("Ford Prefect"),
+                                                 Act(Of FiberView.frmFibreViewSettings)(Sub(f)
+                                                                                            Member(f, "chkEnableDiodeCalibrationWarning").Checked = True
+                                                                                            Member(f, "nudDiodeCalibrationInterval").Value = 45
+                                                                                            Click(f, "btnOK")
+                                                                                        End Sub, Function(f) Member(f, "panMaintenance").Visible))
+            Click(main, "msmTools_Options")
+            Dim interval As Decimal
+            Answer(Act(Of FiberView.frmFibreViewSettings)(Sub(f)
+                                                               interval = Member(f, "nudDiodeCalibrationInterval").Value
+                                                               Click(f, "btnCancel")
+                                                           End Sub))
+            Click(main, "msmTools_Options")
+            Assert.Empty(seen)
+            Assert.Equal(45D, interval)
+            SetSetting("modLaserDefs", "booDiodesHaveBeenCalibrated", True)
+            SetSetting("modLaserDefs", "datLastDiodeCalibrationDate", Today.AddDays(-45))
+            Dim reminded As Boolean
+            Answer(Act(Of FiberView.frmDiodeCalibrationDueWarning)(Sub(f)
+                                                                       reminded = True
+                                                                       Click(f, "btnOK")
+                                                                   End Sub))
+            Run(main, "tmrOneMinute_Tick", Nothing, EventArgs.Empty)
+            Assert.True(reminded)
+        Finally
+            ' No later test's main window is reminded.
+            SetSetting("modAppDefs", "booDiodeCalibrationWarningEnabled", False)
+            SetSetting("modLaserDefs", "booDiodesHaveBeenCalibrated", False)
+            main.Dispose()
+        End Try
     End Sub
 
 End Class
