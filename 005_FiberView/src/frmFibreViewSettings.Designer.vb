@@ -806,8 +806,8 @@ Partial Class frmFibreViewSettings
         '
         Me.panMaintenance.Controls.Add(Me.chkShowDiodeLifeMeter)
         Me.panMaintenance.Controls.Add(Me.labDays)
-        Me.panMaintenance.Controls.Add(Me.labDiodeCalibrationInterval)
         Me.panMaintenance.Controls.Add(Me.nudDiodeCalibrationInterval)
+        Me.panMaintenance.Controls.Add(Me.labDiodeCalibrationInterval)
         Me.panMaintenance.Controls.Add(Me.labMaintenance)
         Me.panMaintenance.Controls.Add(Me.labMaintenanceSeparator)
         Me.panMaintenance.Controls.Add(Me.chkEnableDiodeCalibrationWarning)
