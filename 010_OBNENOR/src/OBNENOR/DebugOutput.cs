@@ -100,7 +100,10 @@ namespace OBNENOR
                 if (!pause)
                 {                    
                     // The non-short-circuit & also reads Visible when frmInitialised is false.
-                    if (frmInitialised == true & this.Visible == true)
+                    // Visible is already true while Show is still making the window: until its handle
+                    // exists, InvokeRequired is false and a line would be appended from this thread
+                    // while the window thread lays the text box out.
+                    if (frmInitialised == true & this.Visible == true & this.IsHandleCreated)
                     {
                         OutputStringStr dbgString;
                         dbgString.startStr = startString;
