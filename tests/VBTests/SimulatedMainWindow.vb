@@ -96,6 +96,8 @@ Module SimulatedMainWindow
     ' window's closing ends the application (Application.Exit, which ends the next modal loop): a
     ' modal window that closes itself once shown takes that end, so that later dialogs run.
     Sub CloseFiberView()
+        ' A module's fields are made on their first use: this starts the stuck-dialog closer.
+        GC.KeepAlive(StuckDialogs)
         For Each t As Timer In AnswerTimers
             t.Dispose()
         Next
