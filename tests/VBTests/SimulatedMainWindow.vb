@@ -9,26 +9,21 @@ Module SimulatedMainWindow
     ' any other modal window is closed after five minutes, so that the tests go on instead of
     ' waiting for ever: a read that timed out when a job fails, or a window's closing question
     ' asked inside a form timer's tick (Mono does not run that timer again until the tick ends).
-    ' It runs on a thread of its own and acts through the window's thread (BeginInvoke): Mono ticks
-    ' a thread's form timers in a modal loop only inside DoEvents or once the loop's window has
-    ' loaded, so a form timer does not reach every stuck window.
+    ' It runs from the first clean-up on, on the thread of the test (a form timer ticks only on the
+    ' thread that made it).
+    Private StuckDialogs As Timer
     Private ReadOnly Seen As New Dictionary(Of Form, Date)
-    Private ReadOnly StuckDialogs As New Threading.Timer(AddressOf StuckDialogs_Tick, Nothing, 3000, 3000)
 
-    Private Sub StuckDialogs_Tick(ByVal state As Object)
-        Try
-            For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
-                If Not Seen.ContainsKey(f) Then
-                    Seen(f) = Date.Now
-                ElseIf f.GetType().Name = "MessageBoxForm" Then
-                    f.BeginInvoke(New Action(Sub() f.DialogResult = If(f.AcceptButton?.DialogResult, DialogResult.Cancel)))
-                ElseIf (Date.Now - Seen(f)).TotalMinutes > 5 Then
-                    f.BeginInvoke(New Action(AddressOf f.Close))
-                End If
-            Next
-        Catch ex As Exception
-            ' The list of windows changed while it was read, or a window went: the next tick looks again.
-        End Try
+    Private Sub StuckDialogs_Tick(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+            If Not Seen.ContainsKey(f) Then
+                Seen(f) = Date.Now
+            ElseIf f.GetType().Name = "MessageBoxForm" Then
+                f.DialogResult = If(f.AcceptButton?.DialogResult, DialogResult.Cancel)
+            ElseIf (Date.Now - Seen(f)).TotalMinutes > 5 Then
+                f.Close()
+            End If
+        Next
     End Sub
 
     ' The main window on the simulated model picked from the start form's Simulation list, at
@@ -96,8 +91,12 @@ Module SimulatedMainWindow
     ' window's closing ends the application (Application.Exit, which ends the next modal loop): a
     ' modal window that closes itself once shown takes that end, so that later dialogs run.
     Sub CloseFiberView()
-        ' A module's fields are made on their first use: this starts the stuck-dialog closer.
-        GC.KeepAlive(StuckDialogs)
+        If StuckDialogs Is Nothing OrElse StuckDialogs.Tag IsNot Threading.Thread.CurrentThread Then
+            StuckDialogs?.Dispose()
+            StuckDialogs = New Timer With {.Interval = 3000, .Tag = Threading.Thread.CurrentThread}
+            AddHandler StuckDialogs.Tick, AddressOf StuckDialogs_Tick
+            StuckDialogs.Start()
+        End If
         For Each t As Timer In AnswerTimers
             t.Dispose()
         Next
@@ -135,14 +134,13 @@ Module SimulatedMainWindow
     End Sub
 
     ' The timers of FiberView's forms stop with it, also those of the forms that closed without
-    ' disposing them (Mono keeps a thread's timers in its message queue), and those of the hidden
-    ' comms forms of earlier connections (PRIRIVIK's), which nothing closes.
+    ' disposing them (Mono keeps a thread's timers in its message queue).
     Private Sub StopFiberViewTimers()
         Dim driver As Object = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetField("driver", AnyMember).GetValue(Nothing)
         For Each queue As Object In DirectCast(Member(driver, "MessageQueues"), Hashtable).Values
             For Each t As Timer In DirectCast(Member(queue, "timer_list"), ArrayList).ToArray()
                 Dim tick As [Delegate] = Member(t, "Tick")
-                If tick IsNot Nothing AndAlso tick.GetInvocationList().Any(Function(d) {"FiberView", "PRIRIVIK"}.Contains(d.Target?.GetType().Namespace)) Then t.Stop()
+                If tick IsNot Nothing AndAlso tick.GetInvocationList().Any(Function(d) d.Target?.GetType().Namespace = "FiberView") Then t.Stop()
             Next
         Next
     End Sub
