@@ -19,7 +19,8 @@ Module SimulatedMainWindow
             If Not Seen.ContainsKey(f) Then
                 Seen(f) = Date.Now
             ElseIf f.GetType().Name = "MessageBoxForm" Then
-                f.DialogResult = If(f.AcceptButton?.DialogResult, DialogResult.Cancel)
+                ' Mono's message box buttons carry no DialogResult of their own: the button is pressed.
+                If f.AcceptButton IsNot Nothing Then f.AcceptButton.PerformClick() Else f.DialogResult = DialogResult.Cancel
             ElseIf (Date.Now - Seen(f)).TotalMinutes > 5 Then
                 f.Close()
             End If
