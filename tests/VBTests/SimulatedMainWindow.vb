@@ -124,10 +124,12 @@ Module SimulatedMainWindow
         FiberView.frmStart.LaserServerConnection?.SerialConnection.CloseConnection()
         ' The start form makes its own laser server when it loads, as at the program's start.
         FiberView.frmStart.LaserServerConnection = Nothing
-        ' Back to no laser known and no edits pending, as before a connection.
+        ' Back to no laser known, no edits pending and no shape asked of the shape editor (its load
+        ' fetches that shape), as before a connection.
         SetSetting("modAppDefs", "booSimulatorOn", False)
         SetSetting("modLaserDefs", "strLaserName", Nothing)
         SetSetting("modAppDefs", "booFormActionsPending", False)
+        SetSetting("modAppDefs", "bytRequiredLibraryShapeNumber", CByte(0))
         Using drain As New Form With {.ShowInTaskbar = False}, closer As New Timer With {.Interval = 200, .Enabled = True}
             AddHandler closer.Tick, Sub() drain.Close()
             drain.ShowDialog()
