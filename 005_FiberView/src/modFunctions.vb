@@ -670,10 +670,10 @@ Err_ConvertSecondsToDaysHoursAndMinutes:
         ElseIf clsLaserSpec.byLaserStyle = 129 And intAlarmNum(0) = "7" Then
             alarmText = GetAlarmText("71" & intAlarmNum(2) & intAlarmNum(3))
         Else
-            alarmText = GetAlarmText(shoAlarmNum)
+            alarmText = GetAlarmText(alarmCode)
         End If
 
-        If alarmText = "" Or shoAlarmNum = "" Or shoAlarmNum = "0" Then
+        If alarmText = "" Or alarmCode = "" Or alarmCode = "0" Then
             alarmText = FiberViewResource.rs_modFunctions_No_Alarms_Present
         End If
 

@@ -55,4 +55,26 @@ Public Class LogsScreenTests
         Assert.Equal(1, grid.Rows)
         logs.Parent.Parent.Dispose()
     End Sub
+
+    <Fact>
+    Public Sub AlarmLogShowsEachCodesText()
+        Connect("Rack", "I29ALARM")
+        Run("modSubroutines", "OpenNewLaserType", False)
+        Dim alarms As Object = Setting("modSubroutines", "AlarmLog").OpenRecordset("Alarms")
+        alarms.AddNew()
+        alarms.Fields(FiberViewResource.rs_modSubroutines_Date).Value = Today
+        alarms.Fields(FiberViewResource.rs_modSubroutines_Time).Value = "08:00:00"
+        alarms.Fields(FiberViewResource.rs_modSubroutines_Alarm).Value = "1141"
+        alarms.Fields(FiberViewResource.rs_modSubroutines_Meaning).Value = " "
+        alarms.Update()
+        alarms.Close()
+
+        Dim logs As FiberView.frmLogs = Docked(New FiberView.frmLogs)
+        Assert.True(WaitFor(Function() Not DirectCast(Member(logs, "tmrLoadLogAfterFormDisplays"), Windows.Forms.Timer).Enabled, 5000))
+        Dim grid As Object = Member(logs, "flxLogDisplay")
+        Dim row As Integer = Enumerable.Range(1, grid.Rows - 1).First(Function(r) grid.TextMatrix(r, 2) = "1141")
+        Assert.Equal(CStr(Run("modSubroutines", "GetAlarmText", "1141")), CStr(grid.TextMatrix(row, 3)))
+        Assert.NotEqual(FiberViewResource.rs_modFunctions_No_Alarms_Present, CStr(grid.TextMatrix(row, 3)))
+        logs.Parent.Parent.Dispose()
+    End Sub
 End Class
