@@ -439,10 +439,11 @@ Public Class frmMCIF
 
         ' cboInput1 stands in for all the function combos: it is disabled whenever the screen is
         ' not in change mode. Outside editing, the combos are therefore reloaded from the laser on
-        ' every tick, except during the 2 s after a save or restore.
+        ' every tick, except during the 2 s after a save or restore. A modal box disables the whole
+        ' screen under Mono, which is no end of editing: the combos are kept then.
         If Not tmrUpdateDelay.Enabled() Then
             'Check if a configuration change was in progress
-            If Not cboInput1.Enabled() Then
+            If Not cboInput1.Enabled() AndAlso Me.Enabled() Then
                 'This control was disabled and a config change was in progress
                 'Refresh the display with the latest data
                 DisplayCurrentIOConfiguration()

@@ -3,7 +3,7 @@ Imports Xunit
 ''' <summary>
 ''' The Software and MCIF maintenance screens docked in the main window on the simulated laser
 ''' (jobs 42 and 43): their icon-only toolbar buttons, the DLL versions, the saved report, a
-''' machine-interface function assigned and read back, and cancelled configuration files.
+''' machine-interface function assigned, saved to a file and read back, and cancelled configuration files.
 ''' </summary>
 Public Class MaintenanceScreensTests
 
@@ -54,6 +54,21 @@ Public Class MaintenanceScreensTests
         Dim input As ComboBox = Member(mcif, "cboInput1")
         input.SelectedIndex = 6
         Dim assigned As String = input.Text
+        ' Save To File while editing writes the edit, though the display ticks while the file dialog
+        ' is up (under Mono it disables the screen behind it); the edit then stays to be saved.
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "mcif-" & Guid.NewGuid().ToString("N") & ".txt")
+        Dim edited As Byte = Run(mcif, "GetInputs")(1)
+        Dim ticks As Integer = 0, seenAt As Integer = -1
+        AddHandler DirectCast(Member(mcif, "tmrUpdateDisplay"), Windows.Forms.Timer).Tick, Sub() ticks += 1
+        Dim save As Func(Of Form, Boolean) = FileDialog(file, "Save")
+        Dim seen As List(Of String) = Answer(Function(f)
+                                                 If seenAt < 0 Then seenAt = ticks
+                                                 Return ticks > seenAt + 1 AndAlso save(f)
+                                             End Function)
+        Click(mcif, "tsSaveConfig")
+        Assert.Empty(seen)
+        Assert.Equal(CStr(edited), IO.File.ReadAllLines(file)(1))
+        IO.File.Delete(file)
         Click(mcif, "tslbtnSave")
         mcif.Parent.Parent.Dispose()
         Dim again As FiberView.frmMCIF = Docked(New FiberView.frmMCIF)
