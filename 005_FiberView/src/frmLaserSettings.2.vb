@@ -214,12 +214,14 @@ Partial Public Class frmLaserSettings
 
         If Me.Visible Then
 
-            ' The polling task and the hidden temp comp controls apply only to NorvolioSvhp, not
-            ' Svhp2.
-            If clsLaserSpec.byLaserStyle = LaserStyles.NorvolioSvhp Then
+            ' The polling task goes with the Low Power Mode panel; the hidden temp comp controls
+            ' apply only to NorvolioSvhp, not Svhp2.
+            If clsLaserSpec.booLowPowerModeAvailable Then
 
                 ' set up a regular command to poll the table state while this form is open
                 frmStart.AddSchedulerTask("ReadAdvancedLaserMode,0")
+            End If
+            If clsLaserSpec.byLaserStyle = LaserStyles.NorvolioSvhp Then
 
                 'note temp comp no longer exists.
 
@@ -241,7 +243,7 @@ Partial Public Class frmLaserSettings
         tmrRalState.Enabled = False
         tmrTimelockRequest.Enabled = False
 
-        If clsLaserSpec.byLaserStyle = LaserStyles.NorvolioSvhp Then
+        If clsLaserSpec.booLowPowerModeAvailable Then
             ' The task string must match the one added in frmLaserSettings_Shown exactly, or the
             ' polling task stays in the scheduler after the form closes.
             frmStart.DeleteSchedulerTask("ReadAdvancedLaserMode,0")

@@ -103,6 +103,24 @@ Public Class ToolJobTests
         Assert.True(WaitFor(Function() DirectCast(Member(settings, "nudPDBrightness"), NumericUpDown).Value = 60, 5000))
     End Sub
 
+    ' Low Power Mode (Rack, firmware 8B7): after Set the panel shows the mode the laser reads back.
+    <Fact>
+    Public Sub LaserSettingsLowPowerModeShowsTheModeSet()
+        Dim main As FiberView.frmMain = MainWindowOnSimulator("Rack")
+        Click(main, "msmConfiguration_Laser")
+        Dim settings As FiberView.frmLaserSettings = Opened(Of FiberView.frmLaserSettings)()
+        Dim tree As TreeView = Member(settings, "trvLaserSettings")
+        tree.SelectedNode = tree.Nodes("tv1LowPowerMode")
+        Dim enable As CheckBox = Member(settings, "chkEnableLowPowerMode")
+        Dim status As Label = Member(settings, "lblLowPowerModeEnabled")
+        For Each mode As Boolean In {True, False}
+            enable.Checked = mode
+            DirectCast(Member(settings, "btnSetLowPowerModuleIds"), Button).PerformClick()
+            Dim shown As String = If(mode, Global.My.Resources.FiberViewResource.rs_Enabled, Global.My.Resources.FiberViewResource.rs_Disabled)
+            Assert.True(WaitFor(Function() status.Text = shown AndAlso enable.Checked = mode, 10000), status.Text)
+        Next
+    End Sub
+
     <Fact>
     Public Sub PierceDetectConfigurationIsSetAndReadBack()
         Dim main As FiberView.frmMain = MainWindowOnSimulator("Rack")
