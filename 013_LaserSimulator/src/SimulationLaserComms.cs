@@ -178,9 +178,9 @@ namespace LaserSimulator
 
         /// <summary>
         /// Runs the on-time counters (minutes) and the output power from the laser state: while on,
-        /// the power follows the active set's mean current demand (A x 100) along the diode
-        /// calibration line (gradient W/A and intercept W, both x 100), in the units FiberView reads
-        /// for the style (watts for 0x81, tenths of a watt for the others).
+        /// the power follows the active set's mean current demand (A x 100) along the line that gives
+        /// the rated power plus its headroom (%) at the initial maximum diode current (A x 100), in
+        /// the units FiberView reads for the style (watts for 0x81, tenths of a watt for the others).
         /// </summary>
         void Tick()
         {
@@ -195,8 +195,8 @@ namespace LaserSimulator
             laser.SystemOnTime = laser.sysStartTime + (int)(systemSeconds / 60);
             laser.LaserOnTime = laser.lasStartTime + (int)(laserSeconds / 60);
             laser.DiodeOnTime = laser.dioStartTime + (int)(diodeSeconds / 60);
-            laser.LaserPower = laser.LaserState == 3 ? Math.Max(0, (laser.DiodeCalibrationGraphGradient * Get2(ActiveSet.MeanCurrentDemand, 0) / 100
-                + laser.DiodeCalibrationGraphYAxisIntercept) / (laser.LaserStyle == 0x81 ? 100 : 10)) : 0;
+            laser.LaserPower = laser.LaserState == 3 ? (int)(laser.MaxOutputPower * (100.0 + laser.OutputPowerHeadroom) * Get2(ActiveSet.MeanCurrentDemand, 0)
+                / laser.InititialMaxDiodeCurrent / (laser.LaserStyle == 0x81 ? 100 : 10)) : 0;
         }
 
         /// <summary>

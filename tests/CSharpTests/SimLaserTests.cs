@@ -86,8 +86,8 @@ public class SimLaserTests
         Send(sim, 0x02);
         byte[] status = Send(sim, 0x69, 1, 1);
         Assert.Equal(7, status[21]);
-        // The set's mean current (bytes 24-25) drives the power along Cased's 0.02 W/A, -0.01 W line.
-        Assert.Equal((2 * Get2(data, 24) / 100 - 1) / 100, Get2(status, 9));
+        // The set's mean current (bytes 24-25) drives the power along Cased's line: 500 W plus 2 % at 0.06 A.
+        Assert.Equal(500 * 102 * Get2(data, 24) / 6 / 100, Get2(status, 7) << 16 | Get2(status, 9));
     }
 
     [Fact]

@@ -41,24 +41,33 @@ Public Class SimulatedLaserJobTests
     End Sub
 
     <Fact>
-    Public Sub PowerTestReadingsRiseWithTheCurrent()
+    Public Sub PowerTestRunsToItsEndAndSavesItsResults()
         Dim server As LaserServer = Connect("JK1000FL")
         Try
             ' The parameter editor, the main panel's first form, keeps the set it edits read.
             Start().AddSchedulerTask("ReadParameterSet,1")
             Dim test As New FiberView.frmPowerTest_New
             test.Show()
-            Member(test, "tmrPowerTest").Interval = 500
+            Dim timer As Windows.Forms.Timer = Member(test, "tmrPowerTest")
+            timer.Interval = 400
             Dim results As ListView = Member(test, "lvPowerTestResults")
+            Dim save As Button = Member(test, "btnSaveCalibrationResults")
             Answering(Sub()
                           Member(test, "tabTestType").SelectedIndex = 0
                           Assert.True(WaitFor(Function() Member(test, "tslbtnStartTest").Enabled, 3000))
                           Member(test, "tslbtnStartTest").PerformClick()
-                          Assert.True(WaitFor(Function() results.Items.Count >= 3 AndAlso results.Items(2).SubItems.Count = 3, 60000), Member(test, "sslabStatus").Text & " " & results.Items.Count)
+                          ' The model's 1000 W plus 2 % headroom is reached below its 11 A absolute maximum.
+                          WaitFor(Function() save.Enabled OrElse Not timer.Enabled, 90000)
+                          Assert.True(save.Enabled, Member(test, "sslabStatus").Text & " " & results.Items(results.Items.Count - 1).SubItems(2).Text)
+                          save.PerformClick()
+                          Assert.True(WaitFor(Function() Not timer.Enabled, 10000))
                       End Sub)
             Dim watts As Double() = Enumerable.Range(0, 3).Select(Function(i) CDbl(results.Items(i).SubItems(2).Text)).ToArray()
             Assert.True(watts(0) > 0 AndAlso watts(1) > watts(0) AndAlso watts(2) > watts(1), String.Join(" ", watts))
-            Member(test, "tslbtnStopTest").PerformClick()
+            ' Saved: the current that meets the target (A x 100), below the 11 A maximum, is the new limit.
+            Dim limit As Single = CSng(Member(test, "sfCurrentRequiredToMeetSpec")) * 100
+            Assert.True(limit > 0 AndAlso limit < 1100, limit.ToString())
+            Assert.Equal(limit, CSng(Setting("modLaserDefs", "clsLaserSpec").sinMaxDiodeCurrent))
         Finally
             CloseFiberView()
         End Try
