@@ -443,7 +443,12 @@ namespace LaserSimulator
                 case 0xF7:
                     {
                         byte[] value = Part(d, 0, 4);
-                        if (h2 == 5) laser.CalibrationFactor = value;
+                        // The power test's results go to the control zone (2): the maximum diode current,
+                        // the calibration line's gradient and intercept (x 100), as the configuration reports them.
+                        if (h0 == 2 && h2 == 4) laser.maxDiodeCurrent = (int)Get4(value, 0);
+                        else if (h0 == 2 && h2 == 5) laser.DiodeCalibrationGraphGradient = (int)Get4(value, 0);
+                        else if (h0 == 2 && h2 == 6) laser.DiodeCalibrationGraphYAxisIntercept = (int)Get4(value, 0);
+                        else if (h2 == 5) laser.CalibrationFactor = value;
                         else if (h2 == 6) laser.CalibrationOffset = value;
                         else if (h2 == 13) laser.TemperaureCompensation = PulseToSimmer() ? value : value.Select(n => (byte)(n + SimmerBase())).ToArray();
                         else store["248," + h0 + "," + h1 + "," + h2] = value;

@@ -68,6 +68,12 @@ Public Class SimulatedLaserJobTests
             Dim limit As Single = CSng(Member(test, "sfCurrentRequiredToMeetSpec")) * 100
             Assert.True(limit > 0 AndAlso limit < 1100, limit.ToString())
             Assert.Equal(limit, CSng(Setting("modLaserDefs", "clsLaserSpec").sinMaxDiodeCurrent))
+            ' ... and the laser holds it: its configuration, read again, reports it.
+            Dim status As FLSCTL2.StatusRecords = server.SerialConnection.GetCommsController.LaserStatus
+            status.MaxDiodeCurrent.varValue = -1
+            server.SerialConnection.ExecuteSingleCommunicationsTask("ReadZoneConfiguration,1,1")
+            Assert.True(WaitFor(Function() status.MaxDiodeCurrent.varValue <> -1, 3000))
+            Assert.Equal(CInt(limit), CInt(status.MaxDiodeCurrent.varValue))
         Finally
             CloseFiberView()
         End Try
