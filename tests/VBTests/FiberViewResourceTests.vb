@@ -15,8 +15,22 @@ Public Class FiberViewResourceTests
     <Fact>
     Public Sub AFormTextIsReadUnderTheNameItsCallersUse()
         ' FiberView names the class FiberView.My.Resources.FiberViewResource.
-        Assert.Equal("Unable to display corrupted alarm data log", FiberView.My.Resources.FiberViewResource.rs_frmLogs_Unable_to_display_corrupted_alarm_data_log_)
+        Assert.Equal("Unable to display corrupted alarm data log.", FiberView.My.Resources.FiberViewResource.rs_frmLogs_Unable_to_display_corrupted_alarm_data_log_)
         Assert.Equal("MELRADEX FiberView", FiberView.My.Resources.FiberViewResource.rs_frmMain_frmMain_T_MELRADEX_FiberView)
+    End Sub
+
+    <Fact>
+    Public Sub ADialogShowsItsDesignersCaptions()
+        ' In English the dialog's load (WriteLanguageStringsAuto) puts back its designer's title and sentence.
+        Dim dialog As New FiberView.dlgPowerTestAccess
+        Dim sentence As Label = Member(dialog, "Label1")
+        Dim designed As String() = {dialog.Text, sentence.Text}
+        dialog.Show()
+        Try
+            Assert.Equal(designed, {dialog.Text, sentence.Text})
+        Finally
+            dialog.Close()
+        End Try
     End Sub
 
     <Fact>

@@ -30,7 +30,9 @@ Public Class ProcessCycleWizardTests
                                                         Member(w, "cboAnotherStep").SelectedIndex = 0
                                                         Click(w, "btnNext")
                                                         Member(w, "chkSaveToLaser").Checked = True
-                                                        Member(w, "nudLaserStorageLocation").Value = 7
+                                                        ' The slot is set in the control a click on the slot box reaches (a caption over the box takes the click).
+                                                        Dim slot As Control = Member(w, "nudLaserStorageLocation")
+                                                        DirectCast(slot.Parent.GetChildAtPoint(New Point(slot.Left + slot.Width \ 2, slot.Top + slot.Height \ 2)), NumericUpDown).Value = 7
                                                         Click(w, "btnNext")
                                                     End Sub),
             Act(Of FiberView.frmProcessCycleWizard)(Sub(w) Click(w, "btnExit"), Function(w) Member(w, "eCurrentWizardState").ToString() = "SaveComplete" AndAlso Member(w, "btnExit").Enabled))

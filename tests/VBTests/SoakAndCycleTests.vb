@@ -4,7 +4,7 @@ Imports Xunit
 ''' <summary>
 ''' Tools > Soak and Cycle Tests on the simulated 200WAC: a soak logging to its CSV file, a cycle
 ''' driving the laser, both started, paused and stopped from the window's buttons, and saved soak
-''' and cycle tests opened again.
+''' and cycle tests opened again; a PSU Enable step on the Rapid JK1000FL.
 ''' </summary>
 Public Class SoakAndCycleTests
 
@@ -78,6 +78,30 @@ Public Class SoakAndCycleTests
             Assert.Equal(3, LaserState(server))
             Press(window, "cycleStop")
             Assert.True(WaitFor(Function() LaserState(server) = 0, 5000))
+        Finally
+            Press(window, "cycleStop")
+            window.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CyclePsuEnableStepEnablesThePsuOfARapidLaser()
+        ' JK1000FL is a Rapid laser; without a shutter a PSU Enable step sets the laser's shutter-open word to 14.
+        Dim server As LaserServer = Connect("JK1000FL")
+        ' The program's shutter flag as for a laser without shutters (the status views set it from the laser).
+        Setting("modAppDefs", "shutterControl").booShutterFitted = False
+        Dim window As FiberView.FrmSoakAndCycle = SoakAndCycleWindow()
+        Try
+            Dim grid As DataGridView = Member(window, "cycleDataGrid")
+            grid(2, 0).Value = "PSU Enable" : grid(5, 0).Value = "2"
+            grid.CurrentCell = grid(6, 0)
+            grid(6, 0).Value = True
+            Press(window, "cyclePlay")
+            Dim status As FLSCTL2.StatusRecords = server.SerialConnection.GetCommsController.LaserStatus
+            Assert.True(WaitFor(Function()
+                                    server.SerialConnection.ExecuteSingleCommunicationsTask("ReadShutterOpenState")
+                                    Return WaitFor(Function() CInt(status.ShutterOpenState.varValue) = 14, 1000)
+                                End Function, 8000))
         Finally
             Press(window, "cycleStop")
             window.Close()
