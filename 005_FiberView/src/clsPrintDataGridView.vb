@@ -21,6 +21,7 @@ Public Class clsPrintDataGridView
 
         Dim docGrid As New PrintDocument
         docGrid.DocumentName = strPrintSubTitle
+        clsPrintController.UseFor(docGrid)
         AddHandler docGrid.BeginPrint, AddressOf clsPrint.GridBeginPrint
         AddHandler docGrid.PrintPage, AddressOf clsPrint.GridPrintPage
         Using dlgPrint As New PrintDialog

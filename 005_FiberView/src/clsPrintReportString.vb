@@ -89,6 +89,7 @@ Public Class clsPrintReportString
 
             Dim docReport As New PrintDocument
             docReport.DocumentName = Options.Title
+            clsPrintController.UseFor(docReport)
             docReport.DefaultPageSettings.Landscape = (Options.Portrait = PrintOrientation.Landscape)
             AddHandler docReport.BeginPrint, AddressOf ReportBeginPrint
             AddHandler docReport.PrintPage, AddressOf ReportPrintPage

@@ -1574,6 +1574,7 @@ pErrorHandler:
         ' A new document is built on each call, so PrintPage handlers never build up on one
         ' object.
         docPrintLog = New System.Drawing.Printing.PrintDocument()
+        clsPrintController.UseFor(docPrintLog)
 
         Select Case eDisplayedLog
             ' Only cSoak prints landscape through PrintALandscapeLog. Every other log prints
