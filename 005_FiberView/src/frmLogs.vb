@@ -1564,7 +1564,11 @@ pErrorHandler:
 
         If PrintDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK Then
             ' Print the document the dialog was set up with, so the chosen printer is used
-            docPrintLog.Print()
+            Try
+                docPrintLog.Print()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
         End If
     End Sub
 

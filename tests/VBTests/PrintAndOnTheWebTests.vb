@@ -14,11 +14,17 @@ Public Class PrintAndOnTheWebTests
         Dim seen As List(Of String) = Answer(Press("Print", "OK"), Press("MessageBoxForm", "OK"))
         Click(editor, "tslbtnPrint")
         Assert.Single(seen)
+        ' Logs > Print: the same.
+        Dim logs As New FiberView.frmLogs
+        seen = Answer(Press("Print", "OK"), Press("MessageBoxForm", "OK"))
+        Click(logs, "tslbtnPrint")
+        Assert.Single(seen)
         ' About > On The Web: no network here, or no browser to start; either way a message.
         seen = Answer(Press("MessageBoxForm", "OK"))
         Click(main, "msmAbout_Web")
         Assert.Single(seen)
         editor.Dispose()
+        logs.Dispose()
         main.Dispose()
     End Sub
 
