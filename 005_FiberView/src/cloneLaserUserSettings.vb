@@ -429,7 +429,7 @@ Public Class cloneLaserUserSettings
                             If clsLaserSpec.booPowerInPercentage Then
                                 dataToWrite.AppendLine(Convert.ToString(parameterSets(index).clsMeanCurrentDemand.varActual))
                             Else
-                                dataToWrite.AppendLine(Convert.ToString(GetMeanValueActual(index)))
+                                dataToWrite.AppendLine(Convert.ToString(ConvertMeanCurrentDemandToPercentagePower(parameterSets(index).clsMeanCurrentDemand.varActual, clsLaserSpec.sinCurrentDiodeCalibrationGraphGradient, clsLaserSpec.sinCurrentDiodeCalibrationGraphYAxisIntercept)))
                             End If
                             dataToWrite.AppendLine(Convert.ToString(parameterSets(index).clsMeanDerivGain.varActual))
                             dataToWrite.AppendLine(Convert.ToString(parameterSets(index).clsMeanIntegGain.varActual))
@@ -441,7 +441,7 @@ Public Class cloneLaserUserSettings
                             If clsLaserSpec.booPowerInPercentage Then
                                 dataToWrite.AppendLine(Convert.ToString(parameterSets(index).clsPeakCurrentDemand.varActual))
                             Else
-                                dataToWrite.AppendLine(Convert.ToString(GetPeakValueActual(index)))
+                                dataToWrite.AppendLine(Convert.ToString(ConvertPeakCurrentDemandToPercentagePower(parameterSets(index).clsPeakCurrentDemand.varActual, clsLaserSpec.sinCurrentDiodeCalibrationGraphGradient, clsLaserSpec.sinCurrentDiodeCalibrationGraphYAxisIntercept)))
                             End If
                             dataToWrite.AppendLine(Convert.ToString(parameterSets(index).clsPeakDerivGain.varActual))
                             dataToWrite.AppendLine(Convert.ToString(parameterSets(index).clsPeakIntegGain.varActual))

@@ -21,27 +21,37 @@ Public Class CloneLaserTests
                       {Act(Of FiberView.cloneLaserUserSettings)(Sub(c) Click(c, "ExitToolStripMenuItem"), Function(c) Not Member(c, "tmrBackupProgress").Enabled)}).ToArray())
     End Function
 
-    <Fact>
-    Public Sub ClonedSettingsWrittenBackRestoreAChangedSet()
-        Dim main As FiberView.frmMain = MainOn("Cased")
+    ' On JK1000FL a set's demands are currents, which the clone file holds as percentages.
+    <Theory>
+    <InlineData("Cased")>
+    <InlineData("JK1000FL")>
+    Public Sub ClonedSettingsWrittenBackRestoreAChangedSet(ByVal model As String)
+        Dim main As FiberView.frmMain = MainOn(model)
         Assert.NotEqual(IntPtr.Zero, main.Handle)
         Dim desktop As Form = VisibleWindow()
         Dim server As LaserServer = FiberView.frmStart.LaserServerConnection
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "i20-" & Guid.NewGuid().ToString("N") & ".lab")
-        Dim original As String = SetName(server, 5)
+        ' Set 5's mean and peak demands as the laser holds them, unlike set 4's.
+        Dim laser As Object = SimulatedLaserState()
+        Dim demands As Func(Of String) = Function() String.Join(",", CType(laser.ParameterSets(5).MeanCurrentDemand, Byte())) & "/" & String.Join(",", CType(laser.ParameterSets(5).PeakCurrentDemand, Byte()))
+        laser.ParameterSets(5).MeanCurrentDemand = New Byte() {1, 44}
+        laser.ParameterSets(5).PeakCurrentDemand = New Byte() {2, 88}
+        Dim original As String = SetName(server, 5), originalDemands As String = demands()
         Dim seen As List(Of String) = Run(file, "Save")
         Click(main, "msmTools_BackUpLaser")
         Assert.Empty(seen)
         Assert.True(desktop.Enabled AndAlso IO.File.Exists(file))
 
         server.LaserData.clsParameterSetData(5).clsSaveName.varDemand = "Changed"
-        Assert.True(WaitFor(Function() SetName(server, 5) = "Changed", 5000))
+        server.LaserData.clsParameterSetData(5).clsMeanCurrentDemand.varDemand = 0
+        server.LaserData.clsParameterSetData(5).clsPeakCurrentDemand.varDemand = 0
+        Assert.True(WaitFor(Function() SetName(server, 5) = "Changed" AndAlso demands() = "0,0/0,0", 5000))
 
         seen = Run(file, "Open", Press("User Data Erased", "Yes"))
         Click(main, "msmFile_Open")
         Assert.Equal({"User Data Erased: " & "Process Cycles, User Shapes, Parameters Sets and the Machine Interface" & vbNewLine & "from another laser will replace stored data on this lasers control card. All user data on this control card will be Erased." & vbNewLine & "Continue?"}, seen)
         Assert.True(desktop.Enabled)
-        Assert.True(WaitFor(Function() SetName(server, 5) = original, 5000))
+        Assert.True(WaitFor(Function() SetName(server, 5) = original AndAlso demands() = originalDemands, 5000), demands())
         IO.File.Delete(file)
         main.Dispose()
         desktop.Dispose()
