@@ -177,8 +177,6 @@ Partial Public Class frmParameterEditor
             End Select
         End If
 
-        ' In current mode with the simulator on, nothing is stored or sent to the server. Only the
-        ' simulation values further down are updated.
         If clsLaserSpec.booPowerInPercentage Then
             ' Percentage power demands to be displayed
             clsParameterSetData(bytEditingParameterSetNumber).clsMeanCurrentDemand.objDemand = nudMeanDemand.Value
@@ -186,10 +184,8 @@ Partial Public Class frmParameterEditor
             frmStart.LaserServerConnection.LaserData.clsParameterSetData(bytEditingParameterSetNumber).clsMeanCurrentDemand.varDemand = nudMeanDemand.Value
         Else
             ' Actual current demands to be displayed
-            If Not booSimulatorOn Then
-                clsParameterSetData(bytEditingParameterSetNumber).clsMeanCurrentDemand.objDemand = ConvertPercentagePowerDemandToMeanCurrent(nudMeanDemand.Value, sinMaxMeanDemandPercentage, clsLaserSpec.sinCurrentDiodeCalibrationGraphGradient, clsLaserSpec.sinCurrentDiodeCalibrationGraphYAxisIntercept)
-                frmStart.LaserServerConnection.LaserData.clsParameterSetData(bytEditingParameterSetNumber).clsMeanCurrentDemand.varDemand = clsParameterSetData(bytEditingParameterSetNumber).clsMeanCurrentDemand.objDemand
-            End If
+            clsParameterSetData(bytEditingParameterSetNumber).clsMeanCurrentDemand.objDemand = ConvertPercentagePowerDemandToMeanCurrent(nudMeanDemand.Value, sinMaxMeanDemandPercentage, clsLaserSpec.sinCurrentDiodeCalibrationGraphGradient, clsLaserSpec.sinCurrentDiodeCalibrationGraphYAxisIntercept)
+            frmStart.LaserServerConnection.LaserData.clsParameterSetData(bytEditingParameterSetNumber).clsMeanCurrentDemand.varDemand = clsParameterSetData(bytEditingParameterSetNumber).clsMeanCurrentDemand.objDemand
         End If
 
         ' Check if the selected level causes the laser to redline
@@ -303,11 +299,7 @@ Partial Public Class frmParameterEditor
                 nudMeanDemand.Value = clsParameterSetData(bytEditingParameterSetNumber).clsMeanCurrentDemand.objActual
             Else
                 ' Convert from current to percentage power value
-                If Not booSimulatorOn Then
-                    nudMeanDemand.Value = ConvertMeanCurrentDemandToPercentagePower(clsParameterSetData(bytEditingParameterSetNumber).clsMeanCurrentDemand.objActual, clsLaserSpec.sinCurrentDiodeCalibrationGraphGradient, clsLaserSpec.sinCurrentDiodeCalibrationGraphYAxisIntercept)
-                Else
-                    nudMeanDemand.Value = simMeanDemandArr(bytEditingParameterSetNumber)
-                End If
+                nudMeanDemand.Value = ConvertMeanCurrentDemandToPercentagePower(clsParameterSetData(bytEditingParameterSetNumber).clsMeanCurrentDemand.objActual, clsLaserSpec.sinCurrentDiodeCalibrationGraphGradient, clsLaserSpec.sinCurrentDiodeCalibrationGraphYAxisIntercept)
             End If
         Catch ex As Exception
         End Try
@@ -411,10 +403,8 @@ Partial Public Class frmParameterEditor
             frmStart.LaserServerConnection.LaserData.clsParameterSetData(bytEditingParameterSetNumber).clsPeakCurrentDemand.varDemand = clsParameterSetData(bytEditingParameterSetNumber).clsPeakCurrentDemand.objDemand
         Else
             ' Actual current demands to be displayed
-            If Not booSimulatorOn Then
-                clsParameterSetData(bytEditingParameterSetNumber).clsPeakCurrentDemand.objDemand = ConvertPercentagePowerDemandToPeakCurrent(nudPeakDemand.Value, sinMaxMeanDemandPercentage, clsLaserSpec.sinCurrentDiodeCalibrationGraphGradient, clsLaserSpec.sinCurrentDiodeCalibrationGraphYAxisIntercept)
-                frmStart.LaserServerConnection.LaserData.clsParameterSetData(bytEditingParameterSetNumber).clsPeakCurrentDemand.varDemand = clsParameterSetData(bytEditingParameterSetNumber).clsPeakCurrentDemand.objDemand
-            End If
+            clsParameterSetData(bytEditingParameterSetNumber).clsPeakCurrentDemand.objDemand = ConvertPercentagePowerDemandToPeakCurrent(nudPeakDemand.Value, sinMaxMeanDemandPercentage, clsLaserSpec.sinCurrentDiodeCalibrationGraphGradient, clsLaserSpec.sinCurrentDiodeCalibrationGraphYAxisIntercept)
+            frmStart.LaserServerConnection.LaserData.clsParameterSetData(bytEditingParameterSetNumber).clsPeakCurrentDemand.varDemand = clsParameterSetData(bytEditingParameterSetNumber).clsPeakCurrentDemand.objDemand
         End If
 
         ' Check if the selected level causes the laser to redline
@@ -518,11 +508,7 @@ Partial Public Class frmParameterEditor
             End Select
 
             ' Display the peak value from the active set
-            If Not booSimulatorOn Then
-                nudPeakDemand.Value = GetPeakValueActual(bytEditingParameterSetNumber)
-            Else
-                nudPeakDemand.Value = simPeakDemandArr(bytEditingParameterSetNumber)
-            End If
+            nudPeakDemand.Value = GetPeakValueActual(bytEditingParameterSetNumber)
 
         Catch ex As Exception
             ' Do nothing

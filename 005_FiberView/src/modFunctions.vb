@@ -1021,24 +1021,18 @@ Err_ConvertSecondsToDaysHoursAndMinutes:
     End Function
     Public Function GetMeanValueActual(ByVal parameterSet As Integer) As Object
         ' I assume that things are going to be displayed as a percentage on this screen,
-        ' if we are running with a simulated laser then we don't need to convert this value to a percentage
-        ' as the simulated laser deals with percentage values.  The simulated laser is constantly trying
-        ' to emulate the real laser.
-        If booSimulatorOn Then
-            ' Simulator values are already percentages and are returned without conversion.
-            Return simMeanDemandArr(parameterSet)
+        ' and the simulated laser holds a set's demands as the real laser does, so its values are
+        ' converted in the same way.
+        If clsLaserSpec.booPowerInPercentage Then
+            Return clsParameterSetData(parameterSet).clsMeanCurrentDemand.objActual
         Else
-            If clsLaserSpec.booPowerInPercentage Then
-                Return clsParameterSetData(parameterSet).clsMeanCurrentDemand.objActual
-            Else
-                Return ConvertMeanCurrentDemandToPercentagePower(clsParameterSetData(parameterSet).clsMeanCurrentDemand.objActual, _
-                                                            clsLaserSpec.sinCurrentDiodeCalibrationGraphGradient, _
-                                                            clsLaserSpec.sinCurrentDiodeCalibrationGraphYAxisIntercept)
-            End If
+            Return ConvertMeanCurrentDemandToPercentagePower(clsParameterSetData(parameterSet).clsMeanCurrentDemand.objActual, _
+                                                        clsLaserSpec.sinCurrentDiodeCalibrationGraphGradient, _
+                                                        clsLaserSpec.sinCurrentDiodeCalibrationGraphYAxisIntercept)
         End If
     End Function
     ''' <summary>
-    ''' Unlike the Actual getters, this returns stored or converted demand even in the simulator.
+    ''' Like the Actual getters, this returns stored or converted demand, also in the simulator.
     ''' </summary>
     Public Function GetMeanValueDemand(ByVal parameterSet As Integer) As Object
         If clsLaserSpec.booPowerInPercentage Then
@@ -1051,33 +1045,24 @@ Err_ConvertSecondsToDaysHoursAndMinutes:
     End Function
     Public Function GetPeakValueActual(ByVal parameterSet As Integer) As Object
         ' I assume that things are going to be displayed as a percentage on this screen,
-        ' if we are running with a simulated laser then we don't need to convert this value to a percentage
-        ' as the simulated laser deals with percentage values.  The simulated laser is constantly trying
-        ' to emulate the real laser.
-        If booSimulatorOn Then
-            Return simPeakDemandArr(parameterSet)
+        ' and the simulated laser holds a set's demands as the real laser does, so its values are
+        ' converted in the same way.
+        If clsLaserSpec.booPowerInPercentage Then
+            Return clsParameterSetData(parameterSet).clsPeakCurrentDemand.objActual
         Else
-            If clsLaserSpec.booPowerInPercentage Then
-                Return clsParameterSetData(parameterSet).clsPeakCurrentDemand.objActual
-            Else
-                Return ConvertPeakCurrentDemandToPercentagePower(clsParameterSetData(parameterSet).clsPeakCurrentDemand.objActual, _
-                                                            clsLaserSpec.sinCurrentDiodeCalibrationGraphGradient, _
-                                                            clsLaserSpec.sinCurrentDiodeCalibrationGraphYAxisIntercept)
-            End If
+            Return ConvertPeakCurrentDemandToPercentagePower(clsParameterSetData(parameterSet).clsPeakCurrentDemand.objActual, _
+                                                        clsLaserSpec.sinCurrentDiodeCalibrationGraphGradient, _
+                                                        clsLaserSpec.sinCurrentDiodeCalibrationGraphYAxisIntercept)
         End If
     End Function
     Public Function GetPeakValueDemand(ByVal parameterSet As Integer) As Object
-        If Not booSimulatorOn Then
-            If clsLaserSpec.booPowerInPercentage Then
-                Return clsParameterSetData(parameterSet).clsPeakCurrentDemand.objDemand
-            Else
-                Return ConvertPeakCurrentDemandToPercentagePower(clsParameterSetData(parameterSet).clsPeakCurrentDemand.objDemand, _
-                                                            clsLaserSpec.sinCurrentDiodeCalibrationGraphGradient, _
-                                                            clsLaserSpec.sinCurrentDiodeCalibrationGraphYAxisIntercept)
-            End If
+        If clsLaserSpec.booPowerInPercentage Then
+            Return clsParameterSetData(parameterSet).clsPeakCurrentDemand.objDemand
+        Else
+            Return ConvertPeakCurrentDemandToPercentagePower(clsParameterSetData(parameterSet).clsPeakCurrentDemand.objDemand, _
+                                                        clsLaserSpec.sinCurrentDiodeCalibrationGraphGradient, _
+                                                        clsLaserSpec.sinCurrentDiodeCalibrationGraphYAxisIntercept)
         End If
-        ' In the simulator the peak demand is always 0.
-        Return 0
 
     End Function
     Public Function GetMaxPowerAndHeadroom() As Object

@@ -41,6 +41,7 @@ Public Class ParameterJobTests
             DirectCast(Member(status, "tslbtnOpenFromLocal"), ToolStripItem).PerformClick()
         End Using
         Assert.True(WaitFor(Function() laser.ParameterSets(7).MeanCurrentDemand(1) = 44, 10000))
+        Assert.True(WaitFor(Function() Member(status, "labMeanDemandVal").Text = "30.0", 5000))
     End Sub
 
     ' The editor that View > Display > Advanced Parameter Programming puts in the main panel.
@@ -76,6 +77,27 @@ Public Class ParameterJobTests
         Assert.True(WaitFor(Function() setNumber.Enabled AndAlso mean.Value = 40, 10000))
         DirectCast(Member(edit, "btnMakeActive"), Button).PerformClick()
         Assert.True(WaitFor(Function() laser.ActiveParamSet = 3, 5000))
+    End Sub
+
+    ' A set's peak that the editor did not enter (a .pps opened into it), on a laser whose demand is
+    ' a percentage and on one whose demand is a current: the editor shows it, and showing another
+    ' set and then this one leaves it on the laser.
+    <Theory>
+    <InlineData("Cased", 80)>
+    <InlineData("JK1000FL", 66.5)>
+    Public Sub ParameterEditorShowsASetsPeakAndSwitchingSetsLeavesItOnTheLaser(ByVal model As String, ByVal shown As Decimal)
+        Dim main As FiberView.frmMain = MainWindowOnSimulator(model)
+        Dim laser As Object = SimulatedLaserState()
+        laser.ParameterSets(3).PeakCurrentDemand = New Byte() {3, 32}
+        Dim edit As Form = Editor(main)
+        Dim setNumber As NumericUpDown = Member(edit, "nudParameterSetNumber"), peak As NumericUpDown = Member(edit, "nudPeakDemand")
+        For Each number As Integer In {3, 4, 3}
+            setNumber.Value = number
+            Assert.True(WaitFor(Function() setNumber.Enabled, 10000))
+        Next
+        Assert.True(WaitFor(Function() peak.Value = shown, 10000), peak.Value.ToString())
+        WaitFor(Function() False, 1500)
+        Assert.Equal(New Byte() {3, 32}, laser.ParameterSets(3).PeakCurrentDemand)
     End Sub
 
     ' A laser whose firmware has no library shapes gets the old editor, which edits the active set.
