@@ -276,8 +276,8 @@ Partial Public Class frmParameterEditor
                     End If
 
                 Case OutputMode.Sine
-                    Dim objTempPeakCurrent = clsParameterSetData(bytEditingParameterSetNumber).clsPeakCurrentDemand.objActual
-                    Dim objTempMeanCurrent = clsParameterSetData(bytEditingParameterSetNumber).clsMeanCurrentDemand.objActual
+                    Dim objTempPeakCurrent = GetPeakValueActual(bytEditingParameterSetNumber)
+                    Dim objTempMeanCurrent = GetMeanValueActual(bytEditingParameterSetNumber)
 
                     ' In Sine mode the mean may not fall below half the peak, e.g. peak 80 and
                     ' mean 30 give a minimum of 40 and the value is raised to 40.
