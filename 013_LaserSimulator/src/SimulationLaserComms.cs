@@ -696,7 +696,8 @@ namespace LaserSimulator
 
         /// <summary>
         /// 0x23: group 2 (control card) and 3 (current modulator) items 1-6 are the hardware
-        /// revision and firmware strings; group 8 (laser module) is version then serial number.
+        /// revision and firmware strings; group 8 (laser module) is version then serial number,
+        /// in characters (a short serial is padded with spaces, as the program shows and prints it).
         /// </summary>
         byte[] Version(byte group, byte index, byte item)
         {
@@ -707,7 +708,7 @@ namespace LaserSimulator
                 byte[] digits = Encoding.ASCII.GetBytes(version.Substring(Math.Max(0, version.Length - 3)).PadLeft(3, '0'));
                 if (item == 1)
                     digits = Enumerable.Reverse(digits).Select(c => (byte)(c & 0x0F)).ToArray();
-                return digits.Concat(Text(laser.SerialNumber + index, item == 1 ? 10 : 8)).ToArray();
+                return digits.Concat(Text((laser.SerialNumber + index).PadRight(10), item == 1 ? 10 : 8)).ToArray();
             }
             return Encoding.ASCII.GetBytes(item >= 1 && item <= 6 ? versions[item - 1] ?? "" : "");
         }
