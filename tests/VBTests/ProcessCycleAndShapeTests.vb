@@ -77,7 +77,7 @@ Public Class ProcessCycleAndShapeTests
             Dim cycles As New FiberView.frmProcessCycles
             cycles.Show()
             ' As a user waits for the window to show the laser's active cycle before picking another.
-            Assert.True(WaitFor(Function() Not Member(cycles, "tmrDelayUpdate").Enabled AndAlso Member(cycles, "nudProcessCycleNumber").Enabled, 10000))
+            Assert.True(WaitFor(Function() Not Member(cycles, "tmrDelayUpdate").Enabled AndAlso Member(cycles, "nudProcessCycleNumber").Enabled AndAlso Member(cycles, "nudProcessCycleNumber").Value = laser.ActiveProcessCycle, 10000))
             Member(cycles, "nudProcessCycleNumber").Value = 11
             Assert.True(WaitFor(Function() Member(cycles, "labProductNameVal").Text.TrimEnd(Chr(0)) = "Weld", 10000))
             Member(cycles, "tslbtnRun").PerformClick()
