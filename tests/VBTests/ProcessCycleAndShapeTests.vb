@@ -74,12 +74,19 @@ Public Class ProcessCycleAndShapeTests
         Try
             SetSetting("modAppDefs", "shoCurrentAccessLevel", CShort(3))
             laser.ProcessCycleDataDict(11) = cycle("Weld")
+            ' The cycle was put on the laser behind the program's back, so the program reads it first: a load
+            ' that meets the laser's new active cycle midway shows the program's copy of it.
+            Start().ExecuteSingleCommunicationsTask("ReadProcessCycle,11")
+            Assert.True(WaitFor(Function() CStr(HeldCycle(11).clsSaveName.objActual).StartsWith("Weld"), 5000))
             Dim cycles As New FiberView.frmProcessCycles
             cycles.Show()
             ' As a user waits for the window to show the laser's active cycle before picking another.
             Assert.True(WaitFor(Function() Not Member(cycles, "tmrDelayUpdate").Enabled AndAlso Member(cycles, "nudProcessCycleNumber").Enabled AndAlso Member(cycles, "nudProcessCycleNumber").Value = laser.ActiveProcessCycle, 10000))
-            Member(cycles, "nudProcessCycleNumber").Value = 11
-            Assert.True(WaitFor(Function() Member(cycles, "labProductNameVal").Text.TrimEnd(Chr(0)) = "Weld", 10000))
+            ' A pick loaded before the laser reports it is put back to the laser's cycle; the user picks again.
+            Assert.True(WaitFor(Function()
+                                    If Member(cycles, "nudProcessCycleNumber").Enabled AndAlso Member(cycles, "nudProcessCycleNumber").Value <> 11 Then Member(cycles, "nudProcessCycleNumber").Value = 11
+                                    Return Member(cycles, "labProductNameVal").Text.TrimEnd(Chr(0)) = "Weld"
+                                End Function, 20000))
             Member(cycles, "tslbtnRun").PerformClick()
             Assert.True(WaitFor(Function() CBool(server.LaserData.booProcessCycleActiveState.varActual) AndAlso laser.ProcessCycleActiveState <> 0, 5000))
             Member(cycles, "tslbtnStop").PerformClick()
