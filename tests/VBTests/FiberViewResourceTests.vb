@@ -53,6 +53,8 @@ Public Class FiberViewResourceTests
             For Each pair As String() In {New String() {"German", "Info"}, New String() {"Chinese", "关于"}, New String() {"Japanese", "バージョン情報"}, New String() {"English", "About"}}
                 language.SetValue(Nothing, [Enum].Parse(language.PropertyType, pair(0)))
                 Assert.Equal(pair(1), FiberView.My.Resources.FiberViewResource.rs_About)
+                ' The soak and cycle grid offers its steps in English only, and a step acts when its text equals this.
+                Assert.Equal("Shutter Open", FiberView.My.Resources.FiberViewResource.rs_ShutterOpen)
             Next
         Finally
             Threading.Thread.CurrentThread.CurrentCulture = culture
