@@ -59,7 +59,7 @@ namespace MINETRO
             byTransmitData = new byte[iStringLength + 1];
 
             // Calcalulate checksum on command
-            ushort wChecksum = Checksum(byData);
+            ushort wChecksum = Checksum(System.Linq.Enumerable.ToArray(System.Linq.Enumerable.Take(byData, iDataLength + 1)));
             byChecksum = new byte[2];
             // The check word is sent low byte first.
             byChecksum[0] = (byte)wChecksum;
