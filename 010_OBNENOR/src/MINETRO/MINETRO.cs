@@ -625,6 +625,13 @@ namespace MINETRO
                         OnPrintDebugOutString("Rx [", msg, "] - Elapsed time = " + GetElapsedResponseTime() + "ms");
                     }
                     
+                    if (messageData.Count < 2)
+                    {
+                        COMSDataReceived.RemoveRange(startOfMessageIndex, endOfMessageIndex - startOfMessageIndex + 1);
+                        checksumErrorCount += 1;
+                        return;
+                    }
+
                     //Calculate the message checksum.
                     ushort checksum = decodeData.Checksum(messageData.GetRange(0, messageData.Count - 2).ToArray());
                     byte[] byteChecksum = new byte[2];
@@ -651,8 +658,8 @@ namespace MINETRO
                     }
                     else
                     {
-                        // An empty decoded message leaves its bytes in the buffer but still counts
-                        // as a checksum error; only non-empty frames are removed and reported.
+                        // Decoded messages shorter than two bytes are removed above; here
+                        // non-empty frames are removed and reported as checksum errors.
                         if (messageData.Count > 0)//not an ack or nack
                         {
                             //remove the message data from the buffer
