@@ -211,6 +211,7 @@ namespace OBNENOR
 
         public void SearchEthernetPort()
         {
+            CloseEthernetPort();
             this.portInUse = FindFreeUdpPort();
             searchForLasers = (laserIpAddress.ToString() == IPAddress.Broadcast.ToString());
             PingLaserControlCard();
@@ -276,8 +277,8 @@ namespace OBNENOR
         {
             try
             {
-                // (portState = true) is an assignment, so this test always sets portState to true.
-                if (udpClient != null & (portState = true))
+                // The reply is handled only while the port is open and portState is true.
+                if (udpClient != null && portState == true)
                 {
                     Array.Clear(RxData, 0, RxData.Length);
                     
@@ -307,7 +308,7 @@ namespace OBNENOR
                             // The duplicate check compares the address, name and label only, so a
                             // known laser is not added again when it is reached on a different
                             // NIC. Entries are separated by ';' and fields by ','.
-                            if (!(ipAddressAndLaserName.Contains((Convert.ToString(endPoint.Address) + sep + laserName + sep + userLabel + ";"))))
+                            if (!(ipAddressAndLaserName.Contains((Convert.ToString(endPoint.Address) + sep + laserName + sep + userLabel + sep))))
                             {
                                 ipAddressAndLaserName += Convert.ToString(endPoint.Address) + sep + laserName + sep + userLabel + sep + nicAddress + sep + macAddress + ";";
                             }
