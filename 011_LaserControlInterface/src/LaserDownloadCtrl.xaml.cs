@@ -421,10 +421,9 @@ namespace LaserControlInterface
                     Image image = (Image) items.Children[0];
                     TextBlock textblock = (TextBlock) items.Children[1];
                     // A row matches when its text contains both the step text and the device name,
-                    // for example "DSP:Writing Block" for WritingBlock and DSP. GetLanguageString
-                    // translates the row text, so a translated row only matches if the resource
-                    // text still contains the English words.
-                    if ((textblock.Text.Contains(text))&&(textblock.Text.Contains(text1)))
+                    // for example "DSP:Writing Block" for WritingBlock and DSP. The step text is
+                    // translated with GetLanguageString, in the same way as the row text.
+                    if ((textblock.Text.Contains(GetLanguageString(text)))&&(textblock.Text.Contains(text1)))
                     {
                             System.Drawing.Bitmap imageName = GetImageByName("bullet_tick");
                             System.Drawing.Bitmap selecitonArrow = GetImageByName("Actions_arrow_right_icon");
@@ -903,7 +902,7 @@ namespace LaserControlInterface
                             listOfSoftwareVersions[0].FileName = fileName;
                             listOfSoftwareVersions[0].FilePath = filePathAndName;
                         }
-                        else if (fileName.Contains("FPGA"))
+                        else if (fileName.Contains("FPGA") && (listOfSoftwareVersions.Count > FPGA_Index))
                         {
                             listOfSoftwareVersions[1].FileName = fileName;
                             listOfSoftwareVersions[1].FilePath = filePathAndName;

@@ -293,7 +293,7 @@ namespace LaserControlInterface
                 Invoke(new Action<DownLoadText, HardwareType>(UpdateDownloadProgressList), downloadText, hardwareType);
                 return;
             }
-            string text = StepText[(int)downloadText];
+            string text = GetLanguageString(StepText[(int)downloadText]);
             string device = hardwareType.ToString();
             ListView.ListViewItemCollection items = listViewDownLoadEvents.Items;
             for (int i = 0; i < items.Count; i++)
