@@ -101,20 +101,19 @@ namespace LaserData
                 else
                 {
                     FileInfo fi = (FileInfo)e.Argument;
-                    // GetDirectoryName returns an empty string for a bare file name, which makes
-                    // CreateDirectory throw; the catch below records that as Failed.
-                    if (!Directory.Exists(Path.GetDirectoryName(fi.path)))
+                    // The path is made full first, so a bare file name resolves to the current
+                    // directory instead of an empty directory name.
+                    if (!Directory.Exists(Path.GetDirectoryName(Path.GetFullPath(fi.path))))
                     {
-                        Directory.CreateDirectory(Path.GetDirectoryName(fi.path));
+                        Directory.CreateDirectory(Path.GetDirectoryName(Path.GetFullPath(fi.path)));
                     }
                     // Re-checked after creation, so a directory that still cannot be found reports
                     // DirectoryNotFound instead of writing.
-                    if (Directory.Exists(Path.GetDirectoryName(fi.path)))
+                    if (Directory.Exists(Path.GetDirectoryName(Path.GetFullPath(fi.path))))
                     {
-                        // An empty data string selects the byte-list path, so the text overload
-                        // with "" writes the (empty) byte list and replaces the file regardless of
-                        // replaceFile.
-                        if (fi.data == "")
+                        // An empty data string selects the byte-list path, except an empty list
+                        // with replaceFile false, which appends nothing to the file.
+                        if (fi.data == "" && (fi.replaceFile || fi.list.Count > 0))
                         {
                             File.WriteAllBytes(fi.path, fi.list.ToArray());
                         }

@@ -29,6 +29,9 @@ public class LogControllerTests
         Assert.Equal("first;second;", WaitForFile(log, path, "first;second;"));
         log.WriteTextToFile(path, "new", true);
         Assert.Equal("new", WaitForFile(log, path, "new"));
+        log.WriteTextToFile(path, "", false);
+        Thread.Sleep(500);
+        Assert.Equal("new", WaitForFile(log, path, "new"));
         Assert.Equal(0, log.getErrorCount());
     }
 
