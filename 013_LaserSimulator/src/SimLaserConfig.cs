@@ -28,7 +28,15 @@ namespace LaserSimulator
             {
                 //Initialise with defaults
                 intialiseDefaults();
-            }            
+            }
+            else
+            {
+                //Saved parameters: remove the family prefix so the settings key can be matched
+                if (laserConfigType.Contains("Valdano"))
+                    laserConfigType = laserConfigType.Remove(0, 7);
+                else if (laserConfigType.Contains("JK"))
+                    laserConfigType = laserConfigType.Remove(0, 2);
+            }
             bindSource.DataSource = laser;
             dgSimData.DataSource = bindSource;    
         }
@@ -85,7 +93,7 @@ namespace LaserSimulator
             if(laserConfigType.Contains("Valdano"))
             {
                 //Remove "Valdano" from the string
-                laserConfigType = laserConfigType.Remove(0, 6);
+                laserConfigType = laserConfigType.Remove(0, 7);
             }
             else if (laserConfigType.Contains("JK"))
             {
