@@ -300,11 +300,11 @@ namespace LaserControlInterface
                     {
                         if (str.Split(':')[0] == "DSP")
                         {
-                            listOfSoftwareVersions[0].SoftwareVersion = str.Split(':')[1];
+                            listOfSoftwareVersions[DSP_Index].SoftwareVersion = str.Split(':')[1];
                         }
                         if (str.Split(':')[0] == "FPGA")
                         {
-                            listOfSoftwareVersions[1].SoftwareVersion = str.Split(':')[1];
+                            listOfSoftwareVersions[FPGA_Index].SoftwareVersion = str.Split(':')[1];
                         }
                     }
                 }
@@ -408,11 +408,11 @@ namespace LaserControlInterface
             text = (type.GetField(name).GetCustomAttributes(typeof(StringValue), false) as StringValue[])[0].Value;
 
             // find device string
-            Type type1 = hardwareType.GetType();
-            String name1;
-            string text1;
-            name1 = hardwareType.ToString();
-            text1 = (type1.GetField(name1).GetCustomAttributes(typeof(StringValue), false) as StringValue[])[0].Value;
+            Type hardwareEnumType = hardwareType.GetType();
+            String hardwareName;
+            string deviceText;
+            hardwareName = hardwareType.ToString();
+            deviceText = (hardwareEnumType.GetField(hardwareName).GetCustomAttributes(typeof(StringValue), false) as StringValue[])[0].Value;
 
             foreach (StackPanel items in listViewDownLoadEvents.Items)
             {
@@ -423,7 +423,7 @@ namespace LaserControlInterface
                     // A row matches when its text contains both the step text and the device name,
                     // for example "DSP:Writing Block" for WritingBlock and DSP. The step text is
                     // translated with GetLanguageString, in the same way as the row text.
-                    if ((textblock.Text.Contains(GetLanguageString(text)))&&(textblock.Text.Contains(text1)))
+                    if ((textblock.Text.Contains(GetLanguageString(text)))&&(textblock.Text.Contains(deviceText)))
                     {
                             System.Drawing.Bitmap imageName = GetImageByName("bullet_tick");
                             System.Drawing.Bitmap selecitonArrow = GetImageByName("Actions_arrow_right_icon");
@@ -899,13 +899,13 @@ namespace LaserControlInterface
                     {
                         if (fileName.Contains("DSP"))
                         {
-                            listOfSoftwareVersions[0].FileName = fileName;
-                            listOfSoftwareVersions[0].FilePath = filePathAndName;
+                            listOfSoftwareVersions[DSP_Index].FileName = fileName;
+                            listOfSoftwareVersions[DSP_Index].FilePath = filePathAndName;
                         }
                         else if (fileName.Contains("FPGA") && (listOfSoftwareVersions.Count > FPGA_Index))
                         {
-                            listOfSoftwareVersions[1].FileName = fileName;
-                            listOfSoftwareVersions[1].FilePath = filePathAndName;
+                            listOfSoftwareVersions[FPGA_Index].FileName = fileName;
+                            listOfSoftwareVersions[FPGA_Index].FilePath = filePathAndName;
                         }
                         Properties.Settings.Default.LastFilePath = Path.GetDirectoryName(filePathAndName);
 
@@ -1063,18 +1063,18 @@ namespace LaserControlInterface
                 int row = softwareDownloadGrid.Items.IndexOf(softwareDownloadGrid.SelectedCells[0].Item);
                 if (columns == 2)
                 {
-                    if (row == 0)
+                    if (row == DSP_Index)
                     {
                         OpenSingleFileDialog(DSP_Index);
                     }
-                    if (row == 1)
+                    if (row == FPGA_Index)
                     {
                         OpenSingleFileDialog(FPGA_Index);
                     }
                 }
                 else if (columns == 3)
                 {
-                    if ((row == 0) || (row == 1))
+                    if ((row == DSP_Index) || (row == FPGA_Index))
                     {
                         GetFwVersions();
                     }
@@ -1117,13 +1117,13 @@ namespace LaserControlInterface
                 // match the row that was clicked.
                 if (fileName.Contains("DSP") && fileName.Contains(".ldr") && (deviceIndex == DSP_Index))
                 {
-                    listOfSoftwareVersions[0].FileName = fileName;
-                    listOfSoftwareVersions[0].FilePath = filePathAndName;
+                    listOfSoftwareVersions[DSP_Index].FileName = fileName;
+                    listOfSoftwareVersions[DSP_Index].FilePath = filePathAndName;
                 }
                 else if (fileName.Contains("FPGA") && fileName.Contains(".rbf") && (deviceIndex == FPGA_Index))
                 {
-                    listOfSoftwareVersions[1].FileName = fileName;
-                    listOfSoftwareVersions[1].FilePath = filePathAndName;
+                    listOfSoftwareVersions[FPGA_Index].FileName = fileName;
+                    listOfSoftwareVersions[FPGA_Index].FilePath = filePathAndName;
                 }
                 else
                 {
