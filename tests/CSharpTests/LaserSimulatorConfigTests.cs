@@ -8,7 +8,7 @@ using LaserSimulator;
 using Xunit;
 
 /// <summary>
-/// The LaserSimulator tool's saved configuration (issue 19, point 6): read back when the tool
+/// The LaserSimulator tool's saved configuration: read back when the tool
 /// starts again, and used by FiberView's simulation of that model, through the one store in
 /// FiberView's SimulationData folder.
 /// </summary>
@@ -56,15 +56,15 @@ public class LaserSimulatorConfigTests
             RunTool(window =>
             {
                 Assert.Equal("6570052", Serial(window).Value);
-                Serial(window).Value = "SIM-I19";
+                Serial(window).Value = "SIM-SAVED";
                 ((ToolStripItem)window.GetType().GetField("tsSaveConfig", Any).GetValue(window)).PerformClick();
             });
-            Assert.Contains("SIM-I19", File.ReadAllText(store));
+            Assert.Contains("SIM-SAVED", File.ReadAllText(store));
             // A new start of the tool, and FiberView's simulation of the model, read the store.
             reload();
-            RunTool(window => Assert.Equal("SIM-I19", Serial(window).Value));
+            RunTool(window => Assert.Equal("SIM-SAVED", Serial(window).Value));
             byte[] config = SimLaserTests.Send(new SimLaser("Cased"), 0x21, 1, 1);
-            Assert.Equal("SIM-I19", Encoding.ASCII.GetString(config, 21, 16).TrimEnd('\0'));
+            Assert.Equal("SIM-SAVED", Encoding.ASCII.GetString(config, 21, 16).TrimEnd('\0'));
         }
         finally
         {

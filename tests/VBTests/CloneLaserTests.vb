@@ -30,7 +30,7 @@ Public Class CloneLaserTests
         Assert.NotEqual(IntPtr.Zero, main.Handle)
         Dim desktop As Form = VisibleWindow()
         Dim server As LaserServer = FiberView.frmStart.LaserServerConnection
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "i20-" & Guid.NewGuid().ToString("N") & ".lab")
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "fv-clone-" & Guid.NewGuid().ToString("N") & ".lab")
         ' Set 5's mean and peak demands as the laser holds them, unlike set 4's.
         Dim laser As Object = SimulatedLaserState()
         Dim demands As Func(Of String) = Function() String.Join(",", CType(laser.ParameterSets(5).MeanCurrentDemand, Byte())) & "/" & String.Join(",", CType(laser.ParameterSets(5).PeakCurrentDemand, Byte()))

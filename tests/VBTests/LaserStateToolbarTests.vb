@@ -2,7 +2,7 @@ Imports PRIRIVIK
 Imports Xunit
 
 ''' <summary>
-''' The main toolbar's Laser Off, Standby, On and Reset Alarm against the simulated laser (job 12).
+''' The main toolbar's Laser Off, Standby, On and Reset Alarm against the simulated laser.
 ''' </summary>
 Public Class LaserStateToolbarTests
 
@@ -19,7 +19,7 @@ Public Class LaserStateToolbarTests
     ' going back to off.
     <Fact>
     Public Sub ToolbarSwitchesTheLaserAndResetsIt()
-        Dim server As LaserServer = Connect("Cased", "I21ATOOLBAR")
+        Dim server As LaserServer = Connect("Cased", "TOOLBAR")
         Dim main As New FiberView.frmMain
         For Each pair As Object() In {New Object() {"tsmbtnLaserStandby", 2}, New Object() {"tsmbtnLaserOn", 3},
                                       New Object() {"tsmbtnLaserOff", 0}, New Object() {"tsmbtnLaserStandby", 2}}

@@ -3,7 +3,7 @@ Imports Xunit
 Imports FiberViewResource = My.Resources.FiberViewResource
 
 ''' <summary>
-''' The Logs screen on the program's event log (job 36): the event the program logs at its start
+''' The Logs screen on the program's event log: the event the program logs at its start
 ''' shows, times read in 24 hours, entries sort by date and time, a search brings the found row into
 ''' view and a confirmed delete empties the log.
 ''' </summary>
@@ -11,7 +11,7 @@ Public Class LogsScreenTests
 
     <Fact>
     Public Sub EventLogShowsSortsSearchesAndDeletes()
-        Connect("Rack", "I21ALOGS")
+        Connect("Rack", "LOGS")
         ' The start's opening of the logs, which logs the connection as event 1.
         Run("modSubroutines", "OpenNewLaserType", False)
         ' Entries written as LogEvents writes them: today one a minute from 07:00 and one in the
@@ -58,7 +58,7 @@ Public Class LogsScreenTests
 
     <Fact>
     Public Sub AlarmLogShowsEachCodesText()
-        Connect("Rack", "I29ALARM")
+        Connect("Rack", "ALARM")
         Run("modSubroutines", "OpenNewLaserType", False)
         Dim alarms As Object = Setting("modSubroutines", "AlarmLog").OpenRecordset("Alarms")
         alarms.AddNew()

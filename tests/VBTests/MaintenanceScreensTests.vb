@@ -1,15 +1,15 @@
 Imports Xunit
 
 ''' <summary>
-''' The Software and MCIF maintenance screens docked in the main window on the simulated laser
-''' (jobs 42 and 43): their icon-only toolbar buttons, the DLL versions, the saved report, a
+''' The Software and MCIF maintenance screens docked in the main window on the simulated laser:
+''' their icon-only toolbar buttons, the DLL versions, the saved report, a
 ''' machine-interface function assigned, saved to a file and read back, and cancelled configuration files.
 ''' </summary>
 Public Class MaintenanceScreensTests
 
     <Fact>
     Public Sub SoftwareVersionsListsTheDllsAndSavesTheReport()
-        Connect("Rack", "I21ASOFTWARE")
+        Connect("Rack", "SOFTWARE")
         Dim screen As FiberView.frmSoftwareVersions = Docked(New FiberView.frmSoftwareVersions)
         AssertInView(screen, "tslbtnSave")
         AssertInView(screen, "tslbtnPrint")
@@ -32,7 +32,7 @@ Public Class MaintenanceScreensTests
 
     <Fact>
     Public Sub McifFunctionReadsBackAndCancelWritesNoFile()
-        Connect("Rack", "I21AMCIF")
+        Connect("Rack", "MCIF")
         Dim mcif As FiberView.frmMCIF = Docked(New FiberView.frmMCIF)
         AssertInView(mcif, "tslbtnSave")
         ' Cancel in the save and open dialogs writes no file (here or in the MCIF folder) and

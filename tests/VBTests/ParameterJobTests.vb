@@ -29,7 +29,7 @@ Public Class ParameterJobTests
         laser.ParameterSets(7).MeanCurrentDemand = New Byte() {1, 44}
         Dim set7 As Object = Setting("modLaserDefs", "clsParameterSetData", 7).clsMeanCurrentDemand
         Assert.True(WaitFor(Function() Val(set7.objActual) = 30, 10000))
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "i23b_set7.pps")
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "fv_set7.pps")
         IO.File.Delete(file)
         Using AnswerDialogs(file)
             DirectCast(Member(status, "tslbtnSaveToLocal"), ToolStripItem).PerformClick()

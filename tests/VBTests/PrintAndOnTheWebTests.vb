@@ -31,7 +31,7 @@ Public Class PrintAndOnTheWebTests
     <Fact>
     Public Sub LogPrintHoldsEveryRowOnThePage()
         ' A log of 76 entries of today (and the connection's), shown on the Logs screen.
-        Connect("Cased", "I29PRINT")
+        Connect("Cased", "PRINT")
         Run("modSubroutines", "OpenNewLaserType", False)
         Dim events As Object = Setting("modSubroutines", "EventLog").OpenRecordset("Events")
         For m As Integer = 0 To 75

@@ -4,7 +4,7 @@ Imports Xunit
 
 ''' <summary>
 ''' Process cycles and shapes written to the simulated laser: what was written stays in FiberView
-''' once the update delay of the write has run out, and reads back (jobs 33, 34; issue 19 point 4).
+''' once the update delay of the write has run out, and reads back.
 ''' </summary>
 Public Class ProcessCycleAndShapeTests
 
@@ -68,7 +68,7 @@ Public Class ProcessCycleAndShapeTests
     <Fact>
     Public Sub ActiveCycleRunsStopsAndTakesAnFpcFile()
         Dim server As LaserServer = SimulatedLaserJobTests.Connect("Cased")
-        Dim fpc As String = Path.Combine(Path.GetTempPath(), "i19_cycle.fpc")
+        Dim fpc As String = Path.Combine(Path.GetTempPath(), "fv_cycle.fpc")
         Dim laser As Object = Member(Member(Member(server.SerialConnection.GetCommsController, "MINETRODLL"), "simLaser"), "laser")
         Dim cycle As Func(Of String, Byte()) = Function(name) System.Text.Encoding.ASCII.GetBytes(name.PadRight(16, Chr(0))).Concat(New Byte() {2, 0, 0, 100, 3, 0, 0, 200}).ToArray()
         Try

@@ -12,7 +12,7 @@ Public Class ShapeEditorTests
     Public Sub DrawnShapeZoomsSavesToTheLaserAndRoundTripsThroughAFile()
         Dim main As FiberView.frmMain = MainOn("Cased")
         Dim server As LaserServer = FiberView.frmStart.LaserServerConnection
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "i20-" & Guid.NewGuid().ToString("N") & ".fps")
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "fv-shape-" & Guid.NewGuid().ToString("N") & ".fps")
         Dim slot As Integer = 46
         Dim drawn As New List(Of String)
         Dim reopened As New List(Of String)

@@ -5,7 +5,7 @@ Imports Xunit
 Imports Res = My.Resources.FiberViewResource
 
 ''' <summary>
-''' Jobs that rest on what the simulated laser answers (issue 19): the power test, the controller
+''' Jobs that rest on what the simulated laser answers: the power test, the controller
 ''' event log, lockout and primary user, temperature compensation.
 ''' </summary>
 Public Class SimulatedLaserJobTests
@@ -82,7 +82,7 @@ Public Class SimulatedLaserJobTests
     <Fact>
     Public Sub ControllerEventLogNamesTheLaserStatesAndSavesThemAsCsv()
         Dim server As LaserServer = Connect("Cased")
-        Dim csv As String = Path.Combine(Path.GetTempPath(), "i19_controller_log.csv")
+        Dim csv As String = Path.Combine(Path.GetTempPath(), "fv_controller_log.csv")
         Try
             For Each task As String In {"SetLaserStandby", "SetLaserOn", "SetLaserOff"}
                 Start().ExecuteSingleCommunicationsTask(task)

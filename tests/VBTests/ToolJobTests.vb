@@ -34,7 +34,7 @@ Public Class ToolJobTests
         Dim status As FiberView.frmLaserStatus = Opened(Of FiberView.frmLaserStatus)()
         Dim grid As DataGridView = Member(status, "laserItemsFittedDataGrd")
         Assert.True(WaitFor(Function() grid.Rows.Count > 0, 5000))
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "i23b_laserstatus.txt")
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "fv_laserstatus.txt")
         IO.File.Delete(file)
         Using AnswerDialogs(file)
             DirectCast(Member(status, "saveToTextFileBtn"), Button).PerformClick()
