@@ -529,7 +529,6 @@ Err_ConvertSecondsToDaysHoursAndMinutes:
             If intWarningNum = "" Then
                 ' DO NOT ADD
             Else
-                'Modified the code according to the FL parent issue #736
                 If clsLaserSpec.byLaserStyle = 129 And (intWarningNum(0) = "8" Or intWarningNum(0) = "9") Then
                     'Gets laser id code from string
                     Dim laserId = GetLaserModuleIdFromString(intWarningNum(0) & intWarningNum(1))
@@ -582,7 +581,6 @@ Err_ConvertSecondsToDaysHoursAndMinutes:
 
             Dim intWarningNum = warningCode
 
-            'Modified the code according to the FL parent issue #736
             If clsLaserSpec.byLaserStyle = 129 And (intWarningNum(0) = "8" Or intWarningNum(0) = "9") Then
 
                 'Gets laser id code from string
@@ -608,7 +606,6 @@ Err_ConvertSecondsToDaysHoursAndMinutes:
         Dim strAlarmStatus As String = ""
         Dim intAlarmNum As String = shoAlarmNum
 
-        'Modified the code according to the FL parent issue #736
         If clsLaserSpec.byLaserStyle = 129 And (intAlarmNum(0) = "8" Or intAlarmNum(0) = "9") Then
 
             'Gets laser id code from string
@@ -656,7 +653,6 @@ Err_ConvertSecondsToDaysHoursAndMinutes:
         Dim alarmText As String = ""
         Dim intAlarmNum As String = alarmCode
 
-        'Modified the code according to the FL parent issue #736
         If clsLaserSpec.byLaserStyle = 129 And (intAlarmNum(0) = "8" Or intAlarmNum(0) = "9") Then
 
             'Gets laser id code from string
