@@ -27,7 +27,7 @@ Public Class AdvancedDiagnosticsTests
     Public Sub ShutterStatusShowsItsPanelInPlaceOfThePreviousNodes()
         Dim server As LaserServer = Connect("JK1000FL")
         Assert.True(WaitFor(Function() server.LaserData.boolShuttersFitted, 3000))
-        ' The main window takes the laser's shutters on loading (frmMain.3.vb).
+        ' The main window takes the laser's shutters on loading (frmMain.FormEventsAndRemoting.vb).
         GetType(FiberView.frmMain).GetMethod("CheckShutterSettings", AnyMember).Invoke(New FiberView.frmMain, Nothing)
         Dim window As FiberView.frmAdvancedDiagnostics = Diagnostics()
         Try

@@ -1,7 +1,7 @@
 Imports PRIRIVIK
 Imports Xunit
 
-' The simulated laser of a model connected as the start form connects it (frmStart.4.vb): the
+' The simulated laser of a model connected as the start form connects it (frmStart.LaserServerEventHandlers.vb): the
 ' program's windows and connection before it closed, the scheduler and the status poll started, its limits, configuration
 ' report and capabilities taken into the program as frmStart takes them, at Maintenance level.
 Friend Module SimulatedLaserConnection
