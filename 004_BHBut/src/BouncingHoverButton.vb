@@ -525,7 +525,7 @@ Public Class BouncingHoverButton
                     ' image is drawn at (33,8) with size 31x31. A pressed button draws it back
                     ' at rest.
                     If mIsControl AndAlso Not mIsMouseClicked Then
-                        e.Graphics.DrawImage(mImage, mLocation.X - 1, mLocation.Y - 2, CType(mImage.Width - 1, System.Int32), CType(mImage.Height - 1, System.Int32))
+                        e.Graphics.DrawImage(mImage, mLocation.X - 1, mLocation.Y - 2, mImage.Width - 1, mImage.Height - 1)
                     Else
                         If mIsControl AndAlso mIsMouseClicked Then
                             mGraphics.DrawImage(mImage, mLocation.X, mLocation.Y)

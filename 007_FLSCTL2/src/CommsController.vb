@@ -436,9 +436,7 @@ Public Class CommsController
                 If arrTasks(0) <> "" Then
                     With bLaserMsgs
                         'Use CallByName in order to Late Bind
-                        Dim x As New Object
-                        x = arrVals
-                        .CallByNameEx(arrTasks(0), CallType.Method, x)
+                        .CallByNameEx(arrTasks(0), CallType.Method, arrVals)
                     End With
                 End If
             Else
@@ -501,7 +499,7 @@ Public Class CommsController
     End Sub
 
     Private Sub InitializeComponent()
-        Me.tmrMessageRate = New System.Timers.Timer(5000)
+        Me.tmrMessageRate = New System.Timers.Timer(CMessageRateTimer)
         Me.tmrScheduler = New System.Timers.Timer(50)
         Me.tmrTimeout = New System.Timers.Timer(2000)
         AddHandler tmrMessageRate.Elapsed, AddressOf tmrMessageRate_Tick

@@ -40,7 +40,7 @@ Partial Module modDecodeReceiveData
             byDataFromLaser(0) = 0 'set response to good
             byDataFromLaser(1) = 0 'already saved in parameters and then refreshed text boxes
             byDataFromLaser(2) = 0 'extra info
-            Dim iParamSet As Byte
+            Dim iNameByte As Byte
 
             ' Byte 1 carries the command code, so a packet of 0 or 1 bytes cannot be matched to a
             ' pending command. It returns receive error 12 with code and extra info 0, and nothing
@@ -1408,13 +1408,13 @@ Partial Module modDecodeReceiveData
                     ' Status at byte 3. Byte 2 indexes ParameterSet, and the layout reaches byte
                     ' 69, so the reply needs at least 70 bytes.
                     If (byRxData(3) = 0) Then
-                        Dim sZoneName As String = ""
+                        Dim sParamSetName As String = ""
                         ' As with library shapes, the name is all 16 bytes 4-19, with no stop at a
                         ' zero byte.
-                        For iParamSet = 4 To 19
-                            sZoneName &= Chr(byRxData(iParamSet))
+                        For iNameByte = 4 To 19
+                            sParamSetName &= Chr(byRxData(iNameByte))
                         Next
-                        gLaserStatus.ParameterSet(byRxData(2)).clsSaveName.varValue = sZoneName
+                        gLaserStatus.ParameterSet(byRxData(2)).clsSaveName.varValue = sParamSetName
                         gLaserStatus.ParameterSet(byRxData(2)).clsSaveName.datTimeStamp = Now
                         gLaserStatus.ParameterSet(byRxData(2)).clsShapeLibraryID.varValue = TwoBytesToDouble(byRxData(20), byRxData(21))
                         gLaserStatus.ParameterSet(byRxData(2)).clsShapeLibraryID.datTimeStamp = Now
@@ -1618,11 +1618,11 @@ Partial Module modDecodeReceiveData
                     ' Status at byte 3. Byte 2 indexes ProcessCycle, and the name is the full 16
                     ' bytes 4-19, with no stop at a zero byte.
                     If byRxData(3) = 0 Then
-                        Dim sZoneName As String = ""
-                        For iParamSet = 4 To 19
-                            sZoneName &= Chr(byRxData(iParamSet))
+                        Dim sCycleName As String = ""
+                        For iNameByte = 4 To 19
+                            sCycleName &= Chr(byRxData(iNameByte))
                         Next
-                        gLaserStatus.ProcessCycle(byRxData(2)).CycleName.varValue = sZoneName
+                        gLaserStatus.ProcessCycle(byRxData(2)).CycleName.varValue = sCycleName
                         gLaserStatus.ProcessCycle(byRxData(2)).CycleName.datTimeStamp = Now
 
                         ' Steps are 4 bytes each from byte 20, using the same rounding as the
@@ -2563,13 +2563,13 @@ Partial Module modDecodeReceiveData
                                 ' from 0-4095 to a percentage and rounded to one decimal place.
                                 ' Raw 2048 gives 50.06, raw 205 gives 5.056 and raw 4095 gives
                                 ' 100.05.
-                                Dim xx As Double = byRxData(24)
-                                xx = xx * 256 + byRxData(25)
-                                xx = ((xx * 1000) / 4095 + 0.5) / 10
+                                Dim simmerLevel As Double = byRxData(24)
+                                simmerLevel = simmerLevel * 256 + byRxData(25)
+                                simmerLevel = ((simmerLevel * 1000) / 4095 + 0.5) / 10
                                 ' Only the first three characters are kept, so 50.06 is stored as
                                 ' "50." and 5.056 as "5.0". ToString uses the current culture, so
                                 ' the separator can be a comma.
-                                gLaserStatus.SimmerLevelMem.varValue = xx.ToString.Substring(0, 3)
+                                gLaserStatus.SimmerLevelMem.varValue = simmerLevel.ToString.Substring(0, 3)
                                 gLaserStatus.SimmerLevelMem.datTimeStamp = Now
                             End If
                         End If

@@ -285,17 +285,14 @@ Public Class LibraryShapeDisplayPanel1
         Dim fGraphic As Graphics = Graphics.FromImage(bmp)
 
         Dim myLineColour As Color = Color.Green
-        Dim CirclePen As New Pen(myLineColour, 2)
+        Dim linePen As New Pen(myLineColour, 2)
 
-        Dim blackcolor As Color = Color.Black
-        Dim solidBlackPen As New Pen(blackcolor, 1)
-        Dim whitecolor As Color = Color.WhiteSmoke
-        Dim solidwhitePen As New Pen(whitecolor, 1)
-        solidwhitePen.DashStyle = DashStyle.Dash
+        Dim solidBlackPen As New Pen(Color.Black, 1)
+        Dim dashedWhitePen As New Pen(Color.WhiteSmoke, 1)
+        dashedWhitePen.DashStyle = DashStyle.Dash
 
-        Dim redcolor As Color = Color.Red
-        Dim solidredPen As New Pen(redcolor, 1)
-        solidredPen.DashStyle = DashStyle.Dash
+        Dim dashedRedPen As New Pen(Color.Red, 1)
+        dashedRedPen.DashStyle = DashStyle.Dash
 
         Dim colGradientBackColour As Color = Color.White
         Dim colGradientFillColour As Color = myLineColour
@@ -346,12 +343,12 @@ Public Class LibraryShapeDisplayPanel1
         Next
 
         If colDataPoints.Count > 1 Then
-            fGraphic.DrawLines(CirclePen, colPointsArray)
+            fGraphic.DrawLines(linePen, colPointsArray)
         End If
 
         If booDisplayRelative Then
-            fGraphic.DrawLine(solidredPen, objRelativeModePeakStartPoint.Location, objRelativeModePeakEndPoint.Location)
-            fGraphic.DrawLine(solidredPen, objRelativeModeWidthStartPoint.Location, objRelativeModeWidthEndPoint.Location)
+            fGraphic.DrawLine(dashedRedPen, objRelativeModePeakStartPoint.Location, objRelativeModePeakEndPoint.Location)
+            fGraphic.DrawLine(dashedRedPen, objRelativeModeWidthStartPoint.Location, objRelativeModeWidthEndPoint.Location)
         End If
 
         'Mask out extraneous
@@ -365,15 +362,14 @@ Public Class LibraryShapeDisplayPanel1
         colPointsArray(3) = New Point(picCanvas.Width - cRightMargin + 1, picCanvas.Height - cBaseMargin)
         colPointsArray(4) = New Point(picCanvas.Width, picCanvas.Height - cBaseMargin)
         colPointsArray(5) = New Point(picCanvas.Width, 0)
-        Dim backColour As Color = Me.picCanvas.BackColor
-        fGraphic.FillPolygon(New SolidBrush(backColour), colPointsArray)
+        fGraphic.FillPolygon(New SolidBrush(Me.picCanvas.BackColor), colPointsArray)
         e.Graphics.DrawImageUnscaled(bmp, 0, 0)
         ' Release the graphic.
         solidBlackPen.Dispose()
 
-        CirclePen.Dispose()
-        solidwhitePen.Dispose()
-        solidredPen.Dispose()
+        linePen.Dispose()
+        dashedWhitePen.Dispose()
+        dashedRedPen.Dispose()
         fGraphic.Dispose()
 
     End Sub
