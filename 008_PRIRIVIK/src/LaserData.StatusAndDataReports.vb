@@ -68,59 +68,59 @@ Partial Public Class LaserData
 
 
         'Status Report Variables
-        m_varStatusReport(0) = m_byLaserCommPort
-        m_varStatusReport(1) = m_byLaserCommsStatus
-        m_varStatusReport(2) = m_dSerialMessageCount
-        m_varStatusReport(3) = m_dSerialMessageTimeouts
-        m_varStatusReport(4) = m_dSerialMessageCRCErrors
-        m_varStatusReport(5) = m_dSerialMessageFailures
-        m_varStatusReport(6) = m_dSerialMessageRate
-        m_varStatusReport(7) = m_strSchedulerTaskList
-        m_varStatusReport(8) = m_booLaserOn.varActual
-        m_varStatusReport(9) = m_booLaserStartup
-        m_varStatusReport(10) = m_booLaserOff.varActual
-        m_varStatusReport(11) = m_booLaserInStandby.varActual
-        m_varStatusReport(12) = m_PointingDiodeOn.varActual
-        m_varStatusReport(13) = m_booRemoteControlOn.varActual
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.LaserCommPortArrayIndex) = m_byLaserCommPort
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.LaserCommsStatusArrayIndex) = m_byLaserCommsStatus
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.SerialMessageCountArrayIndex) = m_dSerialMessageCount
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.SerialMessageTimeoutsArrayIndex) = m_dSerialMessageTimeouts
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.SerialMessageCRCErrorsArrayIndex) = m_dSerialMessageCRCErrors
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.SerialMessageFailuresArrayIndex) = m_dSerialMessageFailures
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.SerialMessageRateArrayIndex) = m_dSerialMessageRate
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.SchedulerTaskListArrayIndex) = m_strSchedulerTaskList
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.LaserOnArrayIndex) = m_booLaserOn.varActual
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.LaserStartupArrayIndex) = m_booLaserStartup
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.LaserOffArrayIndex) = m_booLaserOff.varActual
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.LaserReadyArrayIndex) = m_booLaserInStandby.varActual
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.PointingDiodeOnArrayIndex) = m_PointingDiodeOn.varActual
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.RemoteControlOnArrayIndex) = m_booRemoteControlOn.varActual
 
         ' if these are short, must be converted to object
-        m_varStatusReport(14) = m_intProcessingMode.varActual
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.ProcessingModeArrayIndex) = m_intProcessingMode.varActual
 
-        m_varStatusReport(15) = m_intLaserPower
-        m_varStatusReport(16) = m_sfLaserEnergy1
-        m_varStatusReport(17) = m_sfLaserEnergy2
-        m_varStatusReport(18) = m_intAlarmNumber
-        m_varStatusReport(19) = m_intNumberOfWarnings
-        m_varStatusReport(20) = m_strWarningNumbers
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.LaserPowerArrayIndex) = m_intLaserPower
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.LaserEnergy1ArrayIndex) = m_sfLaserEnergy1
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.LaserEnergy2ArrayIndex) = m_sfLaserEnergy2
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.AlarmNumberArrayIndex) = m_intAlarmNumber
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.NumberOfWarningsArrayIndex) = m_intNumberOfWarnings
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.WarningNumbersArrayIndex) = m_strWarningNumbers
         'Active Parameter Set Variables
-        m_varStatusReport(21) = m_intActiveParameterSetNumber.varActual
-        m_varStatusReport(22) = m_booActiveParameterSetChanged
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.ActiveParameterSetNumberArrayIndex) = m_intActiveParameterSetNumber.varActual
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.ActiveParameterSetChangedArrayIndex) = m_booActiveParameterSetChanged
         'Process cycle variables
-        m_varStatusReport(23) = m_intActiveProcessCycleNumber.varActual
-        m_varStatusReport(24) = m_booProcessCycleActiveState.varActual
-        m_varStatusReport(25) = m_booProcessCycleWaitState.varActual
-        m_varStatusReport(26) = m_intProcessCycleActiveStepNumber
-        m_varStatusReport(27) = m_sfCaseTemperature
-        m_varStatusReport(28) = m_sfCMSTemperature
-        m_varStatusReport(29) = m_sfSpareTemperature
-        m_varStatusReport(30) = m_douLaserRunSeconds
-        m_varStatusReport(31) = m_sfDiodeLifeRemaining
-        m_varStatusReport(32) = m_intBurstModeSetting.varActual
-        m_varStatusReport(33) = m_intBurstModeElapsedDuration
-        m_varStatusReport(34) = m_intBurstModeRequiredDuration.varActual
-        m_varStatusReport(35) = m_byFanSpeedActual
-        m_varStatusReport(36) = m_byFanSpeedRpm
-        m_varStatusReport(37) = m_ReservedVariableParamValue
-        m_varStatusReport(38) = m_PowerCalibrationFactor
-        m_varStatusReport(39) = m_PowerCalibrationOffset
-        m_varStatusReport(40) = m_PowerMonitorGain
-        m_varStatusReport(41) = m_PowerMonitorOffset
-        m_varStatusReport(42) = m_TemperatureCompensationGain
-        m_varStatusReport(43) = m_TemperatureCompensationSetpoint
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.ActiveProcessCycleNumberArrayIndex) = m_intActiveProcessCycleNumber.varActual
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.ProcessCycleActiveStateArrayIndex) = m_booProcessCycleActiveState.varActual
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.ProcessCycleWaitStateArrayIndex) = m_booProcessCycleWaitState.varActual
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.ProcessCycleActiveStepNumberArrayIndex) = m_intProcessCycleActiveStepNumber
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.CaseTemperatureArrayIndex) = m_sfCaseTemperature
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.CMSTemperatureArrayIndex) = m_sfCMSTemperature
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.SpareTemperatureArrayIndex) = m_sfSpareTemperature
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.LaserRunSecondsArrayIndex) = m_douLaserRunSeconds
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.DiodeLifeRemainingArrayIndex) = m_sfDiodeLifeRemaining
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.BurstModeSettingArrayIndex) = m_intBurstModeSetting.varActual
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.BurstModeElapsedDurationArrayIndex) = m_intBurstModeElapsedDuration
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.BurstModeRequiredDurationArrayIndex) = m_intBurstModeRequiredDuration.varActual
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.FanSpeedActualArrayIndex) = m_byFanSpeedActual
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.FanSpeedRpmArrayIndex) = m_byFanSpeedRpm
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.ReservedVariableParamValueArrayIndex) = m_ReservedVariableParamValue
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.PowerCalibrationFactorArrayIndex) = m_PowerCalibrationFactor
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.PowerCalibrationOffsetArrayIndex) = m_PowerCalibrationOffset
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.PowerMonitorGainArrayIndex) = m_PowerMonitorGain
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.PowerMonitorOffsetArrayIndex) = m_PowerMonitorOffset
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.TemperatureCompensationGainArrayIndex) = m_TemperatureCompensationGain
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.TemperatureCompensationSetpointArrayIndex) = m_TemperatureCompensationSetpoint
         ' This stores the byte array reference, not a copy, so changes to its elements show
         ' through this report entry.
-        m_varStatusReport(44) = m_TemperatureCompensationFourTemps
-        m_varStatusReport(45) = m_HighestTemp
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.TemperatureCompensationFourTempsArrayIndex) = m_TemperatureCompensationFourTemps
+        m_varStatusReport(FLCONST2.LaserConstants.StatusReportArrayIndexes.HighestTempArrayIndex) = m_HighestTemp
         Return (m_varStatusReport)
 
     End Function
@@ -132,37 +132,37 @@ Partial Public Class LaserData
     Public Function ReadParameterSetReport(ByRef bytLaserNetworkIDNumber As Byte, ByRef bytSetNumber As Byte) As Object
 
 
-        m_varParameterSetReport(0) = m_clsParameterSetData(bytSetNumber).clsSaveName.varActual
-        m_varParameterSetReport(1) = m_clsParameterSetData(bytSetNumber).clsShapeLibraryID.varActual
-        m_varParameterSetReport(2) = m_clsParameterSetData(bytSetNumber).clsMeanPowerTarget.varActual   ''MeanPowerTarget
-        m_varParameterSetReport(3) = m_clsParameterSetData(bytSetNumber).clsPeakPowerTarget.varActual ''PeakPowerTarget
-        m_varParameterSetReport(4) = m_clsParameterSetData(bytSetNumber).clsEnergyTarget.varActual    ''EnergyTarget
-        m_varParameterSetReport(5) = m_clsParameterSetData(bytSetNumber).clsMeanCurrentDemand.varActual ''MeanDC
-        m_varParameterSetReport(6) = m_clsParameterSetData(bytSetNumber).clsPeakCurrentDemand.varActual ''PeakDC
-        m_varParameterSetReport(7) = m_clsParameterSetData(bytSetNumber).clsModulationWidth.varActual
-        m_varParameterSetReport(8) = m_clsParameterSetData(bytSetNumber).clsModulationFrequency.varActual ''FrequencyTarget
-        m_varParameterSetReport(9) = m_clsParameterSetData(bytSetNumber).clsRampUpTime.varActual      ''RampUpPeriod
-        m_varParameterSetReport(10) = m_clsParameterSetData(bytSetNumber).clsRampDownTime.varActual    ''RampDownPeriod
-        m_varParameterSetReport(11) = m_clsParameterSetData(bytSetNumber).clsPeakPropGain.varActual
-        m_varParameterSetReport(12) = m_clsParameterSetData(bytSetNumber).clsPeakIntegGain.varActual
-        m_varParameterSetReport(13) = m_clsParameterSetData(bytSetNumber).clsPeakDerivGain.varActual
-        m_varParameterSetReport(14) = m_clsParameterSetData(bytSetNumber).clsMeanPropGain.varActual
-        m_varParameterSetReport(15) = m_clsParameterSetData(bytSetNumber).clsMeanIntegGain.varActual
-        m_varParameterSetReport(16) = m_clsParameterSetData(bytSetNumber).clsMeanDerivGain.varActual
-        m_varParameterSetReport(17) = m_clsParameterSetData(bytSetNumber).clsHighPowerTrip.varActual ''HighPowerTripLevel
-        m_varParameterSetReport(18) = m_clsParameterSetData(bytSetNumber).clsLowPowerTrip.varActual  ''LowPowerTripLevel
-        m_varParameterSetReport(19) = m_clsParameterSetData(bytSetNumber).clsExternalVariMode.varActual
-        m_varParameterSetReport(20) = m_clsParameterSetData(bytSetNumber).clsExternalPowerControlEnabled.varActual
-        m_varParameterSetReport(21) = m_clsParameterSetData(bytSetNumber).clsExternalTriggerEnabled.varActual
-        m_varParameterSetReport(22) = m_clsParameterSetData(bytSetNumber).clsVariMode.varActual
-        m_varParameterSetReport(23) = m_clsParameterSetData(bytSetNumber).clsExternalPowerControlMode.varActual
-        m_varParameterSetReport(24) = m_clsParameterSetData(bytSetNumber).clsExternalTriggerMode.varActual
-        m_varParameterSetReport(25) = m_clsParameterSetData(bytSetNumber).clsFibrePierceEnabled.varActual
-        m_varParameterSetReport(26) = m_clsParameterSetData(bytSetNumber).clsExternalSimmerMode.varActual
-        m_varParameterSetReport(27) = m_clsParameterSetData(bytSetNumber).clsSimmerMode.varActual
-        m_varParameterSetReport(28) = m_clsParameterSetData(bytSetNumber).clsParameterSetChangeRampTime.varActual
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.SaveNameArrayIndex) = m_clsParameterSetData(bytSetNumber).clsSaveName.varActual
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.ShapeLibraryIDArrayIndex) = m_clsParameterSetData(bytSetNumber).clsShapeLibraryID.varActual
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.MeanPowerTargetArrayIndex) = m_clsParameterSetData(bytSetNumber).clsMeanPowerTarget.varActual   ''MeanPowerTarget
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.PeakPowerTargetArrayIndex) = m_clsParameterSetData(bytSetNumber).clsPeakPowerTarget.varActual ''PeakPowerTarget
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.EnergyTargetArrayIndex) = m_clsParameterSetData(bytSetNumber).clsEnergyTarget.varActual    ''EnergyTarget
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.MeanCurrentDemandArrayIndex) = m_clsParameterSetData(bytSetNumber).clsMeanCurrentDemand.varActual ''MeanDC
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.PeakCurrentDemandArrayIndex) = m_clsParameterSetData(bytSetNumber).clsPeakCurrentDemand.varActual ''PeakDC
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.ModulationWidthArrayIndex) = m_clsParameterSetData(bytSetNumber).clsModulationWidth.varActual
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.ModulationFrequencyArrayIndex) = m_clsParameterSetData(bytSetNumber).clsModulationFrequency.varActual ''FrequencyTarget
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.RampUpTimeArrayIndex) = m_clsParameterSetData(bytSetNumber).clsRampUpTime.varActual      ''RampUpPeriod
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.RampDownTimeArrayIndex) = m_clsParameterSetData(bytSetNumber).clsRampDownTime.varActual    ''RampDownPeriod
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.PeakPropGainArrayIndex) = m_clsParameterSetData(bytSetNumber).clsPeakPropGain.varActual
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.PeakIntegGainArrayIndex) = m_clsParameterSetData(bytSetNumber).clsPeakIntegGain.varActual
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.PeakDerivGainArrayIndex) = m_clsParameterSetData(bytSetNumber).clsPeakDerivGain.varActual
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.MeanPropGainArrayIndex) = m_clsParameterSetData(bytSetNumber).clsMeanPropGain.varActual
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.MeanIntegGainArrayIndex) = m_clsParameterSetData(bytSetNumber).clsMeanIntegGain.varActual
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.MeanDerivGainArrayIndex) = m_clsParameterSetData(bytSetNumber).clsMeanDerivGain.varActual
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.HighPowerTripArrayIndex) = m_clsParameterSetData(bytSetNumber).clsHighPowerTrip.varActual ''HighPowerTripLevel
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.LowPowerTripArrayIndex) = m_clsParameterSetData(bytSetNumber).clsLowPowerTrip.varActual  ''LowPowerTripLevel
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.ExternalVariModeArrayIndex) = m_clsParameterSetData(bytSetNumber).clsExternalVariMode.varActual
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.ExternalPowerControlEnabledArrayIndex) = m_clsParameterSetData(bytSetNumber).clsExternalPowerControlEnabled.varActual
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.ExternalTriggerEnabledArrayIndex) = m_clsParameterSetData(bytSetNumber).clsExternalTriggerEnabled.varActual
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.VariModeArrayIndex) = m_clsParameterSetData(bytSetNumber).clsVariMode.varActual
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.ExternalPowerControlModeArrayIndex) = m_clsParameterSetData(bytSetNumber).clsExternalPowerControlMode.varActual
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.ExternalTriggerModeArrayIndex) = m_clsParameterSetData(bytSetNumber).clsExternalTriggerMode.varActual
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.FibrePierceEnabledArrayIndex) = m_clsParameterSetData(bytSetNumber).clsFibrePierceEnabled.varActual
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.ExternalSimmerModeArrayIndex) = m_clsParameterSetData(bytSetNumber).clsExternalSimmerMode.varActual
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.SimmerModeArrayIndex) = m_clsParameterSetData(bytSetNumber).clsSimmerMode.varActual
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.ParameterSetChangeRampTimeArrayIndex) = m_clsParameterSetData(bytSetNumber).clsParameterSetChangeRampTime.varActual
         'this column is not associated with a function...no command to actual so not being used
-        m_varParameterSetReport(29) = m_clsParameterSetData(bytSetNumber).datLastUpdated
+        m_varParameterSetReport(ParameterSetReportArrayIndexes.ParameterSetLastUpdateTimeArrayIndex) = m_clsParameterSetData(bytSetNumber).datLastUpdated
 
         Return (m_varParameterSetReport)
 
@@ -262,13 +262,13 @@ Partial Public Class LaserData
         'FLCM card is installed.
         If bytCardNumber > 1 Then bytCardNumber = 1
         'Copy the FLCC version information into the FLCC versions Report Variable
-        m_varFLCCControlCardReport(0) = m_FLCC_Hardware_Rev(bytCardNumber)
-        m_varFLCCControlCardReport(1) = m_FLCC_DSP_Software(bytCardNumber).strVersion
-        m_varFLCCControlCardReport(2) = m_FLCC_FPGA_Software(bytCardNumber).strVersion
-        m_varFLCCControlCardReport(3) = m_FLCC_InterlockPLD1_Software(bytCardNumber).strVersion
-        m_varFLCCControlCardReport(4) = m_FLCC_InterlockPLD2_Software(bytCardNumber).strVersion
-        m_varFLCCControlCardReport(5) = m_FLCC_DecodePLD_Software(bytCardNumber).strVersion
-        m_varFLCCControlCardReport(6) = m_FLCC_FlashMemory(bytCardNumber).strVersion
+        m_varFLCCControlCardReport(FLCONST2.LaserConstants.FLCCControlCardReportArrayIndexes.FLCCHardwareRevArrayIndex) = m_FLCC_Hardware_Rev(bytCardNumber)
+        m_varFLCCControlCardReport(FLCONST2.LaserConstants.FLCCControlCardReportArrayIndexes.FLCCDSPSoftwareArrayIndex) = m_FLCC_DSP_Software(bytCardNumber).strVersion
+        m_varFLCCControlCardReport(FLCONST2.LaserConstants.FLCCControlCardReportArrayIndexes.FLCCFPGASoftwareArrayIndex) = m_FLCC_FPGA_Software(bytCardNumber).strVersion
+        m_varFLCCControlCardReport(FLCONST2.LaserConstants.FLCCControlCardReportArrayIndexes.FLCCInterlockPLD1SoftwareArrayIndex) = m_FLCC_InterlockPLD1_Software(bytCardNumber).strVersion
+        m_varFLCCControlCardReport(FLCONST2.LaserConstants.FLCCControlCardReportArrayIndexes.FLCCInterlockPLD2SoftwareArrayIndex) = m_FLCC_InterlockPLD2_Software(bytCardNumber).strVersion
+        m_varFLCCControlCardReport(FLCONST2.LaserConstants.FLCCControlCardReportArrayIndexes.FLCCDecodePLDSoftwareArrayIndex) = m_FLCC_DecodePLD_Software(bytCardNumber).strVersion
+        m_varFLCCControlCardReport(FLCONST2.LaserConstants.FLCCControlCardReportArrayIndexes.FLCCFlashMemoryDeviceArrayIndex) = m_FLCC_FlashMemory(bytCardNumber).strVersion
         'Return the report
         Return m_varFLCCControlCardReport
     End Function
@@ -286,8 +286,8 @@ Partial Public Class LaserData
         'FLCM card is installed.
         If bytCardNumber > 6 Then bytCardNumber = 1
         'Copy the FLCM version information into the FLCM versions Report Variable
-        m_varFLCMControlCardReport(0) = m_FLCM_Hardware_Rev(bytCardNumber)
-        m_varFLCMControlCardReport(1) = m_FLCM_PIC_Software(bytCardNumber).strVersion
+        m_varFLCMControlCardReport(FLCONST2.LaserConstants.FLCMControlCardReportArrayIndexes.FLCMHardwareRevArrayIndex) = m_FLCM_Hardware_Rev(bytCardNumber)
+        m_varFLCMControlCardReport(FLCONST2.LaserConstants.FLCMControlCardReportArrayIndexes.FLCMPICSoftwareArrayIndex) = m_FLCM_PIC_Software(bytCardNumber).strVersion
         'Return the report
         Return m_varFLCMControlCardReport
     End Function
@@ -303,8 +303,8 @@ Partial Public Class LaserData
         'laser module is installed.
         If bytCardNumber > 31 Then bytCardNumber = 1
         'Copy the MELRADEX Sw/HW version information into the versions message
-        m_varLaserModuleCardReport(0) = m_MELRADEX_SwVersion(bytCardNumber)
-        m_varLaserModuleCardReport(1) = m_MELRADEX_SerialNum(bytCardNumber)
+        m_varLaserModuleCardReport(FLCONST2.LaserConstants.LaserModuleReportArrayIndex.LaserModuleSwArrayIndex) = m_MELRADEX_SwVersion(bytCardNumber)
+        m_varLaserModuleCardReport(FLCONST2.LaserConstants.LaserModuleReportArrayIndex.LaserModuleHwArrayIndex) = m_MELRADEX_SerialNum(bytCardNumber)
         'Return the report
         Return m_varLaserModuleCardReport
     End Function
@@ -319,15 +319,15 @@ Partial Public Class LaserData
         'This function build the Communications Configuration Status Report
         'Comms Watchdog Variables
 
-        m_varCommunicationsConfigurationReport(0) = m_booSerialWatchdogEnabledState.varActual
-        m_varCommunicationsConfigurationReport(1) = m_bySerialWatchdogTimeoutPeriod.varActual
-        m_varCommunicationsConfigurationReport(2) = m_booTCPIPWatchdogEnabledState.varActual
-        m_varCommunicationsConfigurationReport(3) = m_byTCPIPWatchdogTimeoutPeriod.varActual
-        m_varCommunicationsConfigurationReport(4) = m_intTCPIPAddressMode.varActual
-        m_varCommunicationsConfigurationReport(5) = m_strTCPIPFixedModeAddress.varActual
-        m_varCommunicationsConfigurationReport(6) = m_strTCPIPSubnetMask.varActual
-        m_varCommunicationsConfigurationReport(7) = m_strTCPIPDefaultGateway.varActual
-        m_varCommunicationsConfigurationReport(8) = m_intTCPIPHostPortAddress1.varActual
+        m_varCommunicationsConfigurationReport(FLCONST2.LaserConstants.CommsConfigReportArrayIndexes.SerialWatchdogEnabledStateArrayIndex) = m_booSerialWatchdogEnabledState.varActual
+        m_varCommunicationsConfigurationReport(FLCONST2.LaserConstants.CommsConfigReportArrayIndexes.SerialWatchdogTimeoutPeriodArrayIndex) = m_bySerialWatchdogTimeoutPeriod.varActual
+        m_varCommunicationsConfigurationReport(FLCONST2.LaserConstants.CommsConfigReportArrayIndexes.TCPIPWatchdogEnabledStateArrayIndex) = m_booTCPIPWatchdogEnabledState.varActual
+        m_varCommunicationsConfigurationReport(FLCONST2.LaserConstants.CommsConfigReportArrayIndexes.TCPIPWatchdogTimeoutPeriodArrayIndex) = m_byTCPIPWatchdogTimeoutPeriod.varActual
+        m_varCommunicationsConfigurationReport(FLCONST2.LaserConstants.CommsConfigReportArrayIndexes.TCPIPAddressModeArrayIndex) = m_intTCPIPAddressMode.varActual
+        m_varCommunicationsConfigurationReport(FLCONST2.LaserConstants.CommsConfigReportArrayIndexes.TCPIPFixedModeAddressArrayIndex) = m_strTCPIPFixedModeAddress.varActual
+        m_varCommunicationsConfigurationReport(FLCONST2.LaserConstants.CommsConfigReportArrayIndexes.TCPIPSubnetMaskArrayIndex) = m_strTCPIPSubnetMask.varActual
+        m_varCommunicationsConfigurationReport(FLCONST2.LaserConstants.CommsConfigReportArrayIndexes.TCPIPDefaultGatewayArrayIndex) = m_strTCPIPDefaultGateway.varActual
+        m_varCommunicationsConfigurationReport(FLCONST2.LaserConstants.CommsConfigReportArrayIndexes.TCPIPHostPortAddress1ArrayIndex) = m_intTCPIPHostPortAddress1.varActual
         'Return the report
         Return m_varCommunicationsConfigurationReport
     End Function

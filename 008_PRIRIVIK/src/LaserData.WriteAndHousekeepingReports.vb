@@ -131,33 +131,33 @@ Partial Public Class LaserData
         ' Slots are fixed positions and are assigned out of order on purpose. Every slot from 0
         ' through 26 is filled on each call, so adding a value means choosing a new index, not
         ' appending a line.
-        m_varConfigurationReport(0) = m_strLaserName
-        m_varConfigurationReport(1) = m_byLaserStyle
-        m_varConfigurationReport(2) = m_strSerialNumber
-        m_varConfigurationReport(3) = m_strMACAddress
-        m_varConfigurationReport(4) = m_lonMaxOutputPower
-        m_varConfigurationReport(7) = m_sinMaxDiodeCurrent
-        m_varConfigurationReport(13) = m_sinAbsMaxDiodeCurrent
-        m_varConfigurationReport(10) = m_sinInitialMaxDiodeCurrent
-        m_varConfigurationReport(14) = m_sinMaxModulatorCurrent
-        m_varConfigurationReport(5) = m_intOutputPowerHeadroom
-        m_varConfigurationReport(6) = m_sinOutputThreshold
-        m_varConfigurationReport(11) = m_sinInitialDiodeCalibrationGraphGradient
-        m_varConfigurationReport(12) = m_sinInitialDiodeCalibrationGraphYAxisIntercept
-        m_varConfigurationReport(8) = m_sinCurrentDiodeCalibrationGraphGradient
-        m_varConfigurationReport(9) = m_sinCurrentDiodeCalibrationGraphYAxisIntercept
-        m_varConfigurationReport(15) = m_intNumberOfModulators
-        m_varConfigurationReport(16) = m_vhpConfiguration
-        m_varConfigurationReport(17) = m_intBuildConfiguration
-        m_varConfigurationReport(18) = m_booWaterCooled
-        m_varConfigurationReport(19) = m_booFibrePierceEnabled
-        m_varConfigurationReport(20) = m_sinFibrePierceScaleFactor
-        m_varConfigurationReport(21) = m_sfCaseTemperatureHiAlarmLimit
-        m_varConfigurationReport(22) = m_sfCaseTemperatureHiWarningLimit
-        m_varConfigurationReport(23) = m_sfSpareTemperatureHiAlarmLimit
-        m_varConfigurationReport(24) = m_sfSpareTemperatureHiWarningLimit
-        m_varConfigurationReport(25) = m_booPointingDiodeFitted
-        m_varConfigurationReport(26) = m_booFanFitted
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.LaserNameArrayIndex) = m_strLaserName
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.LaserStyleArrayIndex) = m_byLaserStyle
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.SerialNumberArrayIndex) = m_strSerialNumber
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.MACAddressArrayIndex) = m_strMACAddress
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.MaxOutputPowerArrayIndex) = m_lonMaxOutputPower
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.CurrentMaxDiodeCurrentArrayIndex) = m_sinMaxDiodeCurrent
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.AbsoluteMaxDiodeCurrentArrayIndex) = m_sinAbsMaxDiodeCurrent
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.InitialMaxDiodeCurrentArrayIndex) = m_sinInitialMaxDiodeCurrent
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.MaxModulatorCurrentArrayIndex) = m_sinMaxModulatorCurrent
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.OutputPowerHeadroomArrayIndex) = m_intOutputPowerHeadroom
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.OutputThresholdArrayIndex) = m_sinOutputThreshold
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.InitialDiodeCalibrationGraphGradientArrayIndex) = m_sinInitialDiodeCalibrationGraphGradient
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.InitialDiodeCalibrationGraphYAxisInterceptArrayIndex) = m_sinInitialDiodeCalibrationGraphYAxisIntercept
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.CurrentDiodeCalibrationGraphGradientArrayIndex) = m_sinCurrentDiodeCalibrationGraphGradient
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.CurrentDiodeCalibrationGraphYAxisInterceptArrayIndex) = m_sinCurrentDiodeCalibrationGraphYAxisIntercept
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.NumberOfModulatorsArrayIndex) = m_intNumberOfModulators
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.vhpConfigurationArrayIndex) = m_vhpConfiguration
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.BuildConfigurationArrayIndex) = m_intBuildConfiguration
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.WaterCooledArrayIndex) = m_booWaterCooled
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.FibrePierceEnabledArrayIndex) = m_booFibrePierceEnabled
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.FibrePierceScaleFactorArrayIndex) = m_sinFibrePierceScaleFactor
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.HiCaseTempAlarmArrayIndex) = m_sfCaseTemperatureHiAlarmLimit
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.HiCaseTempWarningArrayIndex) = m_sfCaseTemperatureHiWarningLimit
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.SpareTempAlarmArrayIndex) = m_sfSpareTemperatureHiAlarmLimit
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.SpareTempWarningArrayIndex) = m_sfSpareTemperatureHiWarningLimit
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.PointingDiodeFittedArrayIndex) = m_booPointingDiodeFitted
+        m_varConfigurationReport(FLCONST2.LaserConstants.ConfigurationReportArrayIndexes.FanFittedArrayIndex) = m_booFanFitted
 
         ' Every call refills the same member report before returning it.
         Return m_varConfigurationReport
@@ -168,10 +168,10 @@ Partial Public Class LaserData
 
         ' Slots 0 to 3 are a fixed header, and slot 3 carries the segment count that the reader
         ' needs to find the per-segment times.
-        m_varRunTimersReport(0) = m_douSystemOnTime
-        m_varRunTimersReport(1) = m_douLaserOnTime
-        m_varRunTimersReport(2) = m_sinDiodeOnTimeSegmentResolution
-        m_varRunTimersReport(3) = m_intDiodeOnTimeSegmentCount
+        m_varRunTimersReport(FLCONST2.LaserConstants.RunTimersReportArrayIndexes.SystemOnTimeArrayIndex) = m_douSystemOnTime
+        m_varRunTimersReport(FLCONST2.LaserConstants.RunTimersReportArrayIndexes.LaserOnTimeArrayIndex) = m_douLaserOnTime
+        m_varRunTimersReport(FLCONST2.LaserConstants.RunTimersReportArrayIndexes.DiodeOnTimeSegmentResolutionArrayIndex) = m_sinDiodeOnTimeSegmentResolution
+        m_varRunTimersReport(FLCONST2.LaserConstants.RunTimersReportArrayIndexes.DiodeOnTimeSegmentCountArrayIndex) = m_intDiodeOnTimeSegmentCount
         ' Segment n goes to slot 3+n, so a count of 5 fills slots 4 through 8. A count of zero or
         ' less writes only the header, and slots past 3+count are not written by this call.
         For intDiodeOnTimeSegment = 1 To m_intDiodeOnTimeSegmentCount
@@ -183,20 +183,20 @@ Partial Public Class LaserData
     Public Function ReadProcessMonitoringConfig(ByRef bytLaserNetworkIDNumber As Byte)
         ' Fixed order: the detect threshold goes in slot 0, the sample time in slot 1 and the
         ' timeout period in slot 2.
-        m_varProcessMonitoringConfigReport(0) = m_RedPower_PierceDetectThresh
-        m_varProcessMonitoringConfigReport(1) = m_RedPower_PierceSampleTime
-        m_varProcessMonitoringConfigReport(2) = m_RedPower_PierceTimeoutPeriod
+        m_varProcessMonitoringConfigReport(FLCONST2.LaserConstants.ProcessMonitoringConfigReportArrayIndexes.PierceDetectThreshold) = m_RedPower_PierceDetectThresh
+        m_varProcessMonitoringConfigReport(FLCONST2.LaserConstants.ProcessMonitoringConfigReportArrayIndexes.PierceSampleTime) = m_RedPower_PierceSampleTime
+        m_varProcessMonitoringConfigReport(FLCONST2.LaserConstants.ProcessMonitoringConfigReportArrayIndexes.PierceTimeout) = m_RedPower_PierceTimeoutPeriod
         Return m_varProcessMonitoringConfigReport
     End Function
 
     Public Function ReadAdvancedLaserMode(ByRef bytLaserNetworkIDNumber As Byte)
         ' Fixed order for slots 0 to 4. The simmer level and its stored copy go in separate slots,
         ' 3 and 4.
-        m_varAdvancedLaserModeReport(0) = m_LowPowerModeEnabled
-        m_varAdvancedLaserModeReport(1) = m_LowPowerModeModuleIds
-        m_varAdvancedLaserModeReport(2) = m_TempCompEnabled
-        m_varAdvancedLaserModeReport(3) = m_SimmerLevel
-        m_varAdvancedLaserModeReport(4) = m_SimmerLevelMem
+        m_varAdvancedLaserModeReport(FLCONST2.LaserConstants.AdvancedLaserModeReportArrayIndexes.LowPowerModeEnabled) = m_LowPowerModeEnabled
+        m_varAdvancedLaserModeReport(FLCONST2.LaserConstants.AdvancedLaserModeReportArrayIndexes.LowPowerModeModuleIds) = m_LowPowerModeModuleIds
+        m_varAdvancedLaserModeReport(FLCONST2.LaserConstants.AdvancedLaserModeReportArrayIndexes.TempCompEnabled) = m_TempCompEnabled
+        m_varAdvancedLaserModeReport(FLCONST2.LaserConstants.AdvancedLaserModeReportArrayIndexes.SimmerLevel) = m_SimmerLevel
+        m_varAdvancedLaserModeReport(FLCONST2.LaserConstants.AdvancedLaserModeReportArrayIndexes.SimmerLevelMem) = m_SimmerLevelMem
         Return m_varAdvancedLaserModeReport
     End Function
 
@@ -242,8 +242,8 @@ Partial Public Class LaserData
     Public Function ReadMachineInterfaceIOReport(ByRef bytLaserNetworkIDNumber As Byte)
         ' Slot 0 holds the input byte and slot 1 the output byte. Both are passed through as they
         ' are, without splitting them into bits.
-        m_varMachineInterfaceIOReport(0) = m_bytMachineInterfaceInputs
-        m_varMachineInterfaceIOReport(1) = m_bytMachineInterfaceOutputs
+        m_varMachineInterfaceIOReport(FLCONST2.LaserConstants.MachineInterfaceIOStatusReportIndexes.Inputs) = m_bytMachineInterfaceInputs
+        m_varMachineInterfaceIOReport(FLCONST2.LaserConstants.MachineInterfaceIOStatusReportIndexes.Outputs) = m_bytMachineInterfaceOutputs
         Return m_varMachineInterfaceIOReport
     End Function
 

@@ -33,9 +33,9 @@ Partial Friend Class frmSerialComms
         'Handler for the event when a laser communications port connection error occurred; the error code is passed on as a notification
         m_booPortConnectionErrorReceived = True
         m_bytPortConnectionError = byErrorCode
-        If byErrorCode = 10 Then
+        If byErrorCode = FLCONST2.LaserConstants.ConnectionErrorCode.ModuleNotResponding Then
             Call DoNotify(LaserEvent.NotifyEvents.neCommunicationsError, m_bytLaserNetworkIDNumber, m_bytPortConnectionError, "Module not responding")
-        ElseIf byErrorCode = 11 Then
+        ElseIf byErrorCode = FLCONST2.LaserConstants.ConnectionErrorCode.NoNetworkAdapterFound Then
             Call DoNotify(LaserEvent.NotifyEvents.neCommunicationsError, m_bytLaserNetworkIDNumber, m_bytPortConnectionError, "No network adapter found for selected IP address")
             ' Code 11 clears the received flag again after notifying, unlike code 10. Any other
             ' code only records the flag and the code, with no notification.

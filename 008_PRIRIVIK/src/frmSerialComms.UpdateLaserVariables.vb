@@ -328,15 +328,15 @@ Partial Friend Class frmSerialComms
             ' becomes ProcessCycleMode. Any other mode value therefore reads back as
             ' ProcessCycleMode once the delay expires.
             If g_LaserData.intProcessingMode.varDemand = FLCONST2.LaserConstants.ProcessingMode.ParameterIncycleMode Then
-                LaserMsgs.SetProcessingMode(0)
+                LaserMsgs.SetProcessingMode(FLCONST2.LaserConstants.ProcessingMode.ParameterIncycleMode)
             Else
-                LaserMsgs.SetProcessingMode(1)
+                LaserMsgs.SetProcessingMode(FLCONST2.LaserConstants.ProcessingMode.ProcessCycleMode)
             End If
             g_LaserData.intProcessingMode.varActual = g_LaserData.intProcessingMode.varDemand
             g_LaserData.intProcessingMode.intUpdateDelay = 5
         End If
         If g_LaserData.intProcessingMode.intUpdateDelay = 0 Then
-            If LaserStatus.ProcessingMode.varValue = 0 Then
+            If LaserStatus.ProcessingMode.varValue = FLCONST2.LaserConstants.ProcessingMode.ParameterIncycleMode Then
                 g_LaserData.intProcessingMode.varActual = FLCONST2.LaserConstants.ProcessingMode.ParameterIncycleMode
             Else
                 g_LaserData.intProcessingMode.varActual = FLCONST2.LaserConstants.ProcessingMode.ProcessCycleMode
