@@ -8,14 +8,14 @@ Partial Friend Class frmSerialComms
     ''' neither Nothing nor an array.
     ''' </summary>
     Private Sub CallByNameEx(ByRef Obj As Object, ByRef ProcName$, ByRef CallType As CallType, Optional ByRef vArgsArray As Object = Nothing)
-        Dim TLI As Object, ExportObj As Object, FileSizeLimited As Integer
+        Dim TLI As Object, ExportObj As Object, dispId As Integer
 
         TLI = CreateObject("TLI.TLIApplication")
-        ' FileSizeLimited holds the member's dispatch ID. It is looked up once and used by
+        ' dispId holds the member's dispatch ID. It is looked up once and used by
         ' whichever invoke runs.
-        FileSizeLimited = CType(TLI.InvokeID(Obj, ProcName), Integer)
+        dispId = CType(TLI.InvokeID(Obj, ProcName), Integer)
         If IsNothing(vArgsArray) Then
-            ExportObj = CType(TLI.InvokeHook(Obj, FileSizeLimited, CallType), Object)
+            ExportObj = TLI.InvokeHook(Obj, dispId, CallType)
         End If
 
         If IsArray(vArgsArray) Then
@@ -26,7 +26,7 @@ Partial Friend Class frmSerialComms
                 ' Copies the arguments last-first, so {a, b, c} is passed as {c, b, a}.
                 vArgsArray2(Index) = vArgsArray(MaxIndex - Index)
             Next Index
-            ExportObj = CType(TLI.InvokeHookArray(Obj, FileSizeLimited, CallType, vArgsArray2), Object)
+            ExportObj = TLI.InvokeHookArray(Obj, dispId, CallType, vArgsArray2)
         End If
     End Sub
     Private Sub FLSCTL2DLL_LaserConnectionError(ByRef byErrorCode As Byte) Handles FLSCTL2DLL.LaserConnectionError

@@ -394,16 +394,16 @@ Partial Friend Class frmSerialComms
         End If
         If g_LaserData.booProcessCycleActiveState.intUpdateDelay = 0 Then
             If LaserStatus.ProcessCycleActiveState.varValue = FLCONST2.LaserConstants.OnOffStates.ON_STATE Then
-                g_LaserData.booProcessCycleActiveState.varActual = CType(FLCONST2.LaserConstants.OnOffStates.ON_STATE, FLCONST2.LaserConstants.OnOffStates)
+                g_LaserData.booProcessCycleActiveState.varActual = FLCONST2.LaserConstants.OnOffStates.ON_STATE
             Else
-                g_LaserData.booProcessCycleActiveState.varActual = CType(FLCONST2.LaserConstants.OnOffStates.OFF_STATE, FLCONST2.LaserConstants.OnOffStates)
+                g_LaserData.booProcessCycleActiveState.varActual = FLCONST2.LaserConstants.OnOffStates.OFF_STATE
             End If
             g_LaserData.booProcessCycleActiveState.varDemand = g_LaserData.booProcessCycleActiveState.varActual
         End If
         If g_LaserData.booProcessCycleWaitState.varActual <> g_LaserData.booProcessCycleWaitState.varDemand Then
             ' PCWSLow is sent only on an ON to OFF change. A change from OFF to ON updates
             ' varActual and the delay but sends nothing to the laser.
-            If (g_LaserData.booProcessCycleWaitState.varActual = CType(FLCONST2.LaserConstants.OnOffStates.ON_STATE, FLCONST2.LaserConstants.OnOffStates)) And (g_LaserData.booProcessCycleWaitState.varDemand = CType(FLCONST2.LaserConstants.OnOffStates.OFF_STATE, FLCONST2.LaserConstants.OnOffStates)) Then
+            If (g_LaserData.booProcessCycleWaitState.varActual = FLCONST2.LaserConstants.OnOffStates.ON_STATE) And (g_LaserData.booProcessCycleWaitState.varDemand = FLCONST2.LaserConstants.OnOffStates.OFF_STATE) Then
                 'we have been told that the PCWS switch has gone off by the comms layer keep the laser and this software in sync!
                 LaserMsgs.ControlProcessCycle(FLCONST2.LaserConstants.ProcessCycleControlStates.PCWSLow)
             End If
@@ -412,9 +412,9 @@ Partial Friend Class frmSerialComms
         End If
         If g_LaserData.booProcessCycleWaitState.intUpdateDelay = 0 Then
             If LaserStatus.ProcessCycleWaitState.varValue = FLCONST2.LaserConstants.OnOffStates.ON_STATE Then
-                g_LaserData.booProcessCycleWaitState.varActual = CType(FLCONST2.LaserConstants.OnOffStates.ON_STATE, FLCONST2.LaserConstants.OnOffStates)
+                g_LaserData.booProcessCycleWaitState.varActual = FLCONST2.LaserConstants.OnOffStates.ON_STATE
             Else
-                g_LaserData.booProcessCycleWaitState.varActual = CType(FLCONST2.LaserConstants.OnOffStates.OFF_STATE, FLCONST2.LaserConstants.OnOffStates)
+                g_LaserData.booProcessCycleWaitState.varActual = FLCONST2.LaserConstants.OnOffStates.OFF_STATE
             End If
             g_LaserData.booProcessCycleWaitState.varDemand = g_LaserData.booProcessCycleWaitState.varActual
         End If
