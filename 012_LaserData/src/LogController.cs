@@ -166,9 +166,9 @@ namespace LaserData
             if (ioresult.ioresult != IOResult.success)
             {
                 string msg = "";
-                foreach (string i in ioresult.Errors)
+                foreach (string error in ioresult.Errors)
                 {
-                    msg += i;
+                    msg += error;
                 }
                 errorList.Add(ioresult.ioresult.ToString() + " " + msg);
             }
@@ -254,9 +254,9 @@ namespace LaserData
         public void logErrors(string filePath)
         {
             string log = "";
-            foreach (string i in errorList)
+            foreach (string error in errorList)
             {
-                log += i + Environment.NewLine;
+                log += error + Environment.NewLine;
             }
             // Appends to the log file in the background, so errors raised while writing the log
             // land in errorList after this call returns.

@@ -16,7 +16,7 @@ namespace LaserSimulator
         /// </summary>
         byte logId = 0x01;
     
-        byte lastLog = 0x01;
+        byte logPointer = 0x01;
 
         byte laserStyle;
         /// <summary>
@@ -51,7 +51,7 @@ namespace LaserSimulator
         int fbrPierceScaleFactor;
         byte ptDiodeFitted;
         byte shFitted;
-        byte scEnabled;
+        byte scFitted;
         byte shCount;
         byte shRemoteState;
         byte shOpenState;
@@ -421,8 +421,8 @@ namespace LaserSimulator
         }
         public byte LogPointer
         {
-            get { return (lastLog); }
-            set { lastLog = value; }
+            get { return (logPointer); }
+            set { logPointer = value; }
         }
         public string LaserType
         {
@@ -531,8 +531,8 @@ namespace LaserSimulator
         }
         public byte SafetyCardsFitted
         {
-            get { return (scEnabled); }
-            set { scEnabled = value; }
+            get { return (scFitted); }
+            set { scFitted = value; }
         }
         public byte ShutterCount
         {

@@ -16,10 +16,10 @@ namespace LaserSimulator
         #endregion
         #region Main
 
-        public SimLaserConfig(string laserConfig, Laser laserDb)
+        public SimLaserConfig(string laserConfig, Laser laserState)
         {
             InitializeComponent();
-            laser = laserDb;
+            laser = laserState;
             laserConfigType = laserConfig;
             dgSimData.DataError += dgSimData_DataError;
             this.Visible = false;

@@ -33,9 +33,9 @@ namespace LaserSimulator
         DateTime lastTick = DateTime.Now;
         double systemSeconds, laserSeconds, diodeSeconds;
 
-        public SimulationLaserComms(Laser laserDb)
+        public SimulationLaserComms(Laser laserState)
         {
-            laser = laserDb;
+            laser = laserState;
         }
 
         public void SendCommand(byte[] framedCommand)
@@ -450,7 +450,7 @@ namespace LaserSimulator
                         else if (h0 == 2 && h2 == 6) laser.DiodeCalibrationGraphYAxisIntercept = (int)Get4(value, 0);
                         else if (h2 == 5) laser.CalibrationFactor = value;
                         else if (h2 == 6) laser.CalibrationOffset = value;
-                        else if (h2 == 13) laser.TemperaureCompensation = PulseToSimmer() ? value : value.Select(n => (byte)(n + SimmerBase())).ToArray();
+                        else if (h2 == 13) laser.TemperaureCompensation = KeepsPulseNumbers() ? value : value.Select(n => (byte)(n + SimmerBase())).ToArray();
                         else store["248," + h0 + "," + h1 + "," + h2] = value;
                         break;
                     }
@@ -746,7 +746,7 @@ namespace LaserSimulator
         /// (0-19) FiberView sends; earlier firmware keeps them as simmer levels in tenths, from
         /// 5.8 % (8.0 % on a "-006" laser) up.
         /// </summary>
-        bool PulseToSimmer()
+        bool KeepsPulseNumbers()
         {
             string version = laser.DspVersion ?? "";
             return string.CompareOrdinal(version.Substring(Math.Max(0, version.Length - 3)), "9A7") >= 0;

@@ -74,7 +74,7 @@ namespace MINETRO
             byTransmitData[i] = byChecksum[0];
             byTransmitData[i + 1] = byChecksum[1];
 
-            byTransmitString[0] = 0x7E; // Copy SOM into string(Start of Message "~"(7E))
+            byTransmitString[0] = (byte)Constants.FrameCharacter; // Copy SOM into string(Start of Message "~"(7E))
             iTransmitCount = 1;
             // Examine the string for characters that need to be altered
 
@@ -82,21 +82,21 @@ namespace MINETRO
             {
                 // Escaped bytes go out as 7D followed by the value minus 0x20: 7E becomes 7D 5E
                 // and 7D becomes 7D 5D.
-                if (byTransmitData[i] == 0x7E | byTransmitData[i] == 0x7D)
+                if (byTransmitData[i] == Constants.FrameCharacter | byTransmitData[i] == Constants.TransparencyCharacter)
                 {
                     // Then alter the string first
                     System.Array.Resize(ref byTransmitString, byTransmitString.Length + 1);
-                    byTransmitString[iTransmitCount] = 0x7D; // Put in sub of 5D(AD)
+                    byTransmitString[iTransmitCount] = (byte)Constants.TransparencyCharacter; // Put in sub of 5D(AD)
                     iTransmitCount = (short)(iTransmitCount + 1);
-                    if (byTransmitData[i] == 0x7E)
+                    if (byTransmitData[i] == Constants.FrameCharacter)
                     {
                         // if 5E character(AE)
-                        byTransmitString[iTransmitCount] = 0x5E;
+                        byTransmitString[iTransmitCount] = (byte)Constants.ReplacementFrameCharacter;
                     }
-                    else if (byTransmitData[i] == 0x7D)
+                    else if (byTransmitData[i] == Constants.TransparencyCharacter)
                     {
                         // if 5D character(AD)
-                        byTransmitString[iTransmitCount] = 0x5D;
+                        byTransmitString[iTransmitCount] = (byte)Constants.ReplacementTransparencyCharacter;
                     }
                 }
                 else
@@ -107,7 +107,7 @@ namespace MINETRO
             }
             // End marker. Data bytes never equal 7E after escaping, so this is the only 7E after
             // the start.
-            byTransmitString[iTransmitCount] = 0x7E;
+            byTransmitString[iTransmitCount] = (byte)Constants.FrameCharacter;
             return byTransmitString;
         }
 
@@ -125,7 +125,7 @@ namespace MINETRO
             short j = 0;
             // Temporary array for extracting useful characters from the incoming data,
             // minus two to account for the delineators at each end of the message.
-            System.Collections.Generic.List <byte> byTempArr = new System.Collections.Generic.List<byte>(byDataIn.Length - 2);
+            System.Collections.Generic.List <byte> byUnescaped = new System.Collections.Generic.List<byte>(byDataIn.Length - 2);
 
             // Index 0 and the last index are the markers and are never copied.
             i = 1;
@@ -133,21 +133,21 @@ namespace MINETRO
             while (i <= byDataIn.Length - 2)
             {
                 // 7D pairs with the next byte. Adding 0x20 restores it, so 5E gives 7E.
-                if (byDataIn[i] == 0x7D)
+                if (byDataIn[i] == Constants.TransparencyCharacter)
                 {
                     i = (short)(i + 1);
-                    byTempArr.Add(byDataIn[i]);
+                    byUnescaped.Add(byDataIn[i]);
                     // j equals the list count here, so this adjusts the byte just added.
-                    byTempArr[j] += 0x20;
+                    byUnescaped[j] += 0x20;
                 }
                 else
                 {
-                    byTempArr.Add(byDataIn[i]);
+                    byUnescaped.Add(byDataIn[i]);
                 }
                 i = (short)(i + 1);
                 j = (short)(j + 1);
             }
-            return byTempArr;
+            return byUnescaped;
         }
 
         #endregion

@@ -179,10 +179,10 @@ namespace MINETRO
         #endregion
 
         #region MINETRO - Serial port configuration
-        void InitialiseSerialPort(string portNumber, int baudRate)
+        void InitialiseSerialPort(string portName, int baudRate)
         {
             COMConnection = new SerialPort();
-            COMConnection.PortName = portNumber;
+            COMConnection.PortName = portName;
             COMConnection.BaudRate = baudRate;
             COMConnection.DataBits = 8;
             COMConnection.Parity = Parity.None; //no parity bit
@@ -203,11 +203,11 @@ namespace MINETRO
             catch (Exception ex)
             {
                 // The text comparison depends on the framework's English message wording.
-                if (ex.Message == "Access to the port '" + portNumber + "' is denied.")
+                if (ex.Message == "Access to the port '" + portName + "' is denied.")
                 {
                     // The port number is taken from the name after "COM", so "COM12" gives 12; a
                     // name that is not "COM" plus a number up to 255 throws here.
-                    ClosePort(Convert.ToByte(portNumber.Replace("COM", "")));
+                    ClosePort(Convert.ToByte(portName.Replace("COM", "")));
                 }
                 // The original exception is rethrown so OpenPort and OpenSerialPort report the
                 // failure.
@@ -223,12 +223,12 @@ namespace MINETRO
         }
 
         #region Serial Port Search
-        bool OpenTempComPort(string s, int baudRate)
+        bool OpenTempComPort(string portName, int baudRate)
         {
             bool opened = false;
             // tempConnection is reused for every port, and each configure call adds another
             // DataReceived handler, so after n ports one byte event can raise the counter n times.
-            ConfigureTempConnection(s, baudRate);
+            ConfigureTempConnection(portName, baudRate);
 
             if (!tempConnection.IsOpen)
             {
@@ -237,7 +237,7 @@ namespace MINETRO
                     tempConnection.Open();
                     if (tempConnection.IsOpen)
                     {
-                        searchComPort = s;
+                        searchComPort = portName;
                         opened = true;
                     }
                 }
@@ -258,10 +258,10 @@ namespace MINETRO
             return opened;
         }
         
-        string OpenComPort(string s, int baudRate)
+        string OpenComPort(string portName, int baudRate)
         {
             string returnString = "";
-            ConfigureTempConnection(s, baudRate);
+            ConfigureTempConnection(portName, baudRate);
 
             if (!tempConnection.IsOpen)
             {
@@ -581,7 +581,7 @@ namespace MINETRO
             startOfMessageIndex = COMSDataReceived.IndexOf((byte)Constants.FrameCharacter, 0);
             if (startOfMessageIndex != -1)//Check there's a start frame in the received data
             {
-                endOfMessageIndex = COMSDataReceived.IndexOf((byte)Constants.FrameCharacter, (int)(startOfMessageIndex + 1));
+                endOfMessageIndex = COMSDataReceived.IndexOf((byte)Constants.FrameCharacter, startOfMessageIndex + 1);
                 // Two adjacent frame bytes mean the first is the end of an earlier frame and the
                 // second starts the next; dropping everything before the second realigns the
                 // buffer on a start byte.
@@ -608,7 +608,7 @@ namespace MINETRO
                 {
                     COMSDataReceived.RemoveRange(0, endOfMessageIndex);
                     startOfMessageIndex = 0;
-                    endOfMessageIndex = COMSDataReceived.IndexOf((byte)Constants.FrameCharacter, (int)(startOfMessageIndex + 1)); 
+                    endOfMessageIndex = COMSDataReceived.IndexOf((byte)Constants.FrameCharacter, startOfMessageIndex + 1); 
                 }
                 
                 if (endOfMessageIndex != -1)
@@ -994,18 +994,18 @@ namespace MINETRO
 
         string getEthernetLaserSearchResults()
         {
-            string temp = "";
+            string searchResults = "";
             foreach (EthernetControl etherControl in etherControls)
             {
                 if (etherControl != null)
                 {
                     if (etherControl.ipAddressAndLaserName != "")
                     {
-                        temp += etherControl.ipAddressAndLaserName;
+                        searchResults += etherControl.ipAddressAndLaserName;
                     }
                 }
             }
-            return temp;
+            return searchResults;
         }
 
         public bool EthernetPortState
@@ -1082,18 +1082,17 @@ namespace MINETRO
         {
             // Simulator replies arrive unframed; they are framed and then decoded again so they
             // pass through the same check as real traffic.
-            byte[] returnData = decodeData.BuildTransmitString(data, data.Length - 1);
+            byte[] frame = decodeData.BuildTransmitString(data, data.Length - 1);
 
             if (debugOut.Visible)
             {
-                OnPrintDebugOutString("Rx [", returnData, "] - Elapsed time = " + GetElapsedResponseTime() + "ms");
+                OnPrintDebugOutString("Rx [", frame, "] - Elapsed time = " + GetElapsedResponseTime() + "ms");
             }
 
-            List<byte> lstMessageData = decodeData.CheckMessageReceived(returnData);
+            List<byte> lstMessageData = decodeData.CheckMessageReceived(frame);
             // The checksum is dropped without being verified, and messagesReceived is not
             // incremented for simulated replies.
-            byte[] msgData = lstMessageData.GetRange(0, lstMessageData.Count - 2).ToArray();
-            OnLaserRxData(msgData);
+            OnLaserRxData(lstMessageData.GetRange(0, lstMessageData.Count - 2).ToArray());
         }
 
         public void CloseSimulationConnection()
@@ -1160,21 +1159,21 @@ namespace MINETRO
         {
             try
             {
-                byte[] byteArrayTemp = null;
-                byte[] returnData = null;
+                byte[] addressedCommand = null;
+                byte[] frame = null;
 
                 // The laser number is prepended, so the ID of the command is always at index 1 of
                 // this array.
-                byteArrayTemp = new byte[byTxData.Length + 1];
-                byteArrayTemp[0] = byLaserNumber;
+                addressedCommand = new byte[byTxData.Length + 1];
+                addressedCommand[0] = byLaserNumber;
                 for (int i = 0; i < byTxData.Length; i++)
                 {
-                    byteArrayTemp[i + 1] = byTxData[i];
+                    addressedCommand[i + 1] = byTxData[i];
                 }
 
                 // The length argument equals the total length minus one, matching the search
                 // callers that pass Length - 1.
-                returnData = decodeData.BuildTransmitString(byteArrayTemp, byTxData.Length);
+                frame = decodeData.BuildTransmitString(addressedCommand, byTxData.Length);
 
 
                 // The check uses the previous command's ID, so it judges whether that command's
@@ -1183,10 +1182,10 @@ namespace MINETRO
                 {
                     CheckForModuleResponse();
                 }
-                WriteData(returnData);
+                WriteData(frame);
                 // Recorded even if WriteData failed internally, since WriteData handles its own
                 // exceptions.
-                lastCommandSentId = byteArrayTemp[1];
+                lastCommandSentId = addressedCommand[1];
                 lastCommandSent = DateTime.Now;
             }
             catch (Exception)

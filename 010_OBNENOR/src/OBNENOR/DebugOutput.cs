@@ -18,7 +18,7 @@ namespace OBNENOR
             public string endStr;
         }
 
-        public delegate void del(string startString, byte[] data, string endString);
+        public delegate void DebugLineHandler(string startString, byte[] data, string endString);
 
         private static Boolean frmInitialised = false;
         private static Boolean pause = false;
@@ -315,19 +315,19 @@ namespace OBNENOR
             }
             else { tsPause.PerformClick();}
 
-            string[] txtString = txtOutput.Lines;
+            string[] lines = txtOutput.Lines;
 
             //insert csv seperators
-            for (int x = 1; x < txtString.GetUpperBound(0); x++)
+            for (int x = 1; x < lines.GetUpperBound(0); x++)
             {
                 // Only lines that start with 'T' get a comma at character 24, splitting the line
                 // into two CSV fields. A line shorter than 24 characters throws here, and an empty
                 // line throws when its first character is read. The first line and the last line
                 // are skipped by the loop bounds.
-                if (txtString[x][0] == 'T') {txtString[x] =  txtString[x].Insert(24, ",");}
+                if (lines[x][0] == 'T') {lines[x] =  lines[x].Insert(24, ",");}
             }
 
-            string txtToSave = String.Join(Environment.NewLine, txtString);
+            string txtToSave = String.Join(Environment.NewLine, lines);
 
             SaveToFile(txtToSave);
         }

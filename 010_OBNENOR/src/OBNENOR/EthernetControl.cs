@@ -111,7 +111,7 @@ namespace OBNENOR
                 }
 
                 // Report the port as active when a specific IP address is in use
-                if (laserIpAddress.ToString() != "255.255.255.255")
+                if (laserIpAddress.ToString() != IPAddress.Broadcast.ToString())
                 {
                     OnLaserStatus(1, true);
                 }
@@ -229,26 +229,26 @@ namespace OBNENOR
                 portState = false;
                 portInUse = -1;
                 
-                Boolean portStatus;
+                Boolean portTaken;
 
                 // Find ports already in use by this computer
                 IPGlobalProperties ipGlobalProperties = IPGlobalProperties.GetIPGlobalProperties();
 
-                IPEndPoint[] ipEndPoint = ipGlobalProperties.GetActiveUdpListeners();
+                IPEndPoint[] activeListeners = ipGlobalProperties.GetActiveUdpListeners();
 
                 // Check ports between 2500 & 65525
                 for (int x = 2500; x < 65525; x++)
                 {                    
-                    portStatus = false;
-                    foreach (IPEndPoint endPoint in ipEndPoint)
+                    portTaken = false;
+                    foreach (IPEndPoint endPoint in activeListeners)
                     {
                         if (endPoint.Port == x)
                         {
-                            portStatus = true;
+                            portTaken = true;
                         }
                     }
 
-                    if (!portStatus)
+                    if (!portTaken)
                     {
                         portInUse = x;
                         break;
@@ -322,9 +322,9 @@ namespace OBNENOR
                     { 
                         string LabelString = new string(Encoding.ASCII.GetChars(RxData, 26, 22));
                         string ID = new string(Encoding.ASCII.GetChars(RxData, 2, 6));
-                        byte[] dataString = new byte[6];
-                        Array.Copy(RxData, 8, dataString, 0, 6);
-                        string MacAdd = BitConverter.ToString(dataString);
+                        byte[] macBytes = new byte[6];
+                        Array.Copy(RxData, 8, macBytes, 0, 6);
+                        string MacAdd = BitConverter.ToString(macBytes);
                         // This branch does not check the reply length, so a reply shorter than 48
                         // bytes throws. The throw is caught below and the receive loop goes on.
                         ipAddressAndLaserName += (ID + " " + endPoint.ToString() + " " + MacAdd + " " + LabelString + " " + nicAddress + ";");
