@@ -230,11 +230,11 @@ Partial Public Class LaserData
     End Function
 
     Public Function ReadMachineInterfaceOutputFunctionReport(ByRef bytLaserNetworkIDNumber As Byte)
-        Dim intInputFunctionNumber As Short
+        Dim intOutputFunctionNumber As Short
         ' Same layout as the input report: slots 1 through 7 hold the actual output functions, and
         ' slot 0 is not written.
-        For intInputFunctionNumber = 1 To 7
-            m_varMachineInterfaceOutputFunctionReport(intInputFunctionNumber) = m_intMachineInterfaceOutputFunctions(intInputFunctionNumber).varActual
+        For intOutputFunctionNumber = 1 To 7
+            m_varMachineInterfaceOutputFunctionReport(intOutputFunctionNumber) = m_intMachineInterfaceOutputFunctions(intOutputFunctionNumber).varActual
         Next
         Return m_varMachineInterfaceOutputFunctionReport
     End Function

@@ -295,17 +295,17 @@ Partial Friend Class frmSerialComms
                     End If
                 Else
                     ' still waiting for result, but have we timeout
-                    Static intFailureReason As Short
-                    ' intFailureReason is Static, so the count survives between ticks and between
+                    Static intWaitTicks As Short
+                    ' intWaitTicks is Static, so the count survives between ticks and between
                     ' connection attempts. Passes that find no connection raise it from 0 to 6.
                     ' The seventh such pass reports failure reason 7 and restarts the count at
                     ' zero.
-                    If intFailureReason > 5 Then
-                        intFailureReason = 0
+                    If intWaitTicks > 5 Then
+                        intWaitTicks = 0
                         ' issue a notify event pass information which provides a reason; = 7
                         DoNotify(LaserEvent.NotifyEvents.neConnectionFailed, m_bytLaserNetworkIDNumber, 7, "")
                     Else
-                        intFailureReason = intFailureReason + 1
+                        intWaitTicks = intWaitTicks + 1
                     End If
                 End If
             Else
