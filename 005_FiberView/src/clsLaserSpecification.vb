@@ -15,7 +15,6 @@ Friend Class clsLaserSpecification
         hprFanSweep = 213
     End Enum
 
-    'See #23620
     Private m_byLaserStyle As Byte
     Private m_strSerialNumber As String
     ''' <summary>
@@ -86,11 +85,8 @@ Friend Class clsLaserSpecification
     ''' This flag does not depend on booTCPIPSupported. Both can be set in any combination.
     ''' </summary>
     Private m_booIPv6Supported As Boolean
-    'Implementation of change requested in the task# 12632
     Private m_booVariableBaudRatesSupported As Boolean
-    'Implementation of TCR #3
     Private m_booPowerInPercentage As Boolean
-    'Implementation of change requested in the task# 2479
     Private m_booLowPowerModeAvailable As Boolean
     Private m_booSimmerModeAvailable As Boolean
     ''' <summary>
@@ -102,7 +98,6 @@ Friend Class clsLaserSpecification
     Private m_booPsetPierceDetectAvailable As Boolean
     Private m_booControlLogsAvailable As Boolean
 
-    'See #23620
     Public Property byLaserStyle() As Byte
         Get
             Return m_byLaserStyle
@@ -385,7 +380,6 @@ Friend Class clsLaserSpecification
         End Set
     End Property
 
-    'Implementation of change requested in the task# 12632
     Public Property booVariableBaudRatesSupported() As Boolean
         Get
             booVariableBaudRatesSupported = m_booVariableBaudRatesSupported
@@ -395,7 +389,6 @@ Friend Class clsLaserSpecification
         End Set
     End Property
 
-    'Implementation of TCR #3
     Public Property booPowerInPercentage() As Boolean
         Get
             booPowerInPercentage = m_booPowerInPercentage
@@ -405,7 +398,6 @@ Friend Class clsLaserSpecification
         End Set
     End Property
 
-    'Implementation of change requested in the task# 2479
     Public Property booLowPowerModeAvailable() As Boolean
         Get
             booLowPowerModeAvailable = m_booLowPowerModeAvailable
