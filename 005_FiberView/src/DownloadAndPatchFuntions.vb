@@ -383,7 +383,7 @@ Public Class DownloadAndPatchFuntions
                         If downloadProcessTickCount = 500 Then
                             errorsFound = True
                             downloadProcess = "Complete"
-                            RaiseEvent DownloadStatusChanged("Verify did not complete...   memoryRead Count = " & CStr(listOfBytes.Count.ToString))
+                            RaiseEvent DownloadStatusChanged("Verify did not complete...   memoryRead Count = " & listOfBytes.Count.ToString)
                         End If
                     End If
                     downloadTmr.Start()

@@ -311,9 +311,9 @@ Partial Public Class FrmSoakAndCycle
                         For count As Byte = 0 To numberLines - 1
                             cycleDataGrid.Item(6, count).Value = CBool(fileLineStrings(index1).Trim)
                             cycleDataGrid.Item(1, count).Value = fileLineStrings(index1 + 1).Trim
-                            Dim theFollowingIsHardCoded = fileLineStrings(index1 + 2).Trim
+                            Dim cycleStepSetting = fileLineStrings(index1 + 2).Trim
                             ' "Ready" and "Standby" are both loaded as "Standby".
-                            cycleDataGrid.Item(2, count).Value = If(theFollowingIsHardCoded = "Ready" Or theFollowingIsHardCoded = "Standby", "Standby", theFollowingIsHardCoded)
+                            cycleDataGrid.Item(2, count).Value = If(cycleStepSetting = "Ready" Or cycleStepSetting = "Standby", "Standby", cycleStepSetting)
                             ' Blank numeric fields in columns 3 to 5 are loaded as "0".
                             cycleDataGrid.Item(3, count).Value = If(fileLineStrings(index1 + 3).Trim = "", "0", fileLineStrings(index1 + 3).Trim)
                             cycleDataGrid.Item(4, count).Value = If(fileLineStrings(index1 + 4).Trim = "", "0", fileLineStrings(index1 + 4).Trim)

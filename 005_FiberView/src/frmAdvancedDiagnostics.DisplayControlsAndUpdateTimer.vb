@@ -41,7 +41,7 @@ Partial Public Class frmAdvancedDiagnostics
                     trvAdvancedDiagnostics.Nodes("tv1LaserMod").Nodes("tv1LaserMod" & intModulatorNumber.ToString).Nodes.Add("tv1LaserModAnalogue", My.Resources.FiberViewResource.rs_Analogue)
                     trvAdvancedDiagnostics.Nodes("tv1LaserMod").Nodes("tv1LaserMod" & intModulatorNumber.ToString).Nodes.Add("tv1LaserModDigital", My.Resources.FiberViewResource.rs_Digital)
                     trvAdvancedDiagnostics.Nodes("tv1LaserMod").Nodes("tv1LaserMod" & intModulatorNumber.ToString).Nodes.Add("tv1LaserModEnable", My.Resources.FiberViewResource.rs_Enable)
-                ElseIf clsLaserSpec.byLaserStyle = 129 Then
+                ElseIf clsLaserSpec.byLaserStyle = modLaserDefs.LaserStyle.HPFL Then
                     trvAdvancedDiagnostics.Nodes("tv1LaserMod").Nodes("tv1LaserMod" & intModulatorNumber.ToString).Nodes.Add("tv1LaserModEnable", My.Resources.FiberViewResource.rs_Configuration)
                     trvAdvancedDiagnostics.Nodes("tv1LaserMod").Nodes("tv1LaserMod" & intModulatorNumber.ToString).Nodes.Add("tv1LaserModAnalogue", My.Resources.FiberViewResource.rs_Analogue)
                     trvAdvancedDiagnostics.Nodes("tv1LaserMod").Nodes("tv1LaserMod" & intModulatorNumber.ToString).Nodes.Add("tv1LaserModDigital", My.Resources.FiberViewResource.rs_Digital)
@@ -86,7 +86,7 @@ Partial Public Class frmAdvancedDiagnostics
             Or clsLaserSpec.byLaserStyle = 2 _
             Or clsLaserSpec.byLaserStyle = 0 _
             Or clsLaserSpec.byLaserStyle = 130 _
-            Or (clsLaserSpec.byLaserStyle = 129 And (clsLaserSpec.intBuildConfiguration = 0 Or clsLaserSpec.intBuildConfiguration = 3)) _
+            Or (clsLaserSpec.byLaserStyle = modLaserDefs.LaserStyle.HPFL And (clsLaserSpec.intBuildConfiguration = 0 Or clsLaserSpec.intBuildConfiguration = 3)) _
             Or frmStart.LaserServerConnection.LaserData.isFd88 _
             Or frmStart.LaserServerConnection.LaserData.byteShuttersEnabled = 0 Then
             'Then remove safety card nodes
@@ -144,7 +144,7 @@ Partial Public Class frmAdvancedDiagnostics
         'TreeNode props include Nodes() array which contains single treenodes
         'TreeNodeCollection splits it all up into objects - one of which is the Node.List.
 
-        If clsLaserSpec.byLaserStyle = 129 Then
+        If clsLaserSpec.byLaserStyle = modLaserDefs.LaserStyle.HPFL Then
             Dim byteShuttersEnabled As Byte = frmStart.LaserServerConnection.LaserData.byteShuttersEnabled
             Dim i As Integer
             For i = 1 To 4

@@ -425,7 +425,7 @@ Partial Public Class frmAdvancedDiagnostics
 
         ' Limits from the laser server are shown only for style 129 with build configuration 2. In
         ' every other case the limits come from the sin fields instead.
-        If clsLaserSpec.byLaserStyle = 129 Then
+        If clsLaserSpec.byLaserStyle = modLaserDefs.LaserStyle.HPFL Then
             If clsLaserSpec.intBuildConfiguration = 2 Then
                 If clsLaserSpec.booWaterCooled Then
                     ' The limits are read at index 1 every time, not at intSelectedModulator, so

@@ -32,7 +32,7 @@ Partial Public Class frmAdvancedDiagnostics
             Dim columnWidthValue As Integer = 140
             ' Style 129 needs more rows and wider columns for its three status sources. The same
             ' test picks the label layout further down, so both tests must stay in step.
-            If modLaserDefs.clsLaserSpec.byLaserStyle = 129 Then
+            If modLaserDefs.clsLaserSpec.byLaserStyle = modLaserDefs.LaserStyle.HPFL Then
                 rowCount = 21
                 columnWidth = 50
                 columnWidthValue = 145
@@ -91,7 +91,7 @@ Partial Public Class frmAdvancedDiagnostics
 
             ' Item takes (column, row). Labels go only in columns 0, 2 and 4; columns 1, 3 and 5
             ' stay blank here, beside each label.
-            If modLaserDefs.clsLaserSpec.byLaserStyle <> 129 Then
+            If modLaserDefs.clsLaserSpec.byLaserStyle <> modLaserDefs.LaserStyle.HPFL Then
                 ' Any statusNumber other than 1 or 2, including 0, falls through to the third
                 ' block.
                 If statusNumber = 1 Then

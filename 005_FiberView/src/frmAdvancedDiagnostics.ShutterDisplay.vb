@@ -285,7 +285,7 @@ Partial Public Class frmAdvancedDiagnostics
                 End If
 
             End If
-        ElseIf Not shutterControl.booShutterFitted And frmStart.LaserServerConnection.LaserData.byteShuttersEnabled <> 0 And clsLaserSpec.byLaserStyle = 129 Then
+        ElseIf Not shutterControl.booShutterFitted And frmStart.LaserServerConnection.LaserData.byteShuttersEnabled <> 0 And clsLaserSpec.byLaserStyle = modLaserDefs.LaserStyle.HPFL Then
             ' Style 129 uses a different 24-byte record and a fixed grid layout that does not
             ' depend on the selected tree node. Because it is an ElseIf, it never runs in the
             ' same call as the style 1 or 3 decode.

@@ -142,7 +142,7 @@ Partial Public Class frmAdvancedDiagnostics
                 Call PopulateSafetyCardGridView(1, False)
             Case "tv1SafetyCard"
                 ' The panel opens only for style 129 with build configuration 1 or 2.
-                If (clsLaserSpec.byLaserStyle = 129 And (clsLaserSpec.intBuildConfiguration = 2 Or clsLaserSpec.intBuildConfiguration = 1)) Then
+                If (clsLaserSpec.byLaserStyle = modLaserDefs.LaserStyle.HPFL And (clsLaserSpec.intBuildConfiguration = 2 Or clsLaserSpec.intBuildConfiguration = 1)) Then
                     Call HideAllPanels()
                     panSafetyCardDiagnostics.Visible = True
                 End If
@@ -190,7 +190,7 @@ Partial Public Class frmAdvancedDiagnostics
             Next
             ' Plot width is split evenly over the segments, for example 300 px over 10 segments
             ' gives 30 px bars.
-            Dim intDiodeBarWidth As Single = intDiodeGraphWidth / intDiodeOnTimeSegmentCount 'width of each bar 
+            Dim sinDiodeBarWidth As Single = intDiodeGraphWidth / intDiodeOnTimeSegmentCount 'width of each bar 
             Dim sinDiodeBarHPerSecond As Single
             ' When every run time is zero this avoids dividing by zero; the bars still get zero
             ' height. Otherwise a 200 px plot and a 400 s maximum give 0.5 px/s, so a 100 s
@@ -203,7 +203,7 @@ Partial Public Class frmAdvancedDiagnostics
                 ' The bar's top is the x axis, cintXTopMargin pixels above the bottom edge, minus
                 ' the scaled run time, so every bar stands on the axis. douDiodeOnTimes is
                 ' 1-based, hence intLoop + 1, and CByte limits the index to 255.
-                Dim diodeBarRect As Rectangle = New Rectangle(CInt(cintYMargin + (intLoop * intDiodeBarWidth)), CInt(picDiodeRunTimesHistogram.Height() - cintXTopMargin - (douDiodeOnTimes(CByte(intLoop + 1))) * sinDiodeBarHPerSecond), CInt(intDiodeBarWidth), CInt((douDiodeOnTimes(CByte(intLoop + 1))) * sinDiodeBarHPerSecond))
+                Dim diodeBarRect As Rectangle = New Rectangle(CInt(cintYMargin + (intLoop * sinDiodeBarWidth)), CInt(picDiodeRunTimesHistogram.Height() - cintXTopMargin - (douDiodeOnTimes(CByte(intLoop + 1))) * sinDiodeBarHPerSecond), CInt(sinDiodeBarWidth), CInt((douDiodeOnTimes(CByte(intLoop + 1))) * sinDiodeBarHPerSecond))
                 Dim SB As SolidBrush = New SolidBrush(RunTimesBarColour)
                 Dim P As Pen = New Pen(Color.Black, 0)
                 e.Graphics.FillRectangle(SB, diodeBarRect)
@@ -233,7 +233,7 @@ Partial Public Class frmAdvancedDiagnostics
                 Dim labText As String
                 ' Styles 129 and 130 label whole seconds; other styles use one-decimal scientific
                 ' notation.
-                If clsLaserSpec.byLaserStyle = 129 Or clsLaserSpec.byLaserStyle = 130 Then
+                If clsLaserSpec.byLaserStyle = modLaserDefs.LaserStyle.HPFL Or clsLaserSpec.byLaserStyle = 130 Then
                     labText = Format(douMaxRunTimeSum * (intLoop / cintNumYGridlines), "0") & "(s)"
                 Else : labText = Format(douMaxRunTimeSum * (intLoop / cintNumYGridlines), "0.#e+0")
                 End If
@@ -260,14 +260,14 @@ Partial Public Class frmAdvancedDiagnostics
             ' For styles 129 and 130, ticks sit on each bar's right edge, the labels read 10, 20,
             ' 30 and so on, and "% 0" marks the origin. Other styles tick each bar's centre and
             ' number the bars 1, 2, 3 and so on.
-            If clsLaserSpec.byLaserStyle = 129 Or clsLaserSpec.byLaserStyle = 130 Then
-                xLabelStart = New Point(CInt(cintYMargin + intDiodeBarWidth), xAxisStart.Y)
-                xTickStart = New Point(CInt(cintYMargin + intDiodeBarWidth), xAxisStart.Y + cintMultClabStringToClab)
+            If clsLaserSpec.byLaserStyle = modLaserDefs.LaserStyle.HPFL Or clsLaserSpec.byLaserStyle = 130 Then
+                xLabelStart = New Point(CInt(cintYMargin + sinDiodeBarWidth), xAxisStart.Y)
+                xTickStart = New Point(CInt(cintYMargin + sinDiodeBarWidth), xAxisStart.Y + cintMultClabStringToClab)
                 e.Graphics.DrawString("% 0", xFontUsed, Brushes.Black, CType(xAxisStart.X - MeasureString("% ", xFontUsed), Single), CType(xTickStart.Y, Single))
                 barMultiple = 10
             Else
-                xLabelStart = New Point(CInt(cintYMargin + intDiodeBarWidth / 2), xAxisStart.Y)
-                xTickStart = New Point(CInt(cintYMargin + intDiodeBarWidth / 2), xAxisStart.Y + cintMultClabStringToClab)
+                xLabelStart = New Point(CInt(cintYMargin + sinDiodeBarWidth / 2), xAxisStart.Y)
+                xTickStart = New Point(CInt(cintYMargin + sinDiodeBarWidth / 2), xAxisStart.Y + cintMultClabStringToClab)
                 barMultiple = 1
             End If
             e.Graphics.DrawLine(pen, xAxisStart, xAxisEnd)
@@ -275,8 +275,8 @@ Partial Public Class frmAdvancedDiagnostics
                 e.Graphics.DrawLine(pen, xLabelStart, xTickStart)
                 ' Half the label width is subtracted so each number is centred on its tick.
                 e.Graphics.DrawString((intLoop * barMultiple).ToString(), xFontUsed, Brushes.Black, CType(xLabelStart.X - (MeasureString((intLoop * barMultiple).ToString(), xFontUsed) / 2), Single), CType(xTickStart.Y, Single))
-                xLabelStart.X = CInt(xLabelStart.X + intDiodeBarWidth)
-                xTickStart.X = CInt(xTickStart.X + intDiodeBarWidth)
+                xLabelStart.X = CInt(xLabelStart.X + sinDiodeBarWidth)
+                xTickStart.X = CInt(xTickStart.X + sinDiodeBarWidth)
             Next
 
             'Label code

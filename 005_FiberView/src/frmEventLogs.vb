@@ -177,7 +177,6 @@ Public Class frmEventLogs
                 dataBuilder.Clear()
                 dataBuilder.Append(My.Resources.FiberViewResource.rs_ID & "," & My.Resources.FiberViewResource.rs_DateTime & "," & My.Resources.FiberViewResource.rs_EntryType & "," & My.Resources.FiberViewResource.rs_laser_status & "," & My.Resources.FiberViewResource.rs_AnalogueValue)
                 dataBuilder.AppendLine()
-                Dim temp As StringBuilder
                 For i As Integer = 0 To dgLogs.Rows.Count - 1
                     dataBuilder.Append(dgLogs.Rows(i).Cells(0).Value)
                     dataBuilder.Append(",")
@@ -190,9 +189,7 @@ Public Class frmEventLogs
                     dataBuilder.Append(dgLogs.Rows(i).Cells(4).Value)
                     dataBuilder.AppendLine()
                 Next
-                temp = New StringBuilder
-                temp = dataBuilder
-                laserDataWriter.WriteTextToFile(saveFileDlg.FileName, temp.ToString, False)
+                laserDataWriter.WriteTextToFile(saveFileDlg.FileName, dataBuilder.ToString, False)
             Catch Exception As Exception
                 ' Only the file-in-use error is reported; any other failure ends the save with no
                 ' message.

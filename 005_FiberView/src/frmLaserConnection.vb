@@ -98,7 +98,7 @@ Public Class frmLaserConnection
         ' DisplayVariableCommunicationsParameters rely on this order.
         cboTCPIPWatchdog.Items.Insert(0, My.Resources.FiberViewResource.rs_frmLaserConnection_Enabled)
         cboTCPIPWatchdog.Items.Insert(1, My.Resources.FiberViewResource.rs_frmLaserConnection_Disabled)
-        cboTCPIPWatchdog.SelectedIndex = 0
+        cboTCPIPWatchdog.SelectedIndex = LaserWatchdogStatus.Enabled
 
         'Populate Watchdog settings with valid values...
 
@@ -175,18 +175,18 @@ Public Class frmLaserConnection
             ' and TCP/IP. RS232 needs only watchdog support, and the Ethernet configuration is
             ' read in every case.
             If clsLaserSpec.booCommunicationsWatchdogsSupported = True And clsLaserSpec.booTCPIPSupported = True Then
-                frmStart.AddSchedulerTask("ReadInterfaceConfiguration," + Format(CType(FLCONST2.LaserConstants.SerialInterfaceChannel.Ethernet1, FLCONST2.LaserConstants.SerialInterfaceChannel), "") + "," + "1")
+                frmStart.AddSchedulerTask("ReadInterfaceConfiguration," + Format(FLCONST2.LaserConstants.SerialInterfaceChannel.Ethernet1, "") + "," + "1")
             End If
             If clsLaserSpec.booCommunicationsWatchdogsSupported = True Then
-                frmStart.AddSchedulerTask("ReadInterfaceConfiguration," + Format(CType(FLCONST2.LaserConstants.SerialInterfaceChannel.RS232, FLCONST2.LaserConstants.SerialInterfaceChannel), "") + "," + "1")
+                frmStart.AddSchedulerTask("ReadInterfaceConfiguration," + Format(FLCONST2.LaserConstants.SerialInterfaceChannel.RS232, "") + "," + "1")
             End If
             frmStart.AddSchedulerTask("ReadEthernetConfiguration")
         Else
             If clsLaserSpec.booCommunicationsWatchdogsSupported = True And clsLaserSpec.booTCPIPSupported = True Then
-                frmStart.ExecuteSingleCommunicationsTask("ReadInterfaceConfiguration," + Format(CType(FLCONST2.LaserConstants.SerialInterfaceChannel.Ethernet1, FLCONST2.LaserConstants.SerialInterfaceChannel), "") + "," + "1")
+                frmStart.ExecuteSingleCommunicationsTask("ReadInterfaceConfiguration," + Format(FLCONST2.LaserConstants.SerialInterfaceChannel.Ethernet1, "") + "," + "1")
             End If
             If clsLaserSpec.booCommunicationsWatchdogsSupported = True Then
-                frmStart.ExecuteSingleCommunicationsTask("ReadInterfaceConfiguration," + Format(CType(FLCONST2.LaserConstants.SerialInterfaceChannel.RS232, FLCONST2.LaserConstants.SerialInterfaceChannel), "") + "," + "1")
+                frmStart.ExecuteSingleCommunicationsTask("ReadInterfaceConfiguration," + Format(FLCONST2.LaserConstants.SerialInterfaceChannel.RS232, "") + "," + "1")
             End If
             frmStart.ExecuteSingleCommunicationsTask("ReadEthernetConfiguration")
         End If
@@ -305,9 +305,9 @@ Public Class frmLaserConnection
             ' booFormLoaded is False here, so the change handlers these assignments fire send
             ' nothing back to the laser.
             If booTCPIPWatchdogEnabledState = True Then
-                cboTCPIPWatchdog.SelectedIndex = 0
+                cboTCPIPWatchdog.SelectedIndex = LaserWatchdogStatus.Enabled
             Else
-                cboTCPIPWatchdog.SelectedIndex = 1
+                cboTCPIPWatchdog.SelectedIndex = LaserWatchdogStatus.Disabled
             End If
 
             If CType(byTCPIPWatchdogTimeoutPeriod, Decimal) >= nudTCPIPWatchdogTimeoutPeriod.Minimum And CType(byTCPIPWatchdogTimeoutPeriod, Decimal) <= nudTCPIPWatchdogTimeoutPeriod.Maximum Then
@@ -333,9 +333,9 @@ Public Class frmLaserConnection
             End If
 
             If booRS232WatchdogEnabledState = True Then
-                cboRS232Watchdog.SelectedIndex = 0
+                cboRS232Watchdog.SelectedIndex = LaserWatchdogStatus.Enabled
             Else
-                cboRS232Watchdog.SelectedIndex = 1
+                cboRS232Watchdog.SelectedIndex = LaserWatchdogStatus.Disabled
             End If
 
             If CType(byRS232WatchdogTimeoutPeriod, Decimal) >= nudRS232WatchdogTimeoutPeriod.Minimum And CType(byRS232WatchdogTimeoutPeriod, Decimal) <= nudRS232WatchdogTimeoutPeriod.Maximum Then
@@ -414,21 +414,21 @@ Public Class frmLaserConnection
             Case FLCONST2.LaserConstants.SerialInterfaceChannel.RS232
                 ' The 1 to 30 range keeps this byte conversion from overflowing.
                 byRS232WatchdogTimeoutPeriod = Convert.ToByte(nudRS232WatchdogTimeoutPeriod.Value)
-                If cboRS232Watchdog.SelectedIndex = 0 Then
+                If cboRS232Watchdog.SelectedIndex = LaserWatchdogStatus.Enabled Then
                     booRS232WatchdogEnabledState = True
-                    frmStart.ExecuteSingleCommunicationsTask("SetInterfaceConfiguration," + Format(CType(byChannel, FLCONST2.LaserConstants.SerialInterfaceChannel), "") + "," + "1" + "," + Format(CType(FLCONST2.LaserConstants.FeatureStatus.wEnabled, FLCONST2.LaserConstants.FeatureStatus), "") + "," + Format(nudRS232WatchdogTimeoutPeriod.Value, ""))
+                    frmStart.ExecuteSingleCommunicationsTask("SetInterfaceConfiguration," + Format(byChannel, "") + "," + "1" + "," + Format(FLCONST2.LaserConstants.FeatureStatus.wEnabled, "") + "," + Format(nudRS232WatchdogTimeoutPeriod.Value, ""))
                 Else
                     booRS232WatchdogEnabledState = False
-                    frmStart.ExecuteSingleCommunicationsTask("SetInterfaceConfiguration," + Format(CType(byChannel, FLCONST2.LaserConstants.SerialInterfaceChannel), "") + "," + "1" + "," + Format(CType(FLCONST2.LaserConstants.FeatureStatus.wDisabled, FLCONST2.LaserConstants.FeatureStatus), "") + "," + Format(nudRS232WatchdogTimeoutPeriod.Value, ""))
+                    frmStart.ExecuteSingleCommunicationsTask("SetInterfaceConfiguration," + Format(byChannel, "") + "," + "1" + "," + Format(FLCONST2.LaserConstants.FeatureStatus.wDisabled, "") + "," + Format(nudRS232WatchdogTimeoutPeriod.Value, ""))
                 End If
             Case FLCONST2.LaserConstants.SerialInterfaceChannel.Ethernet1
                 byTCPIPWatchdogTimeoutPeriod = Convert.ToByte(nudTCPIPWatchdogTimeoutPeriod.Value)
-                If cboTCPIPWatchdog.SelectedIndex = 0 Then
+                If cboTCPIPWatchdog.SelectedIndex = LaserWatchdogStatus.Enabled Then
                     booTCPIPWatchdogEnabledState = True
-                    frmStart.ExecuteSingleCommunicationsTask("SetInterfaceConfiguration," + Format(CType(byChannel, FLCONST2.LaserConstants.SerialInterfaceChannel), "") + "," + "1" + "," + Format(CType(FLCONST2.LaserConstants.FeatureStatus.wEnabled, FLCONST2.LaserConstants.FeatureStatus), "") + "," + Format(nudTCPIPWatchdogTimeoutPeriod.Value, ""))
+                    frmStart.ExecuteSingleCommunicationsTask("SetInterfaceConfiguration," + Format(byChannel, "") + "," + "1" + "," + Format(FLCONST2.LaserConstants.FeatureStatus.wEnabled, "") + "," + Format(nudTCPIPWatchdogTimeoutPeriod.Value, ""))
                 Else
                     booTCPIPWatchdogEnabledState = False
-                    frmStart.ExecuteSingleCommunicationsTask("SetInterfaceConfiguration," + Format(CType(byChannel, FLCONST2.LaserConstants.SerialInterfaceChannel), "") + "," + "1" + "," + Format(CType(FLCONST2.LaserConstants.FeatureStatus.wDisabled, FLCONST2.LaserConstants.FeatureStatus), "") + "," + Format(nudTCPIPWatchdogTimeoutPeriod.Value, ""))
+                    frmStart.ExecuteSingleCommunicationsTask("SetInterfaceConfiguration," + Format(byChannel, "") + "," + "1" + "," + Format(FLCONST2.LaserConstants.FeatureStatus.wDisabled, "") + "," + Format(nudTCPIPWatchdogTimeoutPeriod.Value, ""))
                 End If
         End Select
 

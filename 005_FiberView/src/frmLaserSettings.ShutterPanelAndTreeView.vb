@@ -64,7 +64,7 @@ Partial Public Class frmLaserSettings
                     btnUpdateSetPoint.Enabled = False
                     lblCurrentSolenoidState.Text = rs_Updating_value & "..."
                     If booGUILoading Then
-                        intIntialSolenoidSetPoint = douSolenoidSetState
+                        douInitialSolenoidSetPoint = douSolenoidSetState
                         booInitialSolenoidState = solenoidState
                         selectedSolenoidState = solenoidState
                         ' Readings outside 18 to 28 °C leave the spinner at its current value.
@@ -388,8 +388,8 @@ Partial Public Class frmLaserSettings
             ' The set point is stored in degrees, so it is multiplied back to tenths, for example
             ' 23.5 becomes 235. Parameter 2 is the set point and parameter 1 is open/closed,
             ' matching the Close and Update buttons.
-            frmStart.LaserServerConnection.LaserData.intSolenoidSetPoint.varDemand = intIntialSolenoidSetPoint * 10
-            frmStart.ExecuteSingleCommunicationsTask("SetSolenoidState,2,1," + Format(intIntialSolenoidSetPoint * 10, ""))
+            frmStart.LaserServerConnection.LaserData.intSolenoidSetPoint.varDemand = douInitialSolenoidSetPoint * 10
+            frmStart.ExecuteSingleCommunicationsTask("SetSolenoidState,2,1," + Format(douInitialSolenoidSetPoint * 10, ""))
             frmStart.LaserServerConnection.LaserData.booSolenoidState.varDemand = Convert.ToInt32(booInitialSolenoidState)
             frmStart.ExecuteSingleCommunicationsTask("SetSolenoidState,1,1," + Format(Convert.ToInt32(booInitialSolenoidState), ""))
         End If

@@ -54,7 +54,7 @@ Partial Public Class frmLaserSettings
     ' Declare a variable to record the last update time of the solenoid down case.
 
     ' Read from the laser and used to set the text box.
-    Private intIntialSolenoidSetPoint As Double
+    Private douInitialSolenoidSetPoint As Double
     ''' <summary>
     ''' This field starts as False, so an unread initial state looks the same as a closed one.
     ''' </summary>

@@ -172,7 +172,7 @@ Public Class frmLaserStatus
         ' Static locals keep the last logged codes between ticks, so an alarm or event is written
         ' once and not again until its code changes.
         Static strOldAlarmNumber As String
-        Static strOldEventNumber As Short
+        Static shoOldEventNumber As Short
 
         If Not booHistoryFrozen Then
 
@@ -249,9 +249,9 @@ Public Class frmLaserStatus
 
             If Not (booEventReportingDisabled) Then
                 'check events
-                If (shoEventNum <> 0) And (shoEventNum <> strOldEventNumber) Then
+                If (shoEventNum <> 0) And (shoEventNum <> shoOldEventNumber) Then
                     ' Same once-per-code rule as alarms; an event number of 0 is never logged.
-                    strOldEventNumber = shoEventNum
+                    shoOldEventNumber = shoEventNum
 
                     rtbAlarmHistory.SelectionStart = rtbAlarmHistory.Text.Length
                     rtbAlarmHistory.SelectionColor = System.Drawing.SystemColors.WindowText
@@ -261,7 +261,7 @@ Public Class frmLaserStatus
                 ElseIf shoAlarmNum = "" Then
 
                     'The alarm is now clear so reset the old alarm code so that if the alarm reoccurs later the alarm will be displayed
-                    strOldEventNumber = shoEventNum
+                    shoOldEventNumber = shoEventNum
 
                 End If
             End If

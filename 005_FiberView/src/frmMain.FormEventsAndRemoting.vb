@@ -608,7 +608,7 @@ Partial Public Class frmMain
         shutterControl.booShutterFitted = frmStart.LaserServerConnection.LaserData.boolShuttersFitted
 
         If shutterControl.booShutterFitted Then
-            byShutterStates = CByte(frmStart.LaserServerConnection.LaserData.byteShuttersOpen)
+            byShutterStates = frmStart.LaserServerConnection.LaserData.byteShuttersOpen
             If byShutterStates And 30 Then
                 shutterControl.boolShutterOpen = True
                 For i As Integer = 0 To shutterControl.numberOfShutters - 1
@@ -620,7 +620,7 @@ Partial Public Class frmMain
                 shutterControl.boolShutterOpen = False
             End If
 
-            byShutterStates = CByte(frmStart.LaserServerConnection.LaserData.byteShuttersEnabled)
+            byShutterStates = frmStart.LaserServerConnection.LaserData.byteShuttersEnabled
 
             If byShutterStates And 30 Then
                 For i As Integer = 0 To shutterControl.numberOfShutters - 1
@@ -646,7 +646,7 @@ Partial Public Class frmMain
             End If
 
 
-            byShutterStates = CByte(frmStart.LaserServerConnection.LaserData.byteShuttersToRemote)
+            byShutterStates = frmStart.LaserServerConnection.LaserData.byteShuttersToRemote
 
             If byShutterStates And 30 Then
                 For i As Integer = 0 To shutterControl.numberOfShutters - 1
@@ -703,16 +703,16 @@ Partial Public Class frmMain
         Dim intLimit1 As Short
         intLimit1 = 300
         'State Transition
-        ax = ax + 1
-        If booLaserON = booLaserON And booLaserInStandby = booLaserInStandby And ax > 2 Then
+        shoStateTransitionTicks = shoStateTransitionTicks + 1
+        If booLaserON = booLaserON And booLaserInStandby = booLaserInStandby And shoStateTransitionTicks > 2 Then
             tmrStateTransition.Enabled = False
-            ax = 0
-        ElseIf ax = intLimit1 Then
+            shoStateTransitionTicks = 0
+        ElseIf shoStateTransitionTicks = intLimit1 Then
             frmStart.LaserServerConnection.LaserData.booLaserInStandby.varDemand = False
             frmStart.LaserServerConnection.LaserData.booLaserOn.varDemand = False
             frmStart.LaserServerConnection.LaserData.booLaserOff.varDemand = True
             tmrStateTransition.Enabled = False
-            ax = 0
+            shoStateTransitionTicks = 0
         End If
 
     End Sub

@@ -3,7 +3,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Ticks tmrStateTransition has run since it was started for a laser state change.
     ''' </summary>
-    Private ax As Short
+    Private shoStateTransitionTicks As Short
 
     ''' <summary>
     ''' The access level and data display last ticked in the menus. The level starts outside every

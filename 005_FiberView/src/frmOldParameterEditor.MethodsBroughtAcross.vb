@@ -283,7 +283,7 @@ Partial Public Class frmOldParameterEditor
 #Region " Parameter Set File Handling Brought Across "
 
     Private Sub SaveProductParameterSet()
-        Dim foo As New Scripting.FileSystemObject
+        Dim fso As New Scripting.FileSystemObject
         Dim intDialogResult As DialogResult
         Dim intFileNumber As Integer
 
@@ -305,8 +305,8 @@ Partial Public Class frmOldParameterEditor
                                 MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
-            foo = CreateObject("Scripting.FileSystemObject")
-            If foo.FileExists(SaveFileDialog1.FileName) = True Then
+            fso = CreateObject("Scripting.FileSystemObject")
+            If fso.FileExists(SaveFileDialog1.FileName) = True Then
                 intDialogResult = MessageBox.Show(My.Resources.FiberViewResource.rs_frmOldParameterEditor_Product_parameter_set_ & System.IO.Path.GetFileNameWithoutExtension(SaveFileDialog1.FileName).ToString _
                                & My.Resources.FiberViewResource.rs_frmOldParameterEditor__already_exists__OK_to_overwrite__, My.Resources.FiberViewResource.rs_frmOldParameterEditor_Confirm_Overwrite, _
                                 MessageBoxButtons.YesNo, MessageBoxIcon.Question)
@@ -341,7 +341,7 @@ Partial Public Class frmOldParameterEditor
                 'Write laser parameter data to file.
                 SaveProductParameterSetFile(SaveFileDialog1.FileName, clsParameterSetData(clsActiveSet.objActual), Me)
             End If
-            foo = Nothing
+            fso = Nothing
         End If
     End Sub
 

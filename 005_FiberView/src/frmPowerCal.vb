@@ -296,8 +296,7 @@ Public Class frmPowerCal
                         tmrState.Enabled = True
                     ElseIf tmrState.Tag = "BEGIN CALIBRATION" Then
                         lblCalStatus.Text = "CALIBRATING LASER OUTPUT POWER"
-                        Dim sendString2 As String = "ReadProtectedVariableZoneParameter,1,1,5"
-                        frmStart.ExecuteSingleCommunicationsTask(sendString2)
+                        frmStart.ExecuteSingleCommunicationsTask("ReadProtectedVariableZoneParameter,1,1,5")
                         tmrState.Tag = "READ FACTOR"
                         tmrState.Interval = 1000
                         tmrState.Enabled = True
@@ -320,7 +319,7 @@ Public Class frmPowerCal
                             Dim valArray(2) As Byte
                             valArray(0) = CByte(val)
                             Dim int0 As Integer = valArray(0)
-                            Dim valInc = CInt(int0 * 256)
+                            Dim valInc = int0 * 256
                             valArray(1) = CByte(calInc - valInc)
                             'Assign byte to variable
                             sendString = "SetProtectedVariableZoneParameter,1,2,3,4,1,1,5,0,0," & valArray(0).ToString & "," & valArray(1).ToString

@@ -408,12 +408,12 @@ Public Class frmProcessCycleWizard
     End Sub
 
     Private Sub btnSelectFileSaveLocation_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSelectFileSaveLocation.Click
-        Dim tmpFile As New FileSystemObject
+        Dim fso As New FileSystemObject
         ' The folder is created before InitialDirectory points at it.
-        If tmpFile.FolderExists(strApplicationFileFolder & "\ProcessCycles") = False Then
+        If fso.FolderExists(strApplicationFileFolder & "\ProcessCycles") = False Then
             MkDir(strApplicationFileFolder & "\ProcessCycles")
         End If
-        tmpFile = Nothing
+        fso = Nothing
 
         Me.SaveFileDialog1.Title = FiberViewResource.rs_frmProcessCycleWizard_Process_Cycle_Save_Location
         Me.SaveFileDialog1.FileName = ""

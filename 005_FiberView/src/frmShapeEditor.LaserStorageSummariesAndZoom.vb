@@ -95,7 +95,7 @@ Partial Public Class frmShapeEditor
 
             'Update information displayed about the shape being edited
             Me.labEditing.Text = rs_frmShapeEditor_Editing__Laser_File___
-            Me.labEditingVal.Text = CType(dlgTmp.cboUserShape.Text, String)
+            Me.labEditingVal.Text = dlgTmp.cboUserShape.Text
 
             'Unset the user action flag
             booFormActionsPending = False
@@ -128,7 +128,7 @@ Partial Public Class frmShapeEditor
             tmrLoadLibraryShape.Enabled = True
 
             Me.labEditing.Text = rs_frmShapeEditor_Editing__Laser_File___
-            Me.labEditingVal.Text = CType(dlgTmp.cboUserShape.Text, String)
+            Me.labEditingVal.Text = dlgTmp.cboUserShape.Text
             ' The name is taken from the copy already held in LaserData.
             Me.txtProductIDVal.Text = frmStart.LaserServerConnection.LaserData.clsLibraryShape(bytRequiredLibraryShapeNumber).ShapeName.varActual.ToString
         End If

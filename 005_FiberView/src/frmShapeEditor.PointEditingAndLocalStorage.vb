@@ -148,7 +148,7 @@ Partial Public Class frmShapeEditor
     Private Sub CalculateAxisLengthsAndScaling()
 
         intYAxisLength = picCanvas.Height - (cBaseMargin + cTopMargin)
-        sinPixelsPerPercent = intYAxisLength / CSng(sinYAxisPower)  'Page 4.2.3
+        sinPixelsPerPercent = intYAxisLength / sinYAxisPower  'Page 4.2.3
         intXAxisLength = picCanvas.Width - cRightMargin - cLeftMargin
         sinPixelsPerUnitDuration = intXAxisLength / sinXAxisDuration
 
@@ -230,7 +230,7 @@ Partial Public Class frmShapeEditor
             ShowCurrentlySelectedDataPoint(colDataPoints.Count - 1)
             SaveUndoInformation()
         Else
-            RequiredDataPoint = New objDataPoint(New Point(cLeftMargin, RequiredPulseLocation.Y), True, ConvertXCanvasLocationToDurationValue(CInt(cLeftMargin)), ConvertYCanvasLocationToPowerValue(RequiredPulseLocation.Y), False)
+            RequiredDataPoint = New objDataPoint(New Point(cLeftMargin, RequiredPulseLocation.Y), True, ConvertXCanvasLocationToDurationValue(cLeftMargin), ConvertYCanvasLocationToPowerValue(RequiredPulseLocation.Y), False)
             colDataPoints.Add(RequiredDataPoint)
             RequiredDataPoint = New objDataPoint(RequiredPulseLocation, True, ConvertXCanvasLocationToDurationValue(RequiredPulseLocation.X), ConvertYCanvasLocationToPowerValue(RequiredPulseLocation.Y), False)
             colDataPoints.Add(RequiredDataPoint)

@@ -738,7 +738,7 @@ Partial Public Class frmStart
                     ' mode, and a connected laser's demand is left as it is.
                     If booPowerUpInLastState = False Then
                         'Read the Laser Control Type system status Demands
-                        LaserServerConnection.LaserData.booRemoteControlOn.varDemand = CType(booPowerUpInRemote, Boolean)
+                        LaserServerConnection.LaserData.booRemoteControlOn.varDemand = booPowerUpInRemote
                     Else
                         If booSimulatorOn = True Then
                             LaserServerConnection.LaserData.booRemoteControlOn.varDemand = booLastSimulationControlMode
@@ -761,7 +761,7 @@ Partial Public Class frmStart
 
                 If booPowerUpInLastState = False Then
                     'Read the Laser Control Type system status Demands
-                    LaserServerConnection.LaserData.booRemoteControlOn.varDemand = CType(booPowerUpInRemote, Boolean)
+                    LaserServerConnection.LaserData.booRemoteControlOn.varDemand = booPowerUpInRemote
                 Else
                     If booSimulatorOn = True Then
                         LaserServerConnection.LaserData.booRemoteControlOn.varDemand = booLastSimulationControlMode
@@ -786,7 +786,7 @@ Partial Public Class frmStart
 
                 If booPowerUpInLastState = False Then
                     'Read the Laser Control Type system status Demands
-                    LaserServerConnection.LaserData.booRemoteControlOn.varDemand = CType(booPowerUpInRemote, Boolean)
+                    LaserServerConnection.LaserData.booRemoteControlOn.varDemand = booPowerUpInRemote
                 Else
                     If booSimulatorOn = True Then
                         LaserServerConnection.LaserData.booRemoteControlOn.varDemand = booLastSimulationControlMode
@@ -826,7 +826,7 @@ Partial Public Class frmStart
 
                     If booPowerUpInLastState = False Then
                         'Read the Laser Control Type system status Demands
-                        LaserServerConnection.LaserData.booRemoteControlOn.varDemand = CType(booPowerUpInRemote, Boolean)
+                        LaserServerConnection.LaserData.booRemoteControlOn.varDemand = booPowerUpInRemote
                     Else
                         If booSimulatorOn = True Then
                             LaserServerConnection.LaserData.booRemoteControlOn.varDemand = booLastSimulationControlMode

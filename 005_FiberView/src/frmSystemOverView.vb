@@ -216,13 +216,13 @@ Public Class frmSystemOverView
         ElseIf clsLaserSpec.byLaserStyle = 129 Then
             ' Style 129 builds other than 2 and 3 use the same shared readings as the default
             ' branch.
-            CaseTemperatureGraph.Value = CSng(sinCaseTemperature)
+            CaseTemperatureGraph.Value = sinCaseTemperature
             labCaseTemperatureVal.Text = Format(sinCaseTemperature, "0.0") & " " & My.Resources.FiberViewResource.rs_DegreesCSymbol
 
-            SpareTemperatureGraph.Value = CSng(sinSpareTemperature)
+            SpareTemperatureGraph.Value = sinSpareTemperature
             labSpareTemperatureVal.Text = Format(sinSpareTemperature, "0.0") & " " & My.Resources.FiberViewResource.rs_DegreesCSymbol
 
-            CMSTemperatureGraph.Value = CSng(sinCMSTemperature)
+            CMSTemperatureGraph.Value = sinCMSTemperature
             labCMSTemperatureVal.Text = Format(sinCMSTemperature, "0.0") & " " & My.Resources.FiberViewResource.rs_DegreesCSymbol
         ElseIf clsLaserSpec.byLaserStyle = 130 Then
             CaseTemperatureGraph.Value = frmStart.LaserServerConnection.LaserData.Optics1Temp
@@ -237,13 +237,13 @@ Public Class frmSystemOverView
             temp4Graph.Value = frmStart.LaserServerConnection.LaserData.AmbientTemp
             labTemp4Val.Text = Format(frmStart.LaserServerConnection.LaserData.AmbientTemp, "0.0") & My.Resources.FiberViewResource.rs_DegreesCSymbol
         Else
-            CaseTemperatureGraph.Value = CSng(sinCaseTemperature)
+            CaseTemperatureGraph.Value = sinCaseTemperature
             labCaseTemperatureVal.Text = Format(sinCaseTemperature, "0.0") & " " & My.Resources.FiberViewResource.rs_DegreesCSymbol
 
-            SpareTemperatureGraph.Value = CSng(sinSpareTemperature)
+            SpareTemperatureGraph.Value = sinSpareTemperature
             labSpareTemperatureVal.Text = Format(sinSpareTemperature, "0.0") & " " & My.Resources.FiberViewResource.rs_DegreesCSymbol
 
-            CMSTemperatureGraph.Value = CSng(sinCMSTemperature)
+            CMSTemperatureGraph.Value = sinCMSTemperature
             labCMSTemperatureVal.Text = Format(sinCMSTemperature, "0.0") & " " & My.Resources.FiberViewResource.rs_DegreesCSymbol
 
         End If

@@ -522,23 +522,23 @@ Err_ConvertSecondsToDaysHoursAndMinutes:
         Dim aConcatenatedWarningsList As String = ""
 
         For i = 1 To shoNumberOfWarnings
-            Dim intWarningNum = shoWarningNumbers(i).ToString
+            Dim strWarningNum = shoWarningNumbers(i).ToString
 
-            ' And does not short-circuit, so intWarningNum(0) is read for every laser style; this
+            ' And does not short-circuit, so strWarningNum(0) is read for every laser style; this
             ' empty check keeps that index valid.
-            If intWarningNum = "" Then
+            If strWarningNum = "" Then
                 ' DO NOT ADD
             Else
-                If clsLaserSpec.byLaserStyle = 129 And (intWarningNum(0) = "8" Or intWarningNum(0) = "9") Then
+                If clsLaserSpec.byLaserStyle = 129 And (strWarningNum(0) = "8" Or strWarningNum(0) = "9") Then
                     'Gets laser id code from string
-                    Dim laserId = GetLaserModuleIdFromString(intWarningNum(0) & intWarningNum(1))
+                    Dim laserId = GetLaserModuleIdFromString(strWarningNum(0) & strWarningNum(1))
                     'Always replaces the laser id from warning 80x, 90x series to 81x 
-                    intWarningNum = "81" & intWarningNum(2) & intWarningNum(3)
+                    strWarningNum = "81" & strWarningNum(2) & strWarningNum(3)
                     ' For style 129, codes beginning with 8 or 9 carry a module id in their first
                     ' two characters. Example: "8A23" gives module "10" and is looked up as
                     ' "8123". Such codes must have at least four characters, because characters 2
                     ' and 3 are read.
-                    Dim warningText = GetWarningText(intWarningNum)
+                    Dim warningText = GetWarningText(strWarningNum)
                     'Replaces the default laser id(i.e 1) text from warning text with laser id text by user readable format
                     warningText = ReplaceFirst(warningText, "1", laserId)
                     'Stores the warning text which is being displayed on the systemsettingsview.xaml screen
@@ -579,21 +579,21 @@ Err_ConvertSecondsToDaysHoursAndMinutes:
 
         If warningCode <> "" Then
 
-            Dim intWarningNum = warningCode
+            Dim strWarningNum = warningCode
 
-            If clsLaserSpec.byLaserStyle = 129 And (intWarningNum(0) = "8" Or intWarningNum(0) = "9") Then
+            If clsLaserSpec.byLaserStyle = 129 And (strWarningNum(0) = "8" Or strWarningNum(0) = "9") Then
 
                 'Gets laser id code from string
-                Dim laserId = GetLaserModuleIdFromString(intWarningNum(0) & intWarningNum(1))
+                Dim laserId = GetLaserModuleIdFromString(strWarningNum(0) & strWarningNum(1))
                 'Always replaces the laser id from warning 80x, 90x series to 81x 
-                intWarningNum = "81" & intWarningNum(2) & intWarningNum(3)
-                warningText = GetWarningText(intWarningNum)
+                strWarningNum = "81" & strWarningNum(2) & strWarningNum(3)
+                warningText = GetWarningText(strWarningNum)
                 'Replaces the default laser id(i.e 1) text from warning text with laser id text by user readable format
                 warningText = ReplaceFirst(warningText, "1", laserId)
 
             Else
 
-                warningText = GetWarningText(intWarningNum)
+                warningText = GetWarningText(strWarningNum)
 
             End If
 
@@ -604,24 +604,24 @@ Err_ConvertSecondsToDaysHoursAndMinutes:
 
     Public Function BuildAlarmStatusString() As String
         Dim strAlarmStatus As String = ""
-        Dim intAlarmNum As String = shoAlarmNum
+        Dim strAlarmNum As String = shoAlarmNum
 
-        If clsLaserSpec.byLaserStyle = 129 And (intAlarmNum(0) = "8" Or intAlarmNum(0) = "9") Then
+        If clsLaserSpec.byLaserStyle = 129 And (strAlarmNum(0) = "8" Or strAlarmNum(0) = "9") Then
 
             'Gets laser id code from string
-            Dim laserId = GetLaserModuleIdFromString(intAlarmNum(0) & intAlarmNum(1))
+            Dim laserId = GetLaserModuleIdFromString(strAlarmNum(0) & strAlarmNum(1))
             'Always replaces the laser id from warning 80x, 90x series to 81x 
-            intAlarmNum = "81" & intAlarmNum(2) & intAlarmNum(3)
-            Dim alarmText = GetAlarmText(intAlarmNum)
+            strAlarmNum = "81" & strAlarmNum(2) & strAlarmNum(3)
+            Dim alarmText = GetAlarmText(strAlarmNum)
             'Replaces the default laser id(i.e 1) text from warning text with laser id text by user readable format
             alarmText = ReplaceFirst(alarmText, "1", laserId)
             strAlarmStatus = shoAlarmNum & " - " & alarmText
 
-        ElseIf clsLaserSpec.byLaserStyle = 129 And intAlarmNum(0) = "7" Then
+        ElseIf clsLaserSpec.byLaserStyle = 129 And strAlarmNum(0) = "7" Then
 
             ' For style 129, codes beginning with 7 are looked up with "71" in place of their
             ' first two characters. The displayed number stays unchanged.
-            strAlarmStatus = shoAlarmNum & " - " & GetAlarmText("71" & intAlarmNum(2) & intAlarmNum(3))
+            strAlarmStatus = shoAlarmNum & " - " & GetAlarmText("71" & strAlarmNum(2) & strAlarmNum(3))
         Else
             strAlarmStatus = shoAlarmNum & " - " & GetAlarmText(shoAlarmNum)
         End If
@@ -651,20 +651,20 @@ Err_ConvertSecondsToDaysHoursAndMinutes:
         'Gets the alarm text by passing the alarm code from the laser
 
         Dim alarmText As String = ""
-        Dim intAlarmNum As String = alarmCode
+        Dim strAlarmNum As String = alarmCode
 
-        If clsLaserSpec.byLaserStyle = 129 And (intAlarmNum(0) = "8" Or intAlarmNum(0) = "9") Then
+        If clsLaserSpec.byLaserStyle = 129 And (strAlarmNum(0) = "8" Or strAlarmNum(0) = "9") Then
 
             'Gets laser id code from string
-            Dim laserId = GetLaserModuleIdFromString(intAlarmNum(0) & intAlarmNum(1))
+            Dim laserId = GetLaserModuleIdFromString(strAlarmNum(0) & strAlarmNum(1))
             'Always replaces the laser id from warning 80x, 90x series to 81x 
-            intAlarmNum = "81" & intAlarmNum(2) & intAlarmNum(3)
-            Dim alarmTxt = GetAlarmText(intAlarmNum)
+            strAlarmNum = "81" & strAlarmNum(2) & strAlarmNum(3)
+            Dim alarmTxt = GetAlarmText(strAlarmNum)
             'Replaces the default laser id(i.e 1) text from warning text with laser id text by user readable format
             alarmTxt = ReplaceFirst(alarmTxt, "1", laserId)
             alarmText = alarmTxt
-        ElseIf clsLaserSpec.byLaserStyle = 129 And intAlarmNum(0) = "7" Then
-            alarmText = GetAlarmText("71" & intAlarmNum(2) & intAlarmNum(3))
+        ElseIf clsLaserSpec.byLaserStyle = 129 And strAlarmNum(0) = "7" Then
+            alarmText = GetAlarmText("71" & strAlarmNum(2) & strAlarmNum(3))
         Else
             alarmText = GetAlarmText(alarmCode)
         End If
