@@ -69,6 +69,7 @@ Public Class FirmwareDownloadTests
                 Try
                     p?.Kill()
                 Catch ex As InvalidOperationException ' it may have exited already
+                Catch ex As ComponentModel.Win32Exception ' or exited while Mono still counts it running
                 End Try
             Next
             Sh(Remove)
