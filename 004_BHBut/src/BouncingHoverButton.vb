@@ -218,9 +218,9 @@ Public Class BouncingHoverButton
         End Get
         Set(ByVal Value As BouncingHoverButtonType)
             mButtonType = Value
-            ' This clears every other button in the group whether or not this button is
+            ' This clears every other button in the group when this button is
             ' selected.
-            If mButtonType = BouncingHoverButtonType.Alternative Then
+            If mSelected AndAlso mButtonType = BouncingHoverButtonType.Alternative Then
                 UnselectOtherButtons(Me)
             End If
             Me.Invalidate()
@@ -320,7 +320,7 @@ Public Class BouncingHoverButton
     ''' <summary>
     ''' Duration and frequency are not range-checked and go straight to the Win32 Beep call.
     ''' </summary>
-    <Description("Defines the beep's duration."), DefaultValue(False)> Public Property BeepDuration() As Integer
+    <Description("Defines the beep's duration."), DefaultValue(100)> Public Property BeepDuration() As Integer
         Get
             Return mBeepDuration
         End Get
@@ -329,7 +329,7 @@ Public Class BouncingHoverButton
             Me.Invalidate()
         End Set
     End Property
-    <Description("Defines the beep's frequency."), DefaultValue(False)> Public Property BeepFrequency() As Integer
+    <Description("Defines the beep's frequency."), DefaultValue(1000)> Public Property BeepFrequency() As Integer
         Get
             Return mBeepFreq
         End Get
@@ -391,6 +391,7 @@ Public Class BouncingHoverButton
         Else
             mSelected = Not mSelected
         End If
+        Me.Invalidate()
     End Sub
     Private Sub BouncingHoverButton_ForeColorChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ForeColorChanged
         ' This keeps the hover text colour equal to ForeColor only while FlatStyle is
@@ -442,6 +443,7 @@ Public Class BouncingHoverButton
             ' Create the Gradient Brush for the background...
             Dim mBackground As New LinearGradientBrush(mRectangle, mStartColor, mEndColor, mGradientMode)
             mGraphics.FillRectangle(mBackground, New Rectangle(0, 0, Me.Width, Me.Height))
+            mBackground.Dispose()
             ' The flag is cleared by the first paint after MouseDown, so the click gradient
             ' shows for that one paint. Later paints while the button is still held use the
             ' hover or resting colours.
@@ -466,6 +468,7 @@ Public Class BouncingHoverButton
                 ' DrawRectangle with a 1 px pen covers width + 1 pixels. Subtracting 1 keeps
                 ' the right and bottom edges inside the control.
                 mGraphics.DrawRectangle(mPen, 0, 0, Me.Width - 1, Me.Height - 1)
+                mPen.Dispose()
             End If
 
             Dim mImage As Image
@@ -543,7 +546,7 @@ Public Class BouncingHoverButton
             End If
             ' Positions below come from MeasureString with the default format, which includes
             ' GDI+ padding around the text.
-            Dim mTextSize As SizeF = mGraphics.MeasureString(Me.Text, Me.Font)
+            Dim mTextSize As SizeF = mGraphics.MeasureString(CStr(IIf(mSelected AndAlso Not mSelectedText Is Nothing, mSelectedText, Me.Text)), Me.Font)
             Dim mTextLocation As New PointF
 
             Select Case Me.TextAlign
@@ -626,6 +629,8 @@ Public Class BouncingHoverButton
             End If
             ' This rectangle is used only by the disabled drawing path.
             Dim mTextRect As New RectangleF(mTextLocation.X, mTextLocation.Y, mTextSize.Width, mTextSize.Height)
+            Dim mHoverBrush As New SolidBrush(HoverForeColor)
+            Dim mTextBrush As New SolidBrush(mTextColor)
             If Not Me.Enabled Then
                 ControlPaint.DrawStringDisabled(mGraphics, mTextString, Me.Font, Color.FromKnownColor(KnownColor.Control), mTextRect, StringFormat.GenericTypographic)
             Else
@@ -634,32 +639,32 @@ Public Class BouncingHoverButton
                 If mMouseHover Then
                     If Not HoverForeColor.Equals(Color.Empty) Then
                         If mIsControl AndAlso Not mIsMouseClicked Then
-                            e.Graphics.DrawString(mTextString, Me.Font, New SolidBrush(HoverForeColor), mTextLocation.X, mTextLocation.Y)
+                            e.Graphics.DrawString(mTextString, Me.Font, mHoverBrush, mTextLocation.X, mTextLocation.Y)
                         Else
                             If mIsControl AndAlso mIsMouseClicked Then
-                                mGraphics.DrawString(mTextString, Me.Font, New SolidBrush(HoverForeColor), mTextLocation)
+                                mGraphics.DrawString(mTextString, Me.Font, mHoverBrush, mTextLocation)
                             Else
                                 If mIsControl AndAlso Not blnClicked Then
-                                    e.Graphics.DrawString(mTextString, Me.Font, New SolidBrush(HoverForeColor), mTextLocation.X, mTextLocation.Y)
+                                    e.Graphics.DrawString(mTextString, Me.Font, mHoverBrush, mTextLocation.X, mTextLocation.Y)
                                 Else
                                     If Not mIsControl Then
-                                        mGraphics.DrawString(mTextString, Me.Font, New SolidBrush(HoverForeColor), mTextLocation)
+                                        mGraphics.DrawString(mTextString, Me.Font, mHoverBrush, mTextLocation)
                                     End If
                                 End If
                             End If
                         End If
                     Else
                         If mIsControl AndAlso Not mIsMouseClicked Then
-                            e.Graphics.DrawString(mTextString, Me.Font, New SolidBrush(mTextColor), mTextLocation.X, mTextLocation.Y)
+                            e.Graphics.DrawString(mTextString, Me.Font, mTextBrush, mTextLocation.X, mTextLocation.Y)
                         Else
                             If mIsControl AndAlso mIsMouseClicked Then
-                                mGraphics.DrawString(mTextString, Me.Font, New SolidBrush(mTextColor), mTextLocation)
+                                mGraphics.DrawString(mTextString, Me.Font, mTextBrush, mTextLocation)
                             Else
                                 If mIsControl AndAlso Not blnClicked Then
-                                    e.Graphics.DrawString(mTextString, Me.Font, New SolidBrush(mTextColor), mTextLocation.X, mTextLocation.Y)
+                                    e.Graphics.DrawString(mTextString, Me.Font, mTextBrush, mTextLocation.X, mTextLocation.Y)
                                 Else
                                     If Not mIsControl Then
-                                        mGraphics.DrawString(mTextString, Me.Font, New SolidBrush(mTextColor), mTextLocation)
+                                        mGraphics.DrawString(mTextString, Me.Font, mTextBrush, mTextLocation)
                                     End If
                                 End If
                             End If
@@ -667,9 +672,11 @@ Public Class BouncingHoverButton
                     End If
                 Else
                     ' Without hover the text always uses the normal or selected colour.
-                    mGraphics.DrawString(mTextString, Me.Font, New SolidBrush(mTextColor), mTextLocation)
+                    mGraphics.DrawString(mTextString, Me.Font, mTextBrush, mTextLocation)
                 End If
             End If
+            mHoverBrush.Dispose()
+            mTextBrush.Dispose()
         Else
             MyBase.OnPaint(e)
         End If

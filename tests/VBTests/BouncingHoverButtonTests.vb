@@ -25,6 +25,9 @@ Public Class BouncingHoverButtonTests
         Assert.False(a.Selected)
         Assert.True(b.Selected)
         Assert.True(other.Selected)
+        Dim late = NewButton(panel, "modes")
+        Assert.True(b.Selected)
+        Assert.False(late.Selected)
     End Sub
 
     <Fact>
