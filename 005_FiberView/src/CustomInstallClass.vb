@@ -71,22 +71,22 @@ Public Class CustomInstallClass
             'FiberView files
             Dim FiberViewDirectory As New DirectoryInfo(FVPath)
             Dim FVath As DirectorySecurity = FiberViewDirectory.GetAccessControl()
-            FVath.AddAccessRule(New FileSystemAccessRule(everyone, FileSystemRights.FullControl, InheritanceFlags.ContainerInherit, PropagationFlags.None, AccessControlType.Allow))
-            FVath.AddAccessRule(New FileSystemAccessRule(everyone, FileSystemRights.FullControl, InheritanceFlags.ObjectInherit, PropagationFlags.InheritOnly, AccessControlType.Allow))
+            FVath.AddAccessRule(New FileSystemAccessRule(everyone, FileSystemRights.Modify, InheritanceFlags.ContainerInherit, PropagationFlags.None, AccessControlType.Allow))
+            FVath.AddAccessRule(New FileSystemAccessRule(everyone, FileSystemRights.Modify, InheritanceFlags.ObjectInherit, PropagationFlags.InheritOnly, AccessControlType.Allow))
             FiberViewDirectory.SetAccessControl(FVath)
 
             'ScanController files
             Dim ScanControllerDirectory As New DirectoryInfo(AppPath & BrandString.GroupBrandDir & "\ScanController")
             Dim ScanControllerDirectoryPath As DirectorySecurity = ScanControllerDirectory.GetAccessControl()
-            ScanControllerDirectoryPath.AddAccessRule(New FileSystemAccessRule(everyone, FileSystemRights.FullControl, InheritanceFlags.ContainerInherit, PropagationFlags.None, AccessControlType.Allow))
-            ScanControllerDirectoryPath.AddAccessRule(New FileSystemAccessRule(everyone, FileSystemRights.FullControl, InheritanceFlags.ObjectInherit, PropagationFlags.InheritOnly, AccessControlType.Allow))
+            ScanControllerDirectoryPath.AddAccessRule(New FileSystemAccessRule(everyone, FileSystemRights.Modify, InheritanceFlags.ContainerInherit, PropagationFlags.None, AccessControlType.Allow))
+            ScanControllerDirectoryPath.AddAccessRule(New FileSystemAccessRule(everyone, FileSystemRights.Modify, InheritanceFlags.ObjectInherit, PropagationFlags.InheritOnly, AccessControlType.Allow))
             ScanControllerDirectory.SetAccessControl(ScanControllerDirectoryPath)
 
             'Process Vision files
             Dim LaserControlDirectory As New DirectoryInfo(AppPath & BrandString.GroupBrandDir & "\Process Vision")
             Dim LaserControlPath As DirectorySecurity = LaserControlDirectory.GetAccessControl()
-            LaserControlPath.AddAccessRule(New FileSystemAccessRule(everyone, FileSystemRights.FullControl, InheritanceFlags.ContainerInherit, PropagationFlags.None, AccessControlType.Allow))
-            LaserControlPath.AddAccessRule(New FileSystemAccessRule(everyone, FileSystemRights.FullControl, InheritanceFlags.ObjectInherit, PropagationFlags.InheritOnly, AccessControlType.Allow))
+            LaserControlPath.AddAccessRule(New FileSystemAccessRule(everyone, FileSystemRights.Modify, InheritanceFlags.ContainerInherit, PropagationFlags.None, AccessControlType.Allow))
+            LaserControlPath.AddAccessRule(New FileSystemAccessRule(everyone, FileSystemRights.Modify, InheritanceFlags.ObjectInherit, PropagationFlags.InheritOnly, AccessControlType.Allow))
             LaserControlDirectory.SetAccessControl(LaserControlPath)
 
         Catch e As Exception
