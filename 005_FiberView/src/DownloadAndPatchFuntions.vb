@@ -58,6 +58,7 @@ Public Class DownloadAndPatchFuntions
                 Call laserServerConnection.SerialConnection.StopScheduler()
             End If
         Else
+            readSoftwareVersions.Stop()
             RaiseEvent SoftwareVersionDataRead(False)
             Exit Sub
         End If
@@ -166,9 +167,9 @@ Public Class DownloadAndPatchFuntions
                     End If
                 Case Is = "Calculate Memory Blocks To Erase"
                     RaiseEvent ProgressDetailsOfDownload(DownLoadText.CalculateMemoryBlocksToErase, downloadStruct.sDeviceType)
-                    ' The file length is divided by &HFFFF, not by the &H10000 erase step. A
-                    ' 131072-byte file gives 131072 / 65535 = 2.00003, rounded up to 3 blocks.
-                    blocksToErase = Math.Ceiling(FileLen(downloadFileNames(catalogueNumber)) / CDbl(downloadStruct.lMemoryBlockSize))
+                    ' The file length is divided by the &H10000 erase step, lMemoryBlockSize + 1.
+                    ' A 131072-byte file gives 131072 / 65536 = 2 blocks.
+                    blocksToErase = Math.Ceiling(FileLen(downloadFileNames(catalogueNumber)) / CDbl(downloadStruct.lMemoryBlockSize + 1))
                     blockEraseNumber = 0
                     downloadProcess = "Clearing Memory Blocks"
                     RaiseEvent DownloadStatusChanged("Clearing Memory Blocks...Number of blocks: " & Convert.ToString(blocksToErase))
@@ -341,6 +342,11 @@ Public Class DownloadAndPatchFuntions
                     If listOfBytes.Count = 0 Then
                         ' No values yet...'
                         downloadProcessTickCount += 1
+                        If downloadProcessTickCount = 500 Then
+                            errorsFound = True
+                            downloadProcess = "Complete"
+                            RaiseEvent DownloadStatusChanged("Verify did not complete...   memoryRead Count = " & listOfBytes.Count.ToString)
+                        End If
                     Else
                         verifyPassed = True
                         Dim verifySuccess As Integer = 0
@@ -423,15 +429,19 @@ Public Class DownloadAndPatchFuntions
                     RaiseEvent DownloadComplete()
             End Select
         Catch ex As Exception
-            ' An exception skips the Complete state, so the message timeout, verifyOnly and
-            ' DownloadingToLaserEmbedded keep their current values.
+            ' An exception skips the Complete state, so DownloadingToLaserEmbedded keeps its
+            ' current value.
             downloadTmr.Stop()
+            verifyOnly = False
+            If laserServerConnection IsNot Nothing Then
+                laserServerConnection.SerialConnection.SetMessageTimeoutPeriod(2000)
+            End If
             RaiseEvent DownloadStatusChanged("DownloadError: " & ex.Message.ToString)
             RaiseEvent DownloadComplete()
         End Try
     End Sub
     ''' <summary>
-    ''' Saves the bytes read back from the card, not the source file, and any error is swallowed.
+    ''' Saves the bytes read back from the card, not the source file, and any error is shown to the user.
     ''' </summary>
     Private Sub SaveMemContentsToFile()
         Try
@@ -447,7 +457,8 @@ Public Class DownloadAndPatchFuntions
                 End If
                 newStream.Close()
             End If
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Save Memory Contents To File")
         End Try
     End Sub
     ''' <summary>
@@ -458,9 +469,10 @@ Public Class DownloadAndPatchFuntions
         If fileNames.Count > 0 Then
             If connection Is Nothing Then
                 laserServerConnection = New LaserServer
+            Else
+                laserServerConnection = connection
             End If
 
-            laserServerConnection = connection
             COMPort = COMSPort
             laserNetworkID = laserID
 
@@ -566,7 +578,7 @@ Public Class DownloadAndPatchFuntions
     ''' A Byte, so it can index at most 256 files.
     ''' </summary>
     Private catalogueNumber As Byte
-    Private thisBlockBaseAddress As Single
+    Private thisBlockBaseAddress As Long
     Private downloadTotal As Long
     Private currentBlockLength As Integer
     Private softwareCode As String
