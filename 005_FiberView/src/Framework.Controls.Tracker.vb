@@ -15,7 +15,7 @@ Partial Public Class Tracker
     Private mMinimumRefreshRate As Integer = 100, mMaximumRefreshRate As Integer = 2000
     Private mDisplayGrid As Boolean = True
 
-    Private mGridSpacing As Integer = 10
+    Private mGridSpacing As Integer = 12
 
     Private mPlotPen As Pen = Pens.DarkGreen, mGridPen As Pen = Pens.White, mOffScalePen As Pen = Pens.Pink
     Private mAlarmLevelPen As Pen = Pens.Red, mWarningLevelPen As Pen = Pens.Gold
@@ -29,7 +29,6 @@ Partial Public Class Tracker
 
     Private Const intDivision = 2
 
-    Private mGrid As Integer = 12
     Dim DefSize As New Size(200, 100)
 
     Public Sub New()
@@ -65,11 +64,12 @@ Partial Public Class Tracker
             Else
                 mRefreshRate = Value
             End If
+            tmrRefresh.Interval = mRefreshRate
         End Set
     End Property
 
     'displays grid lines if true
-    <Category("Behavior"), DefaultValue(False), Description("Display grid lines.")> _
+    <Category("Behavior"), DefaultValue(True), Description("Display grid lines.")> _
     Public Property DisplayGrid() As Boolean
         Get
             Return mDisplayGrid
@@ -81,7 +81,7 @@ Partial Public Class Tracker
     End Property
 
     'grid location
-    <Category("Behavior"), DefaultValue(10), Description("The grid spacing.")> _
+    <Category("Behavior"), DefaultValue(12), Description("The grid spacing.")> _
     Public Property GridSpacing() As Integer
         Get
             Return mGridSpacing
@@ -94,7 +94,7 @@ Partial Public Class Tracker
         End Set
     End Property
 
-    <Category("Behavior"), DefaultValue(False), Description("Display alarm level line.")> _
+    <Category("Behavior"), DefaultValue(True), Description("Display alarm level line.")> _
     Public Property DisplayAlarmLevel() As Boolean
         Get
             Return mDisplayAlarmLevel
@@ -105,7 +105,7 @@ Partial Public Class Tracker
         End Set
     End Property
 
-    <Category("Behavior"), DefaultValue(False), Description("Display warning level line.")> _
+    <Category("Behavior"), DefaultValue(True), Description("Display warning level line.")> _
     Public Property DisplayWarningLevel() As Boolean
         Get
             Return mDisplayWarningLevel
@@ -280,7 +280,9 @@ Partial Public Class Tracker
     End Property
 
     Public Sub ClearDisplay()
-        values.Clear()
+        SyncLock values
+            values.Clear()
+        End SyncLock
     End Sub
 
     Public Sub SetInitialValues(ByVal InitialValues As System.Collections.ArrayList) 'InitialValues is a list of values read in before opening the main form
@@ -288,10 +290,11 @@ Partial Public Class Tracker
         ' before it are kept and the control still repaints.
         Try
             Dim e As Integer
+            SyncLock values
             For e = 0 To InitialValues.Count - 1
                 ' Each stored reading moves the grid phase as one timer tick would, so a preloaded
                 ' trace lines up with the scrolling grid just as live readings do.
-                If (mover >= (mGrid - 2)) Then mover = 0 Else mover += 2
+                If (mover >= (mGridSpacing - 2)) Then mover = 0 Else mover += 2
                 ' Capacity is one reading per 2 pixels of width, e.g. Width 200 holds 100
                 ' readings.
                 If values.Count < Width / intDivision Then
@@ -308,6 +311,7 @@ Partial Public Class Tracker
                     End If
                 End If
             Next e
+            End SyncLock
         Catch
         End Try
         Invalidate()
@@ -315,11 +319,12 @@ Partial Public Class Tracker
 
     'this will update the graph with the newly read value
     Private Sub UpdateProcess(ByVal source As Object, ByVal e As System.Timers.ElapsedEventArgs)
-        ' The grid phase steps 2 pixels per tick and wraps at mGrid - 2; with mGrid 12 it cycles
-        ' 0, 2, 4, 6, 8, 10, 0.
-        If (mover >= (mGrid - 2)) Then mover = 0 Else mover += 2
+        ' The grid phase steps 2 pixels per tick and wraps at mGridSpacing - 2; with a spacing of
+        ' 12 it cycles 0, 2, 4, 6, 8, 10, 0.
+        If (mover >= (mGridSpacing - 2)) Then mover = 0 Else mover += 2
         ' The latest Value is sampled once per tick, so changes to Value between ticks are never
         ' plotted.
+        SyncLock values
         If (values.Count < Width / intDivision) Then
             values.Add(mValue)
         Else
@@ -331,6 +336,7 @@ Partial Public Class Tracker
                 values(values.Count - 1) = mValue
             End If
         End If
+        End SyncLock
         Invalidate()
     End Sub
 
@@ -340,17 +346,17 @@ Partial Public Class Tracker
 
 
         ' draw grid 
-        If True Then
+        If mDisplayGrid Then
             Dim i As Integer
 
-            For i = 1 To CInt(Height / mGrid)
-                e.Graphics.DrawLine(mGridPen, 0, i * mGrid, Width, i * mGrid)
+            For i = 1 To CInt(Height / mGridSpacing)
+                e.Graphics.DrawLine(mGridPen, 0, i * mGridSpacing, Width, i * mGridSpacing)
             Next i
 
             ' Subtracting mover slides the vertical lines left by 2 pixels per tick, the same
             ' distance each reading moves, so the grid appears to scroll with the trace.
-            For i = 1 To CInt(Width / mGrid)
-                e.Graphics.DrawLine(mGridPen, (i * mGrid) - mover, 0, (i * mGrid) - mover, Height)
+            For i = 1 To CInt(Width / mGridSpacing)
+                e.Graphics.DrawLine(mGridPen, (i * mGridSpacing) - mover, 0, (i * mGridSpacing) - mover, Height)
             Next i
         End If
 
@@ -381,30 +387,34 @@ Partial Public Class Tracker
             Dim intIndex As Integer
             ' Each segment joins a reading to the one before it, so the loop starts at 1 and fewer
             ' than two readings draw nothing.
+            SyncLock values
             For intIndex = 1 To values.Count - 1
+                Dim intPlot As Integer = CInt(values(intIndex))
+                Dim intPrevious As Integer = Min(Max(CInt(values(intIndex - 1)), Minimum - 1), Maximum + 1)
                 If CInt(values(intIndex)) > Maximum Then
-                    ' The stored reading is overwritten with one unit past the limit so its
+                    ' The reading is plotted one unit past the limit so its
                     ' segment is drawn just outside the plot area. For example, Maximum 100 and
-                    ' Height 100 store 101, which maps to y = -1.
-                    values(intIndex) = Maximum + 1
+                    ' Height 100 plot 101, which maps to y = -1.
+                    intPlot = Maximum + 1
                     ' Reading intIndex is drawn at x = Width - 2 * (Count - intIndex), so the
                     ' newest lands at Width - 2 and each older one sits 2 pixels further left.
-                    e.Graphics.DrawLine(mOffScalePen, (Width - 2 * (values.Count - intIndex)), CInt(Height * (Maximum - (CInt(values(intIndex)))) / (Maximum - Minimum)), (Width - 2 * (values.Count - intIndex + 1)), _
-                        CInt(Height * (Maximum - CInt(values(intIndex - 1))) / (Maximum - Minimum)))
+                    e.Graphics.DrawLine(mOffScalePen, (Width - 2 * (values.Count - intIndex)), CInt(Height * (Maximum - intPlot) / (Maximum - Minimum)), (Width - 2 * (values.Count - intIndex + 1)), _
+                        CInt(Height * (Maximum - intPrevious) / (Maximum - Minimum)))
 
                 ElseIf CInt(values(intIndex)) < Minimum Then
-                    ' Same clamp below the scale: Minimum 0 stores -1, which lands one unit past
+                    ' Same clamp below the scale: Minimum 0 plots -1, which lands one unit past
                     ' the bottom edge.
-                    values(intIndex) = Minimum - 1
+                    intPlot = Minimum - 1
 
-                    e.Graphics.DrawLine(mOffScalePen, (Width - 2 * (values.Count - intIndex)), CInt(Height * (Maximum - (CInt(values(intIndex)))) / (Maximum - Minimum)), (Width - 2 * (values.Count - intIndex + 1)), _
-                        CInt(Height * (Maximum - CInt(values(intIndex - 1))) / (Maximum - Minimum)))
+                    e.Graphics.DrawLine(mOffScalePen, (Width - 2 * (values.Count - intIndex)), CInt(Height * (Maximum - intPlot) / (Maximum - Minimum)), (Width - 2 * (values.Count - intIndex + 1)), _
+                        CInt(Height * (Maximum - intPrevious) / (Maximum - Minimum)))
                 Else
 
-                    e.Graphics.DrawLine(mPlotPen, (Width - 2 * (values.Count - intIndex)), CInt(Height * (Maximum - (CInt(values(intIndex)))) / (Maximum - Minimum)), (Width - 2 * (values.Count - intIndex + 1)), _
-                        CInt(Height * (Maximum - CInt(values(intIndex - 1))) / (Maximum - Minimum)))
+                    e.Graphics.DrawLine(mPlotPen, (Width - 2 * (values.Count - intIndex)), CInt(Height * (Maximum - intPlot) / (Maximum - Minimum)), (Width - 2 * (values.Count - intIndex + 1)), _
+                        CInt(Height * (Maximum - intPrevious) / (Maximum - Minimum)))
                 End If
             Next
+            End SyncLock
         Catch ex As Exception
         End Try
 
@@ -423,9 +433,11 @@ Partial Public Class Tracker
         MyBase.OnResize(e)
         ' After a shrink, the oldest readings are removed so the count again fits one per 2
         ' pixels. For example, 100 readings at Width 150 lose the first 25.
-        If values.Count > Width / intDivision Then
-            values.RemoveRange(0, values.Count - CInt(Width / intDivision))
-        End If
+        SyncLock values
+            If values.Count > Width / intDivision Then
+                values.RemoveRange(0, values.Count - CInt(Width / intDivision))
+            End If
+        End SyncLock
     End Sub
 
 End Class
