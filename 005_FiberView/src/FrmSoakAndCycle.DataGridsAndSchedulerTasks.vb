@@ -299,7 +299,7 @@ Partial Public Class FrmSoakAndCycle
         If cycleDataGrid.CurrentCell.ColumnIndex = 3 Or cycleDataGrid.CurrentCell.ColumnIndex = 4 Or cycleDataGrid.CurrentCell.ColumnIndex = 5 Then
             ' Swallows any key not found in this string, other than Backspace. No minus sign or
             ' decimal point can be typed, so typed values stay whole and non-negative.
-            If "0123456789\b".IndexOf(e.KeyChar) = -1 Then
+            If "0123456789".IndexOf(e.KeyChar) = -1 Then
                 If e.KeyChar <> Convert.ToChar(System.Windows.Forms.Keys.Back) Then
                     e.Handled = True
                 End If
@@ -313,6 +313,7 @@ Partial Public Class FrmSoakAndCycle
             If tb IsNot Nothing Then
                 ' Key filtering happens on the editing TextBox because keys typed while editing
                 ' reach it, not the grid.
+                RemoveHandler tb.KeyPress, AddressOf TbKeyPress
                 AddHandler tb.KeyPress, AddressOf TbKeyPress
             End If
         End If
