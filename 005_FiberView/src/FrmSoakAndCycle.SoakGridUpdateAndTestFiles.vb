@@ -69,7 +69,7 @@ Partial Public Class FrmSoakAndCycle
                 Row = Row + 3
             End If
         Catch
-
+            Row = Row + If(clsLaserSpec.byLaserStyle = 130, 4, 3)
         End Try
 
         soakDataGrid.Item(2, Row).Value = Convert.ToString(clsActiveSet.objActual)
@@ -294,7 +294,7 @@ Partial Public Class FrmSoakAndCycle
 
                 Try
                     fileLineStrings = fileContents.Split(New String() {vbCrLf, vbLf}, StringSplitOptions.None)
-                    If fileLineStrings(0) = "Fiber Laser Cycle Test" Then
+                    If fileLineStrings(0) = "Fiber Laser Cycle Test" OrElse fileLineStrings(0) = My.Resources.FiberViewResource.rs_frmCycleTest_Fiber_Laser_Cycle_Test Then
 
                         ' The record count is taken from lines that trim to exactly "True" or
                         ' "False", one per saved row.
@@ -346,7 +346,7 @@ Partial Public Class FrmSoakAndCycle
 
         If (saveFileDialog.ShowDialog() = DialogResult.OK) Then
             Dim cycleTestString As New StringBuilder
-            cycleTestString.AppendLine(My.Resources.FiberViewResource.rs_frmCycleTest_Fiber_Laser_Cycle_Test)
+            cycleTestString.AppendLine("Fiber Laser Cycle Test")
             cycleTestString.AppendLine()
 
             ' Each row becomes six lines in column order 6, 1, 2, 3, 4, 5; the cycle loader reads
