@@ -24,7 +24,7 @@ Partial Public Class FrmSoakAndCycle
 
                 ' The search starts at the row after the finished step, so rows re-enabled or
                 ' reordered while running are taken up without a restart. If no enabled row
-                ' remains, indexes wrap to 0 and the completed cycle is counted.
+                ' remains, the search restarts at row 0 and the completed cycle is counted.
                 If currentCycleStep = cycleIndex And oneCycleStepComplete = True Then
                     Dim recheck As Boolean = False
                     'This code is to allow changing the order of the steps without stopping and starting the cycle
@@ -46,6 +46,13 @@ Partial Public Class FrmSoakAndCycle
                             cycleCount += 1
                             oneCycleStepComplete = False
                         End If
+                        For i As Byte = 0 To cycleDataGrid.RowCount - 1
+                            If Convert.ToString(cycleDataGrid.Item(6, i).Value) = "True" Then
+                                currentCycleStep = i
+                                cycleIndex = i
+                                Exit For
+                            End If
+                        Next
                     End If
                 End If
 
@@ -213,7 +220,7 @@ Partial Public Class FrmSoakAndCycle
 
                 If timediff.Seconds < 59 Then
                     Seconds = (timediff.Seconds + 1).ToString
-                    Minutes = (timediff.Minutes + 1).ToString
+                    Minutes = timediff.Minutes.ToString
                 Else
                     Seconds = "0"
                     Minutes = (timediff.Minutes + 1).ToString
@@ -396,7 +403,7 @@ Partial Public Class FrmSoakAndCycle
         cyclePause.BackColor = SystemColors.InactiveCaption
         cyclePlay.BackColor = SystemColors.InactiveCaption
         ' The current row is deselected before currentCycleStep is reset to 0.
-        cycleDataGrid.Rows(currentCycleStep).Selected = False
+        cycleDataGrid.Rows(Math.Min(currentCycleStep, cycleDataGrid.RowCount - 1)).Selected = False
         cycleTimerCounter = 0
         cycleIndex = 0
         currentCycleStep = 0

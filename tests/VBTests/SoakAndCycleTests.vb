@@ -78,6 +78,10 @@ Public Class SoakAndCycleTests
             Assert.Equal(3, LaserState(server))
             Press(window, "cycleStop")
             Assert.True(WaitFor(Function() LaserState(server) = 0, 5000))
+            ' Step 1 off and step 2 for 1 s: the cycle comes round to step 2 again and again.
+            grid(6, 0).Value = False : grid(5, 1).Value = "1"
+            Press(window, "cyclePlay")
+            Assert.True(WaitFor(Function() CInt(Member(window, "cycleCount")) >= 4, 6000))
         Finally
             Press(window, "cycleStop")
             window.Close()
