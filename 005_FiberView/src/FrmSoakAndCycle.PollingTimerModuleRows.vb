@@ -8,9 +8,9 @@ Partial Public Class FrmSoakAndCycle
     ''' </summary>
     Private Sub halfSecondTmr_Tick(sender As Object, e As EventArgs) Handles PollingTmr.Tick
         ' Takes effect from the next tick, so the first tick fires at the timer's starting
-        ' interval. soakSampleTime is in milliseconds and must be at least 1, or Timer.Interval
-        ' throws, and this line sits outside the Try.
-        PollingTmr.Interval = soakSampleTime
+        ' interval. soakSampleTime is in seconds; the interval must come to at least 1 millisecond,
+        ' or Timer.Interval throws, and this line sits outside the Try.
+        PollingTmr.Interval = CInt(soakSampleTime * 1000)
         ' The row cursor restarts at modulatorStartIndex on every tick, so each tick overwrites
         ' the same rows rather than appending.
         Dim modulatorCurrentRow As Integer = modulatorStartIndex
