@@ -127,8 +127,13 @@ Partial Public Class FrmSoakAndCycle
     Private Sub txtMinsSecs_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMins.TextChanged, txtSecs.TextChanged
         CheckMinsSecs()
         ' Writing txtSecs.Text here raises TextChanged again and re-runs this handler. A seconds
-        ' value of 0 or empty is replaced by the saved rate, and any other value is saved at once.
-        If txtSecs.Text = "0" Or txtSecs.Text = "" Then txtSecs.Text = My.Settings.Item("SoakSampleRate") Else My.Settings.Item("SoakSampleRate") = txtSecs.Text : My.Settings.Save()
+        ' value of 0 or empty is replaced by the saved rate when minutes are also zero, and any
+        ' other seconds value is saved at once.
+        If txtSecs.Text = "0" Or txtSecs.Text = "" Then
+            If Val(txtMins.Text) = 0 Then txtSecs.Text = My.Settings.Item("SoakSampleRate")
+        Else
+            My.Settings.Item("SoakSampleRate") = txtSecs.Text : My.Settings.Save()
+        End If
     End Sub
 
     Private Sub CheckMinsSecs()
