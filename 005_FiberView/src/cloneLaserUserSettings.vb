@@ -149,8 +149,7 @@ Public Class cloneLaserUserSettings
 
             End Select
 
-            Dim bmImgTick As New Bitmap(My.Resources.bullet_tick)
-            Dim bmImgDelete As New Bitmap(My.Resources.FileDelete)
+            Using bmImgTick As New Bitmap(My.Resources.bullet_tick), bmImgDelete As New Bitmap(My.Resources.FileDelete)
 
             ' IF THE SUB ITEM COLUMN HAS "OK" SET - PLACE TICK IMAGE
             If e.ColumnIndex = 1 And e.Item.SubItems(1).Text = "OK" Then
@@ -162,6 +161,7 @@ Public Class cloneLaserUserSettings
             Else
                 e.DrawText(flg)
             End If
+            End Using
 
         End Using
 
@@ -463,7 +463,7 @@ Public Class cloneLaserUserSettings
                                 dataToWrite.AppendLine(Convert.ToString(processCycles(index).ProcessCycleStep(segment).ParameterSetNumber.varActual))
                             Next
                             Dim cycleName As String = processCycles(index).CycleName.varActual
-                            cycleName = cycleName.Replace(1, String.Empty).Replace(vbNullChar, String.Empty).Replace(Chr(34), String.Empty)
+                            cycleName = cycleName.Replace(Chr(1), String.Empty).Replace(vbNullChar, String.Empty).Replace(Chr(34), String.Empty)
                             dataToWrite.AppendLine(cycleName)
                             dataToWrite.AppendLine(Convert.ToString(processCycles(index).InUse.varActual))
                         Next
@@ -555,6 +555,7 @@ Public Class cloneLaserUserSettings
                             tickCount = 0
                             parameterSetsIndex = 0
                         Else
+                            frmStart.LaserServerConnection.LaserData.intProcessingMode.varDemand = ProcessingMode.notProcessing
                             progressIndex = 10
                         End If
 
@@ -664,7 +665,7 @@ Public Class cloneLaserUserSettings
                             readFileDataIndex += 1
                             modLaserDefs.clsUserDefinedShapeData(shapeDetailIndex + 9).clsSaveName.objActual = dataReadFromFile(readFileDataIndex)
                             readFileDataIndex += 1
-                            modLaserDefs.clsUserDefinedShapeData(shapeDetailIndex + 9).InUse.objActual = 1
+                            modLaserDefs.clsUserDefinedShapeData(shapeDetailIndex + 9).InUse.objActual = dataReadFromFile(readFileDataIndex)
                             listVwProgress.Items(4).Text = "Send Message: Writing Shape Sets " & Convert.ToString((shapeDetailIndex / 50) * 100) & "%"
                         End If
 
@@ -981,6 +982,9 @@ Public Class cloneLaserUserSettings
             progressBarForArrayIndex.Value = 0
             progressBarForArrayIndex.Visible = False
             AddTextToListView("Cancelled", "OK")
+            If Not readData AndAlso progressIndex = WriteProgressStates.ClearParameterSets Then
+                frmStart.LaserServerConnection.LaserData.intProcessingMode.varDemand = ProcessingMode.notProcessing
+            End If
 
         End If
 
@@ -989,7 +993,7 @@ Public Class cloneLaserUserSettings
 
     Private Sub ReadDataFromFile(ByVal fileName As String)
         dataReadFromFile.Clear()
-        Dim dataFile As New FileStream(fileName, FileMode.Open, FileAccess.Read)
+        Using dataFile As New FileStream(fileName, FileMode.Open, FileAccess.Read)
         Dim Des As New TripleDESCryptoServiceProvider
         Des.Key = key
         Des.IV = iv
@@ -1003,6 +1007,7 @@ Public Class cloneLaserUserSettings
         End While
         sr.Close()
         dataFile.Close()
+        End Using
 
         tickCount = 1 ' ready to write to laser
     End Sub 'ReadDataFromFile

@@ -36,6 +36,7 @@ Public Class CloneLaserTests
         Dim demands As Func(Of String) = Function() String.Join(",", CType(laser.ParameterSets(5).MeanCurrentDemand, Byte())) & "/" & String.Join(",", CType(laser.ParameterSets(5).PeakCurrentDemand, Byte()))
         laser.ParameterSets(5).MeanCurrentDemand = New Byte() {1, 44}
         laser.ParameterSets(5).PeakCurrentDemand = New Byte() {2, 88}
+        laser.ProcessCycleDataDict(11) = Text.Encoding.ASCII.GetBytes("Weld 1".PadRight(16, Chr(0))).Concat(New Byte() {2, 0, 0, 100}).ToArray()
         Dim original As String = SetName(server, 5), originalDemands As String = demands()
         Dim seen As List(Of String) = Run(file, "Save")
         Click(main, "msmTools_BackUpLaser")
@@ -46,12 +47,16 @@ Public Class CloneLaserTests
         server.LaserData.clsParameterSetData(5).clsMeanCurrentDemand.varDemand = 0
         server.LaserData.clsParameterSetData(5).clsPeakCurrentDemand.varDemand = 0
         Assert.True(WaitFor(Function() SetName(server, 5) = "Changed" AndAlso demands() = "0,0/0,0", 5000))
+        seen = Run(file, "Open", Press("User Data Erased", "No"))
+        Click(main, "msmFile_Open")
+        Assert.True(WaitFor(Function() laser.ProcessingMode = 0 AndAlso SetName(server, 5) = "Changed", 5000))
 
         seen = Run(file, "Open", Press("User Data Erased", "Yes"))
         Click(main, "msmFile_Open")
         Assert.Equal({"User Data Erased: " & "Process Cycles, User Shapes, Parameters Sets and the Machine Interface" & vbNewLine & "from another laser will replace stored data on this lasers control card. All user data on this control card will be Erased." & vbNewLine & "Continue?"}, seen)
         Assert.True(desktop.Enabled)
         Assert.True(WaitFor(Function() SetName(server, 5) = original AndAlso demands() = originalDemands, 5000), demands())
+        Assert.True(WaitFor(Function() Text.Encoding.ASCII.GetString(laser.ProcessCycleDataDict(11), 0, 16).TrimEnd(Chr(0)) = "Weld 1", 5000))
         IO.File.Delete(file)
         main.Dispose()
         desktop.Dispose()
