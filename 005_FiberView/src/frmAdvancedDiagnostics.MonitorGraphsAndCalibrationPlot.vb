@@ -316,7 +316,9 @@ Partial Public Class frmAdvancedDiagnostics
     gphPlotDisplay.DrawLine(penNewData, sfXPtScaleFactor, sfYPtScaleFactor, sfSourceToXPos, sfSourceToYPos)
 
     'Display the image
+    Dim imgPreviousDisplay As Image = picOutputDisplay.Image
     picOutputDisplay.Image = bmpPlotDisplay
+    If imgPreviousDisplay IsNot Nothing Then imgPreviousDisplay.Dispose()
 
     'Tidy up
     penNewData.Dispose()

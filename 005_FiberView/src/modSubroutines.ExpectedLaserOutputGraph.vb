@@ -682,7 +682,9 @@ Partial Module modSubroutines
                 ' Draw the sequence trace into the image.
                 objHighSpeedGraphics.DrawImageUnscaled(objTraceDisplay, 0, 0)
                 ' Set the graph image to appear on the picture display.
+                Dim objPreviousImage As Image = picOutputDisplay.Image
                 picOutputDisplay.Image = objTraceDisplay
+                If objPreviousImage IsNot Nothing Then objPreviousImage.Dispose()
 
 
             Catch ex As Exception
