@@ -250,7 +250,7 @@ Partial Public Class frmAdvancedDiagnostics
 
     Private Sub maskTxtBxShutterCount_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles maskTxtBxShutterCount.MouseClick
         maskTxtBxShutterCount.Focus()
-        maskTxtBxShutterCount.SelectedText = True
+        maskTxtBxShutterCount.SelectAll()
 
     End Sub
 
@@ -535,6 +535,7 @@ Partial Public Class frmAdvancedDiagnostics
 
         End If
 
+        frmPsWord.Dispose()
 
     End Sub
 
@@ -589,6 +590,7 @@ Partial Public Class frmAdvancedDiagnostics
             ' Cancelling the password dialog also hides the panel.
             panRedPowerSerialToCAN.Visible = False
         End If
+        frmPsWord.Dispose()
 
     End Sub
 
@@ -737,7 +739,11 @@ Partial Public Class frmAdvancedDiagnostics
                     tmrAnalogueDiags.Start()
                 End If
             End If
-        Catch
+        Catch ex As Exception
+            If autoLogging Then
+                btnStopLogging_Click(sender, e)
+                MessageBox.Show(ex.Message)
+            End If
         End Try
     End Sub
 
@@ -780,7 +786,10 @@ Partial Public Class frmAdvancedDiagnostics
                 Else
                     MessageBox.Show(ex.Message)
                 End If
+                btnStopLogging_Click(sender, e)
             End Try
+        Else
+            btnStopLogging_Click(sender, e)
         End If
 
         ' Starts the tick that shows the first reply and continues the channel cycle.

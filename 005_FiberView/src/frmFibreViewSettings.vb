@@ -575,6 +575,7 @@ Public Class frmFibreViewSettings
                 labDays.Visible = True
             End If
         End If
+        frmPassword.Dispose()
 
     End Sub
 
