@@ -67,7 +67,7 @@ Partial Public Class frmAdvancedDiagnostics
             Me.trvAdvancedDiagnostics.Nodes("tv1ProtectionSystems").Nodes("tv1BurnBack").Text = My.Resources.FiberViewResource.rs_frmAdvancedDiagnostics_tv1BurnBack_T
             Me.trvAdvancedDiagnostics.Nodes("tv1ProtectionSystems").Nodes("tv1BackReflection").Text = My.Resources.FiberViewResource.rs_frmAdvancedDiagnostics_tv1BackReflection_T
             Me.trvAdvancedDiagnostics.Nodes("tv1ProtectionSystems").Text = My.Resources.FiberViewResource.rs_frmAdvancedDiagnostics_tv1ProtectionSystems_T
-            Me.trvAdvancedDiagnostics.Nodes("tv1Laser").Nodes("tv1CalibrationHistory").Text = My.Resources.FiberViewResource.rs_frmAdvancedDiagnostics_tv1CalibrationHistory_T
+            If clsLaserSpec.booRunTimersSupported Then Me.trvAdvancedDiagnostics.Nodes("tv1Laser").Nodes("tv1CalibrationHistory").Text = My.Resources.FiberViewResource.rs_frmAdvancedDiagnostics_tv1CalibrationHistory_T
         End If
         ' These four nodes are still present in every style at this point, so captioning them
         ' after the branch is valid for all styles.
