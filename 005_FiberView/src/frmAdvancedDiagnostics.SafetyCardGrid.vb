@@ -191,7 +191,7 @@ Partial Public Class frmAdvancedDiagnostics
                     dataGridVwSafetyCardAdvDiag.Item(4, 1).Value = My.Resources.FiberViewResource.rs_Temp5State
                     dataGridVwSafetyCardAdvDiag.Item(4, 2).Value = My.Resources.FiberViewResource.rs_Fan5State
                     dataGridVwSafetyCardAdvDiag.Item(4, 3).Value = My.Resources.FiberViewResource.rs_AC6State
-                    dataGridVwSafetyCardAdvDiag.Item(4, 4).Value = My.Resources.FiberViewResource.rs_Fan6State
+                    dataGridVwSafetyCardAdvDiag.Item(4, 4).Value = My.Resources.FiberViewResource.rs_DC6State
                     dataGridVwSafetyCardAdvDiag.Item(4, 5).Value = My.Resources.FiberViewResource.rs_Temp6State
                     dataGridVwSafetyCardAdvDiag.Item(4, 6).Value = My.Resources.FiberViewResource.rs_Fan6State
                     dataGridVwSafetyCardAdvDiag.Item(4, 7).Value = My.Resources.FiberViewResource.rs_AC7State
