@@ -320,14 +320,14 @@ Partial Public Class frmAdvancedDiagnostics
             ElseIf ((Asc(e.KeyChar) >= 48 And Asc(e.KeyChar) <= 57) Or (Asc(e.KeyChar) >= 97 And Asc(e.KeyChar) <= 102) Or (Asc(e.KeyChar) >= 65 And Asc(e.KeyChar) <= 70)) Then
                 'Restrict row 0 entries to 8 characters, other rows 2 characters
                 If dgSerialToCan.CurrentCell.RowIndex = 0 Then
-                    ' The length check counts characters already in the box. Row 0 stops at 8 hex
-                    ' digits, every other row at 2. Backspace (code 8) is always accepted, and
-                    ' every other non-hex key is rejected.
-                    If Me.TxtNumeric.Text.Length = 8 Then
+                    ' The length check counts characters left in the box once any selected text
+                    ' is replaced. Row 0 stops at 8 hex digits, every other row at 2. Backspace
+                    ' (code 8) is always accepted, and every other non-hex key is rejected.
+                    If Me.TxtNumeric.Text.Length - Me.TxtNumeric.SelectionLength = 8 Then
                         e.Handled = True
                     End If
                 Else
-                    If Me.TxtNumeric.Text.Length = 2 Then
+                    If Me.TxtNumeric.Text.Length - Me.TxtNumeric.SelectionLength = 2 Then
                         e.Handled = True
                     End If
                 End If
@@ -390,7 +390,10 @@ Partial Public Class frmAdvancedDiagnostics
                 If intCounter = 2 Then
                     ' Data length is parsed as hex, so "0A" is 10 and triggers the prompt. This
                     ' row is not left-padded: a single digit such as "5" is sent as "&H5".
-                    intLengthEnteredAs00 = Convert.ToInt32(dgSerialToCan(1, intCounter).Value.ToString, 16)
+                    If Not Integer.TryParse(dgSerialToCan(1, intCounter).Value.ToString, System.Globalization.NumberStyles.HexNumber, Nothing, intLengthEnteredAs00) Then
+                        MessageBox.Show("Data length must be a hex value 00 to 08.", "Incorrect value", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        booSend = False
+                    End If
                     If intLengthEnteredAs00 > 8 Then
 
                         Dim result As DialogResult = MessageBox.Show("8 is the maximum value for data length. Do you wish to change the value to 8 and continue to send?", "Incorrect value", MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
