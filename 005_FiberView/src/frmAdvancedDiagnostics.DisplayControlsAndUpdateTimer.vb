@@ -438,7 +438,7 @@ Partial Public Class frmAdvancedDiagnostics
         Else : labModulatorOverTemperatureVal.Text = My.Resources.FiberViewResource.rs_OK
         End If
 
-        If clsModulatorStatus(intSelectedModulator).intModulatorAddress = -1 Then
+        If clsModulatorStatus(intSelectedModulator).intModulatorAddress <> -1 Then
             labModulatorAddressVal.Text = CStr(clsModulatorStatus(intSelectedModulator).intModulatorAddress)
         Else
             labModulatorAddressVal.Text = ""
