@@ -31,8 +31,8 @@ Public Class frmCommunicationsSettings
         lblPort.Text = My.Resources.FiberViewResource.rs_Port_Number
         Me.labTCPIPAddressMode.Text = My.Resources.FiberViewResource.rs_frmLaserConnection_labTCPIPAddressMode_T
         Me.btnSetEthernetValues.Text = My.Resources.FiberViewResource.rs_Set
-        Me.labTCPIPWatchdog.Text = My.Resources.FiberViewResource.rs_frmLaserConnection_labRS232Watchdog_T
-        Me.labTCPIPWatchdogTimeoutPeriod.Text = My.Resources.FiberViewResource.rs_frmLaserConnection_labRS232WatchdogTimeoutPeriod_T
+        Me.labTCPIPWatchdog.Text = My.Resources.FiberViewResource.rs_frmLaserConnection_labTCPIPWatchdog_T
+        Me.labTCPIPWatchdogTimeoutPeriod.Text = My.Resources.FiberViewResource.rs_frmLaserConnection_labTCPIPWatchdogTimeoutPeriod_T
     End Sub
 
     Private Sub frmCommunicationsSettings_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
