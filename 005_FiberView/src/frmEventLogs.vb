@@ -142,14 +142,14 @@ Public Class frmEventLogs
                 For i As Integer = 0 To 59
                     If logList(i).Count = 5 Then
                         ' Add a row to the datagridview
-                        dgLogs.Rows.Add()
-                        dgLogs.Rows(i).Cells(0).Value = logList(i)(0)
-                        dgLogs.Rows(i).Cells(1).Value = logList(i)(1)
+                        Dim rowIndex As Integer = dgLogs.Rows.Add()
+                        dgLogs.Rows(rowIndex).Cells(0).Value = logList(i)(0)
+                        dgLogs.Rows(rowIndex).Cells(1).Value = logList(i)(1)
                         ' The string fields are converted to Double and Byte at the call, outside
                         ' the helper's own Try.
-                        dgLogs.Rows(i).Cells(2).Value = GetEntryTypeString(logList(i)(2), logList(i)(3))
-                        dgLogs.Rows(i).Cells(3).Value = GetStatusString(logList(i)(3))
-                        dgLogs.Rows(i).Cells(4).Value = logList(i)(4)
+                        dgLogs.Rows(rowIndex).Cells(2).Value = GetEntryTypeString(logList(i)(2), logList(i)(3))
+                        dgLogs.Rows(rowIndex).Cells(3).Value = GetStatusString(logList(i)(3))
+                        dgLogs.Rows(rowIndex).Cells(4).Value = logList(i)(4)
                     End If
                     index = i
                 Next
@@ -159,6 +159,7 @@ Public Class frmEventLogs
             End If
         Catch e As Exception
             System.Console.WriteLine("frmEventLogs UpdateTable() index = " & index.ToString & " " & e.Message)
+            MessageBox.Show(e.Message)
         End Try
     End Sub
 
@@ -191,10 +192,11 @@ Public Class frmEventLogs
                 Next
                 laserDataWriter.WriteTextToFile(saveFileDlg.FileName, dataBuilder.ToString, False)
             Catch Exception As Exception
-                ' Only the file-in-use error is reported; any other failure ends the save with no
-                ' message.
+                ' The file-in-use error is reported with a hint; any other failure shows its message.
                 If Exception.Message.Contains("The process cannot access the file") Then
                     MessageBox.Show(Exception.Message & " Please close the file and try again")
+                Else
+                    MessageBox.Show(Exception.Message)
                 End If
             End Try
         End If

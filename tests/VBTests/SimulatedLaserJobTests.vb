@@ -104,6 +104,13 @@ Public Class SimulatedLaserJobTests
             ' The file is written in the background.
             Assert.True(WaitFor(Function() File.Exists(csv) AndAlso File.ReadAllLines(csv).Length = 61, 5000))
             Assert.Contains(File.ReadAllLines(csv), Function(l) l.Split(","c)(3) = Res.rs_Standby)
+            ' An entry the laser has not given leaves its row out, not the rest of the table.
+            Dim entries As List(Of List(Of String)) = server.SerialConnection.GetCommsController.LaserStatus.EventLogs
+            entries(0) = New List(Of String)
+            Member(logs, "tsRefresh").PerformClick()
+            Assert.True(WaitFor(Function() entries(0).Count = 5, 5000))
+            entries(0) = New List(Of String)
+            Assert.True(WaitFor(Function() grid.Rows.Count = 59, 20000), grid.Rows.Count.ToString())
         Finally
             CloseFiberView()
             File.Delete(csv)
