@@ -427,7 +427,7 @@ Partial Public Class frmLaserModules
 
             ' A row starts hidden, with its hide box ticked, when the grid's saved setting
             ' contains the row index as text, e.g. "3" for the fourth heading.
-            If My.Settings(moduleDictionary(dg)).Contains(Format(i, "")) Then
+            If Array.IndexOf(System.Text.RegularExpressions.Regex.Split(CStr(My.Settings(moduleDictionary(dg))), "\D+"), Format(i, "")) >= 0 Then
                 dg.Rows(i).Visible = False
                 dg.Rows(i).Cells(0).Value = True
             End If
