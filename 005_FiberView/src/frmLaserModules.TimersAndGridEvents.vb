@@ -164,7 +164,7 @@ Partial Public Class frmLaserModules
     Private Function PasswordCheck(ByVal password As String) As Boolean
 
         Dim result As Boolean
-        Dim fPass As New frmPassword
+        Using fPass As New frmPassword
         fPass.ShowDialog(Me)
 
         If (fPass.DialogResult = DialogResult.OK) Then
@@ -181,6 +181,8 @@ Partial Public Class frmLaserModules
         Else
 
         End If
+
+        End Using
 
         Return result
 
@@ -321,7 +323,7 @@ Partial Public Class frmLaserModules
         Dim swData As String = "&H00,&H00,&H00,&H28"
         Dim resetFIFOOverflow As String = ",&H00"           ' reset FIFO overflow. N/A
         Dim resetWarmupTimeout As String = ",&H04"         ' Reset Warmup timeout
-        Dim samplerVals As String = ",&FF,&FF,&FF,&FE"
+        Dim samplerVals As String = ",&HFF,&HFF,&HFF,&HFE"
         Dim spare As String = ",&H00,&H00,&H00,&H00"
 
         ' The parts are joined in a fixed order: switch data, FIFO reset, warm-up reset, sampler
@@ -540,6 +542,7 @@ Partial Public Class frmLaserModules
                 ' value is read back only through SendReadCommand.
                 tmrGetLaserData.Stop()
                 tmrReadDataStore.Stop()
+                tsRefresh.Enabled = True
                 ' The module id sent in each command is the column's header text, so the headers
                 ' must be the module numbers.
                 Dim modId As String = dgConfiguration.Columns(e.ColumnIndex).HeaderText
