@@ -29,7 +29,12 @@ Partial Public Class frmLaserSettings
             ' nudPDBrightnessChanged sets booFirstPointDiodeClick. bytPDBrightnessRecord keeps the
             ' last polled value, and Cancel restores it.
             If (booFirstPointDiodeClick = False) And (clsLaserSpec.booPointingDiodeFitted = True) Then
-                nudPDBrightness.Value = frmStart.LaserServerConnection.LaserData.byPointingDiodeBrightness.varActual
+                RemoveHandler nudPDBrightness.ValueChanged, AddressOf nudPDBrightnessChanged
+                Try
+                    nudPDBrightness.Value = frmStart.LaserServerConnection.LaserData.byPointingDiodeBrightness.varActual
+                Finally
+                    AddHandler nudPDBrightness.ValueChanged, AddressOf nudPDBrightnessChanged
+                End Try
                 bytPDBrightnessRecord = nudPDBrightness.Value
             End If
             ' The Local text set by the enable handlers is replaced with Remote on each tick for
@@ -524,6 +529,8 @@ Partial Public Class frmLaserSettings
                         ' If cancel is selected or DialogResult is closed prematurely.
                         panAlignmentLaser.Visible = False
                     End If
+                    frmRALWarn.Dispose()
+                    frmCheckPassword.Dispose()
                 End If
         End Select
 
