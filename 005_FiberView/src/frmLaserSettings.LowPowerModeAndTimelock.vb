@@ -26,7 +26,7 @@ Partial Public Class frmLaserSettings
                     Exit For
                 End If
             Next
-            For modCount = 0 To 7
+            For modCount = 0 To 6
                 If modCount + 7 < dgLowPowerMode.Rows.Count Then
                     ' Row 7 onward continues in the high byte, starting again at bit 1, so row 7
                     ' gives 2 and row 8 gives 4.
@@ -38,7 +38,7 @@ Partial Public Class frmLaserSettings
             ' Column 1 is used only when column 2 has no module set at all. A single tick in
             ' column 2 stops this fallback.
             If advLwByte = 0 And advHiByte = 0 Then ' if both are zero
-                For modCount = 0 To 7 ' get the modules from the first column 
+                For modCount = 0 To 6 ' get the modules from the first column 
                     If modCount < dgLowPowerMode.Rows.Count Then
                         ' Convert.ToInt32 turns True into 1 and an empty cell (Nothing) into 0, so
                         ' unfilled cells add nothing.
@@ -47,9 +47,9 @@ Partial Public Class frmLaserSettings
                         Exit For
                     End If
                 Next
-                For modCount = 8 To 15
+                For modCount = 7 To 13
                     If modCount < dgLowPowerMode.Rows.Count Then
-                        advHiByte = advHiByte + (Convert.ToInt32(dgLowPowerMode.Rows(modCount).Cells(1).Value) << (modCount + 1)) ' more modules
+                        advHiByte = advHiByte + (Convert.ToInt32(dgLowPowerMode.Rows(modCount).Cells(1).Value) << (modCount - 6)) ' more modules
                     Else
                         Exit For
                     End If
