@@ -170,7 +170,7 @@ Partial Public Class frmMain
             Dim listviewTemp As ListView = DirectCast(cntrl, ListView)
             For Each item As ListViewItem In listviewTemp.Items
                 For Each sub1 As ListViewItem.ListViewSubItem In item.SubItems
-                    item.ForeColor = color
+                    sub1.ForeColor = color
                 Next
                 item.ForeColor = color
             Next
@@ -200,9 +200,9 @@ Partial Public Class frmMain
 
         'check if this is statusbar control
         If cntrl.GetType Is GetType(ToolStrip) Then
-            ' Only the strip's child Controls are visited here. A failure on one child is
-            ' swallowed, so the remaining children are still processed.
-            For Each item As Control In cntrl.Controls
+            ' Only the strip's items are visited here. A failure on one item is
+            ' swallowed, so the remaining items are still processed.
+            For Each item As ToolStripItem In DirectCast(cntrl, ToolStrip).Items
                 Try
                     'in my case i just add the buttons
                     If item.GetType Is GetType(ToolStripButton) Then
