@@ -522,7 +522,7 @@ Partial Public Class frmMain
                     msmView_Display_Logs.Checked = True
                     frmSelectMainView.GetTabPages.SelectedIndex = 4
 
-                Case "frmPowerLog"
+                Case "frmPowerLog", "frmPowerTest_New"
 
                     msmView_Display_Maintenance_PowerTest.Checked = True
                     msmView_Display_Maintenance.Checked = True

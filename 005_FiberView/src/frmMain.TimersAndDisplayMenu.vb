@@ -437,6 +437,7 @@ Partial Public Class frmMain
                 powPassAccepted = False
             End If
         End If
+        frmPasswordCheck.Dispose()
         If powPassAccepted Then
             Select Case eProgramDisplayMode
 
