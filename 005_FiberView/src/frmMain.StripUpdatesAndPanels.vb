@@ -305,6 +305,7 @@ Partial Public Class frmMain
                 MessageBox.Show(FiberViewResource.rs_frmMain_User_access_level_has_not_been_changed_, FiberViewResource.rs_frmMain_Incorrect_Password, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
         End If
+        frmPass.Dispose()
 
     End Sub
 
@@ -358,13 +359,13 @@ Partial Public Class frmMain
                 frmPanOverView.Show()
                 msmView_Display_SystemStatus.Checked = True
 
-                ' Display the Process Cycle Editor if logged in as maintenance or programmer
+                ' Display the Parameter Editor if logged in as maintenance or programmer
                 If shoCurrentAccessLevel = LaserConstants.AccessLevels.Maintenance Or shoCurrentAccessLevel = LaserConstants.AccessLevels.Programmer Then
                     frmPanMainView = New frmParameterEditor
                     frmPanMainView.TopLevel = False
                     frmPanMainView.Parent = panMainView
                     frmPanMainView.Show()
-                    msmView_Display_ProcessCycleEditor.Checked = True
+                    msmView_Display_AdvancedParameterProgramming.Checked = True
                     frmSelectMainView.GetTabPages.SelectedIndex = 2
                 Else    ' display the System Overview if logged in as lockout or operator
                     frmPanMainView = New frmSystemOverView
