@@ -574,7 +574,7 @@ Partial Public Class frmOldParameterEditor
     Private Sub nudParameterSetNumber_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles nudParameterSetNumber.KeyDown
 
         ' Turn off the arrow key beep on the up-down controls, but not the keyboard entry beep
-        e.SuppressKeyPress = True
+        If (e.KeyCode = System.Windows.Forms.Keys.Up) OrElse (e.KeyCode = System.Windows.Forms.Keys.Down) Then e.SuppressKeyPress = True
 
     End Sub
 
@@ -661,7 +661,7 @@ Partial Public Class frmOldParameterEditor
     Private Sub nudMeanDemand_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles nudMeanDemand.KeyDown
 
         ' Turn off the arrow key beep on the up-down controls, but not the keyboard entry beep
-        e.SuppressKeyPress = True
+        If (booAllowUserToEnterParameterValues = False) OrElse (e.KeyCode = System.Windows.Forms.Keys.Up) OrElse (e.KeyCode = System.Windows.Forms.Keys.Down) Then e.SuppressKeyPress = True
 
     End Sub
 
@@ -837,7 +837,7 @@ Partial Public Class frmOldParameterEditor
     Private Sub nudPeakDemand_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles nudPeakDemand.KeyDown
 
         ' Turn off the arrow key beep on the up-down controls, but not the keyboard entry beep
-        e.SuppressKeyPress = True
+        If (booAllowUserToEnterParameterValues = False) OrElse (e.KeyCode = System.Windows.Forms.Keys.Up) OrElse (e.KeyCode = System.Windows.Forms.Keys.Down) Then e.SuppressKeyPress = True
 
     End Sub
 
