@@ -160,6 +160,7 @@ Partial Public Class frmOldParameterEditor
                     ' with no pierce scaling.
                     nudPeakDemand.Maximum = CDec(sinMaxPeakDemandPercentage)
                     nudPeakDemand.Minimum = 0
+                    nudPeakDemand.Value = CDec((clsParameterSetData(clsActiveSet.objActual).clsPeakCurrentDemand.objActual / clsParameterLimits.clsPeakCurrentDemand.sinScaledMaxVal) * 100)
 
                 Case FeatureStatus.Present
                     'If the peak demand level is below the previously set mean demand level, then the minimum

@@ -106,9 +106,10 @@ Public Class ParameterJobTests
         Dim main As FiberView.frmMain = MainWindowOnSimulator("Cased")
         Dim laser As Object = SimulatedLaserState()
         Setting("modLaserDefs", "clsLaserSpec").booLibraryShapesSupported = False
+        laser.ParameterSets(4).PeakCurrentDemand = New Byte() {2, 238}
         Dim edit As Form = Editor(main)
         Assert.IsType(Of FiberView.frmOldParameterEditor)(edit)
-        Dim setNumber As NumericUpDown = Member(edit, "nudParameterSetNumber"), mean As NumericUpDown = Member(edit, "nudMeanDemand")
+        Dim setNumber As NumericUpDown = Member(edit, "nudParameterSetNumber"), mean As NumericUpDown = Member(edit, "nudMeanDemand"), peak As NumericUpDown = Member(edit, "nudPeakDemand")
         setNumber.Value = 5
         Assert.True(WaitFor(Function() laser.ActiveParamSet = 5, 10000))
         WaitFor(Function() False, 1500)
@@ -117,6 +118,7 @@ Public Class ParameterJobTests
         ' Set 4 made active and shown, then set 5 again: the editor shows what the laser holds.
         setNumber.Value = 4
         Assert.True(WaitFor(Function() laser.ActiveParamSet = 4 AndAlso mean.Value = 0, 10000))
+        Assert.True(WaitFor(Function() peak.Value = 50, 10000), peak.Value.ToString())
         setNumber.Value = 5
         Assert.True(WaitFor(Function() laser.ActiveParamSet = 5 AndAlso mean.Value = 30, 10000), mean.Value.ToString())
     End Sub
