@@ -38,6 +38,8 @@ Partial Public Class frmOldParameterEditor
         Public y As Integer
     End Structure
 
+    Private Declare Function ReleaseDC Lib "user32" (ByVal hWnd As IntPtr, ByVal hDC As IntPtr) As Integer
+
     ''' <summary>
     ''' Values match the SelectedIndex of cboTriggerMode.
     ''' </summary>
@@ -136,11 +138,12 @@ Partial Public Class frmOldParameterEditor
         GetCursorPos(point)
         ' The line is found by reading the colour of the pixel under the cursor from the screen,
         ' in screen coordinates from GetCursorPos, and comparing it with Color.Green.
-        Dim col As Color = ColorTranslator.FromOle(GetPixel(GetDC(0), point.x, point.y))
+        Dim hDC As IntPtr = GetDC(0)
+        Dim col As Color = ColorTranslator.FromOle(GetPixel(hDC, point.x, point.y))
         ' Nothing happens unless the click lands exactly on a green pixel.
         If col = Color.Green Then
-            Dim col1 As Color = ColorTranslator.FromOle(GetPixel(GetDC(0), point.x + 3, point.y))
-            Dim col2 As Color = ColorTranslator.FromOle(GetPixel(GetDC(0), point.x - 3, point.y))
+            Dim col1 As Color = ColorTranslator.FromOle(GetPixel(hDC, point.x + 3, point.y))
+            Dim col2 As Color = ColorTranslator.FromOle(GetPixel(hDC, point.x - 3, point.y))
             ' Green 3 pixels to the left and right means a horizontal line, so the drag is
             ' vertical. Otherwise green 3 pixels above and below means a vertical line and a
             ' horizontal drag.
@@ -151,8 +154,8 @@ Partial Public Class frmOldParameterEditor
                 intYStart = e.Y
                 booDraggingYEnabled = True
             Else
-                Dim col3 As Color = ColorTranslator.FromOle(GetPixel(GetDC(0), point.x, point.y + 3))
-                Dim col4 As Color = ColorTranslator.FromOle(GetPixel(GetDC(0), point.x, point.y - 3))
+                Dim col3 As Color = ColorTranslator.FromOle(GetPixel(hDC, point.x, point.y + 3))
+                Dim col4 As Color = ColorTranslator.FromOle(GetPixel(hDC, point.x, point.y - 3))
                 If col3 = Color.Green And col4 = Color.Green Then
                     picOutputDisplay.Cursor = Cursors.SizeWE
                     intXStart = e.X
@@ -160,21 +163,23 @@ Partial Public Class frmOldParameterEditor
                 End If
             End If
         End If
+        ReleaseDC(IntPtr.Zero, hDC)
     End Sub
 
     Private Sub picOutputDisplay_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picOutputDisplay.MouseMove
         Dim intXLength, intYLength As Integer
         Dim point As POINTAPI
         GetCursorPos(point)
-        Dim col As Color = ColorTranslator.FromOle(GetPixel(GetDC(0), point.x, point.y))
+        Dim hDC As IntPtr = GetDC(0)
+        Dim col As Color = ColorTranslator.FromOle(GetPixel(hDC, point.x, point.y))
         If col = Color.Green Then
-            Dim col1 As Color = ColorTranslator.FromOle(GetPixel(GetDC(0), point.x + 3, point.y))
-            Dim col2 As Color = ColorTranslator.FromOle(GetPixel(GetDC(0), point.x - 3, point.y))
+            Dim col1 As Color = ColorTranslator.FromOle(GetPixel(hDC, point.x + 3, point.y))
+            Dim col2 As Color = ColorTranslator.FromOle(GetPixel(hDC, point.x - 3, point.y))
             If col1 = Color.Green And col2 = Color.Green Then
                 picOutputDisplay.Cursor = Cursors.SizeNS
             Else
-                Dim col3 As Color = ColorTranslator.FromOle(GetPixel(GetDC(0), point.x, point.y + 3))
-                Dim col4 As Color = ColorTranslator.FromOle(GetPixel(GetDC(0), point.x, point.y - 3))
+                Dim col3 As Color = ColorTranslator.FromOle(GetPixel(hDC, point.x, point.y + 3))
+                Dim col4 As Color = ColorTranslator.FromOle(GetPixel(hDC, point.x, point.y - 3))
                 If col3 = Color.Green And col4 = Color.Green Then
                     picOutputDisplay.Cursor = Cursors.SizeWE
                 End If
@@ -186,6 +191,7 @@ Partial Public Class frmOldParameterEditor
                 picOutputDisplay.Cursor = Cursors.Default
             End If
         End If
+        ReleaseDC(IntPtr.Zero, hDC)
 
         If booDraggingYEnabled = True Then
             intXLength = 0
@@ -193,7 +199,7 @@ Partial Public Class frmOldParameterEditor
             ' demand.
             intYLength = intYStart - e.Y
             ' Each pixel is 0.1 of mean demand, so dragging up 10 pixels adds 1.0.
-            nudMeanDemand.Value = nudMeanDemand.Value + intYLength * 0.1
+            nudMeanDemand.Value = Math.Max(nudMeanDemand.Minimum, Math.Min(nudMeanDemand.Maximum, nudMeanDemand.Value + CDec(intYLength * 0.1)))
             ' The start is reset on every move, so each change is relative to the previous mouse
             ' event, not to where the drag began.
             intYStart = e.Y
