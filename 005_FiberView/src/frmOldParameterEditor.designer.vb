@@ -554,7 +554,7 @@ Partial Class frmOldParameterEditor
         'frmOldParameterEditor
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
-        Me.ClientSize = New System.Drawing.Size(622, 369)
+        Me.ClientSize = New System.Drawing.Size(671, 417)
         Me.ControlBox = False
         Me.Controls.Add(Me.labDutyCycleVal)
         Me.Controls.Add(Me.panOutputParameters)
