@@ -365,6 +365,7 @@ Partial Public Class frmParameterEditor
                 nudParameterSetNumber.Enabled = True
                 booLocallyLoadingParameterSet = False
                 MessageBox.Show(My.Resources.FiberViewResource.rs_frmParameterEditor_Failed_to_read_parameter_set_data_before_timeout_, My.Resources.FiberViewResource.rs_frmParameterEditor_Failed_to_Read_Data, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
             Else
                 pbLoad.Position = intTimeoutCounter
             End If

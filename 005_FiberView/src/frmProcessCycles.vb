@@ -269,6 +269,7 @@ Public Class frmProcessCycles
                 booForcedLoadOfActiveProcessCycleInProgress = False
                 MessageBox.Show(rs_frmProcessCycles_Failed_to_read_process_cycle_data_before_timeout_, rs_frmProcessCycles_Failed_to_Read_Data, _
                                 MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
             Else
                 pbLoad.Position = shoPositionValue
             End If

@@ -220,6 +220,7 @@ Partial Public Class frmShapeEditor
 				MessageBox.Show(rs_frmShapeEditor_Failed_to_read_library_shape_data_before_timeout_, _
 								rs_frmShapeEditor_Failed_to_Read_Data, _
 								MessageBoxButtons.OK, MessageBoxIcon.Information)
+				Exit Sub
 			Else
 				pbLoad.Position = intTryNumber
 			End If
@@ -320,6 +321,7 @@ Partial Public Class frmShapeEditor
 				MessageBox.Show(rs_frmShapeEditor_Failed_to_read_parameter_set_data_before_timeout_, _
 								rs_frmShapeEditor_Failed_to_Read_Data, _
 								MessageBoxButtons.OK, MessageBoxIcon.Information)
+				Exit Sub
 			Else
 				pbLoad.Position = intTryNumber
 			End If
