@@ -140,10 +140,10 @@ Partial Public Class frmParameterEditor
         If Not booLocallyLoadingParameterSet Then
 
             If nudFrequency.Value <> 0 Then
-                ' Math.Round rounds halves to even, so 1000 / 400 = 2.5 gives 2. With frequency 3
+                ' Math.Floor rounds down, so 1000 / 400 = 2.5 gives 2. With frequency 3
                 ' the cap is 333. A width of 334 becomes 333 minus one increment, while 333 itself
                 ' is kept because the test below is strictly greater.
-                dblMaxWidth = Round(1000 / nudFrequency.Value, 0)
+                dblMaxWidth = Floor(1000 / nudFrequency.Value)
                 If nudWidth.Value > CDec(dblMaxWidth) Then
                     ' Setting Value here raises nudWidth_ValueChanged again before this call
                     ' finishes, and the second pass sees a width inside the cap. A result below
