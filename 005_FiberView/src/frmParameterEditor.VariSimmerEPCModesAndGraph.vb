@@ -395,7 +395,10 @@ Partial Public Class frmParameterEditor
                 ElseIf e.Button = Windows.Forms.MouseButtons.Right Then
                     'IF right click pressed track moused horizontally, set frequency variable
                     'The frequency associated with the chosen x axis position needs to be calculated
-                    nudFrequency.Value = CDec((sinXDragPosition * (10)) / ((picOutputDisplay.Width - (intGraphLeftMargin + intGraphRightMargin)) / sinPixelsPerXAxisGraphUnit))
+                    Dim sinFrequencyInterim As Single = CSng((sinXDragPosition * (10)) / ((picOutputDisplay.Width - (intGraphLeftMargin + intGraphRightMargin)) / sinPixelsPerXAxisGraphUnit))
+                    If sinFrequencyInterim >= CSng(nudFrequency.Minimum) And sinFrequencyInterim <= CSng(nudFrequency.Maximum) Then
+                        nudFrequency.Value = CDec(sinFrequencyInterim)
+                    End If
                 End If
             End If
             intXStart = e.X
