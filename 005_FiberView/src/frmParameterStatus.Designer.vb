@@ -536,7 +536,6 @@ Partial Class frmParameterStatus
         Me.nudTimedMode.Name = "nudTimedMode"
         Me.nudTimedMode.Size = New System.Drawing.Size(66, 20)
         Me.nudTimedMode.TabIndex = 4
-        Me.nudTimedMode.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         'nudShotsMode
         '
@@ -545,7 +544,6 @@ Partial Class frmParameterStatus
         Me.nudShotsMode.Name = "nudShotsMode"
         Me.nudShotsMode.Size = New System.Drawing.Size(66, 20)
         Me.nudShotsMode.TabIndex = 3
-        Me.nudShotsMode.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         'rbTimedMode
         '

@@ -138,6 +138,12 @@ Public Class frmParameterStatus
                 frmStart.DeleteSchedulerTask("ReadVariableZoneParameter," & Format(CType(5, LaserConstants.LaserControlZones), "") & "," & 1 & "," & Format(LaserConstants.VariableZoneParametersMCIF.cEPCLevel, ""))
             End If
         End If
+        If clsLaserSpec.booBurstModeSupported Then
+            If Not (Application.OpenForms().OfType(Of frmMCIF).Any Or _
+                Application.OpenForms().OfType(Of frmParameterEditor).Any) Then
+                frmStart.DeleteSchedulerTask("ReadVariableZoneParameter," & Format(LaserConstants.LaserControlZones.cVariableZone, "") & "," & 1 & "," & Format(LaserConstants.VariableZoneParameters.cBurstModeDuration, ""))
+            End If
+        End If
     End Sub
 
     Private Sub frmParameterStatus_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -214,11 +220,15 @@ Public Class frmParameterStatus
 
         ' These ranges replace the designer's default 0 to 100. Both burst inputs accept 1 to
         ' 10000, in shots or milliseconds.
+        RemoveHandler Me.nudShotsMode.ValueChanged, AddressOf nudShotsMode_ValueChanged
+        RemoveHandler Me.nudTimedMode.ValueChanged, AddressOf nudTimedMode_ValueChanged
         Me.nudShotsMode.Maximum = 10000
         Me.nudShotsMode.Minimum = 1
 
         Me.nudTimedMode.Maximum = 10000
         Me.nudTimedMode.Minimum = 1
+        AddHandler Me.nudShotsMode.ValueChanged, AddressOf nudShotsMode_ValueChanged
+        AddHandler Me.nudTimedMode.ValueChanged, AddressOf nudTimedMode_ValueChanged
 
         Me.picOutputDisplay.Width = OutputGraphWidth
         Me.picOutputDisplay.Height = OutputGraphHeight
@@ -385,6 +395,7 @@ Public Class frmParameterStatus
                 Me.tmrLoadActiveParameterSet.Enabled = False
                 Me.pbLoad.Visible = False
                 MessageBox.Show(My.Resources.FiberViewResource.rs_frmParameterStatus_Failed_to_read_parameter_set_data_before_timeout_, My.Resources.FiberViewResource.rs_frmParameterStatus_Failed_to_Read_Data, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
             End If
         End If
 

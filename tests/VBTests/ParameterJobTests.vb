@@ -15,10 +15,14 @@ Public Class ParameterJobTests
     Public Sub ParameterStatusSetsTheActiveSetAndBurstModeAndRoundTripsAPpsFile()
         Dim main As FiberView.frmMain = MainWindowOnSimulator("Cased")
         Dim laser As Object = SimulatedLaserState()
+        laser.BurstModeDuration = "0x00,0x00,0x00,0x0A"
         ' The overview's Parameters tab.
         DirectCast(Member(Member(main, "frmPanSelectOverView"), "tabSelectOverview"), TabControl).SelectedIndex = 1
         Assert.True(WaitFor(Function() TypeOf Member(main, "frmPanOverView") Is FiberView.frmParameterStatus, 5000))
         Dim status As FiberView.frmParameterStatus = Member(main, "frmPanOverView")
+        ' Opening the tab leaves the laser's burst duration as it was.
+        WaitFor(Function() False, 3000)
+        Assert.Equal("0x00,0x00,0x00,0x0A", laser.BurstModeDuration)
         DirectCast(Member(status, "nudParameterSetNumber"), NumericUpDown).Value = 7
         Assert.True(WaitFor(Function() laser.ActiveParamSet = 7, 5000))
         DirectCast(Member(status, "rbShotsMode"), RadioButton).Checked = True
