@@ -86,6 +86,7 @@ Public Class frmPowerCal
     Private customersFibrePierceEnabled As Object
     Private customersExternalSimmerMode As Object
     Private customersSimmerMode As Object
+    Private customersSettingsCaptured As Boolean = False
 
     Private Sub BtnStart_Click(sender As Object, e As EventArgs) Handles btnStart.Click
         ' Increment and warm-up time stay fixed for the whole run. ResetControls re-enables them.
@@ -141,6 +142,8 @@ Public Class frmPowerCal
         'also reset laser to pre calibration state
         ResetControls()
         turnLaserOff()
+        If Not customersSettingsCaptured Then Exit Sub
+        customersSettingsCaptured = False
         frmStart.LaserServerConnection.LaserData.booRemoteControlOn.varDemand = customersControlMode
         frmStart.LaserServerConnection.LaserData.clsParameterSetData(1).clsShapeLibraryID.varDemand = customersShapeLibraryID
         frmStart.LaserServerConnection.LaserData.clsParameterSetData(1).clsMeanCurrentDemand.varDemand = customersMeanCurrentDemand
@@ -193,20 +196,17 @@ Public Class frmPowerCal
         Dim maxPower0P05 As Integer = CInt(clsLaserSpec.shoMaximumLaserPower / 100 * 5)
         If clsLaserPower.objActual >= clsLaserSpec.shoMaximumLaserPower + maxPower0P05 Then
             'one of two maximum value checks - laser power or calibration factor
-            turnLaserOff()
-            ResetControls()
+            BtnStop_Click(btnStop, EventArgs.Empty)
             lblCalStatus.Text = "Reached Maximum Power"
         ElseIf calInc >= 100 - frmStart.LaserServerConnection.LaserData.intOutputPowerHeadroom Then
-            turnLaserOff()
-            ResetControls()
+            BtnStop_Click(btnStop, EventArgs.Empty)
             lblCalStatus.Text = "Reached Maximum Calibration Factor"
         Else
             ' Any alarm during the run aborts it and demands off.
             If Not BuildAlarmStatusString() = My.Resources.FiberViewResource.rs_modFunctions_No_Alarms_Present Then
                 lblOnWarn.Text = "The laser has an alarm that needs to be cleared before calibration can take place." & System.Environment.NewLine & _
                 "Please clear the alarm before pressing the Start button"
-                turnLaserOff()
-                ResetControls()
+                BtnStop_Click(btnStop, EventArgs.Empty)
             Else
                 lblOnWarn.Text = ""
                 If booLaserOFF Then
@@ -236,12 +236,13 @@ Public Class frmPowerCal
                         customersExternalPowerControlEnabled = frmStart.LaserServerConnection.LaserData.clsParameterSetData(1).clsExternalPowerControlEnabled.varActual
                         customersExternalTriggerEnabled = frmStart.LaserServerConnection.LaserData.clsParameterSetData(1).clsExternalTriggerEnabled.varActual
                         customersExternalVariMode = frmStart.LaserServerConnection.LaserData.clsParameterSetData(1).clsExternalVariMode.varActual
-                        customersVariMode = (frmStart.LaserServerConnection.LaserData.clsParameterSetData(1).clsVariMode.varActual = 0)
+                        customersVariMode = frmStart.LaserServerConnection.LaserData.clsParameterSetData(1).clsVariMode.varActual
                         customersExternalPowerControlMode = frmStart.LaserServerConnection.LaserData.clsParameterSetData(1).clsExternalPowerControlMode.varActual
                         customersExternalTriggerMode = frmStart.LaserServerConnection.LaserData.clsParameterSetData(1).clsExternalTriggerMode.varActual
                         customersFibrePierceEnabled = frmStart.LaserServerConnection.LaserData.clsParameterSetData(1).clsFibrePierceEnabled.varActual
                         customersExternalSimmerMode = frmStart.LaserServerConnection.LaserData.clsParameterSetData(1).clsExternalSimmerMode.varActual
                         customersSimmerMode = frmStart.LaserServerConnection.LaserData.clsParameterSetData(1).clsSimmerMode.varActual
+                        customersSettingsCaptured = True
                         'Set calibration parameters
 
                         frmStart.LaserServerConnection.LaserData.booRemoteControlOn.varDemand = False
