@@ -1399,7 +1399,9 @@ Public Class frmPowerTest_New
         End If
 
         ' Display the drawn plot
+        Dim imgPrevious As Image = picOutputDisplay.Image
         picOutputDisplay.Image = Bmp
+        If imgPrevious IsNot Nothing Then imgPrevious.Dispose()
 
         ' Free used resources
         gbGrid.Dispose()
@@ -1425,7 +1427,7 @@ Public Class frmPowerTest_New
         Dim blnOkToProceed As Boolean = True
 
         'Provide a warning to the user of the damage arbitrary raising of the power demand may have on their laser
-        If clsLaserSpec.byLaserStyle <> 0 Or Not (clsLaserSpec.byLaserStyle = 2) Or Not (clsLaserSpec.byLaserStyle = 128) Then
+        If clsLaserSpec.byLaserStyle <> 0 AndAlso clsLaserSpec.byLaserStyle <> 2 AndAlso clsLaserSpec.byLaserStyle <> 128 Then
 
             ' On No nothing is changed and the state machine timer is not started.
             If MessageBox.Show("You have a high powered laser. Running Auto Calibration could seriously damage your laser!" & Environment.NewLine & "Do you wish to continue?", "WARNING!", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
