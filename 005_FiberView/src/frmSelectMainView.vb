@@ -120,13 +120,13 @@ Public Class frmSelectMainView
                 booSwitchFormRequest = True
                 selectedTab = tpMaintenance
 
-            Case 6
+            Case Me.tabSelectMainView.TabPages.IndexOf(tpLaserModules)
                 'Laser Modules
                 eRequiredForm = eDisplayForms.LaserModules
                 booSwitchFormRequest = True
                 selectedTab = tpLaserModules
 
-            Case 7
+            Case Me.tabSelectMainView.TabPages.IndexOf(tpControllerLogs)
                 'Controller Logs
                 eRequiredForm = eDisplayForms.ControllerLogs
                 booSwitchFormRequest = True
