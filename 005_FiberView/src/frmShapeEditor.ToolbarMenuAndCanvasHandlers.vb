@@ -106,8 +106,8 @@ Partial Public Class frmShapeEditor
     End Sub
 
     Private Sub tmrUpdateDisplay_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrUpdateDisplay.Tick
-        Dim intPercentageAlarmSetting1 As Integer = 950
-        Dim intPercentageAlarmSetting2 As Integer = 900
+        Dim intPercentageAlarmSetting1 As Integer = 95
+        Dim intPercentageAlarmSetting2 As Integer = 90
 
         'Read latest status
         frmStart.ExecuteSingleCommunicationsTask("ReadShapeLibraryStatus")
@@ -122,12 +122,12 @@ Partial Public Class frmShapeEditor
         ' CInt rounds to the nearest whole number and sends halves to the even neighbour, so 24.5
         ' shows as position 24.
         pbSegmentUsage.Position = CInt(sngPercent)
-        ' The colour is chosen from the same unrounded value shown in the label, not from the
-        ' rounded bar position.
-        If sngPercent > intPercentageAlarmSetting1 Then
+        ' The colour is chosen from the share in use, 100 less the unrounded value shown in the
+        ' label, not from the rounded bar position.
+        If 100 - sngPercent > intPercentageAlarmSetting1 Then
             pbSegmentUsage.ColorBarCenter = System.Drawing.Color.Red
             pbSegmentUsage.ColorBarBorder = System.Drawing.Color.Red
-        ElseIf sngPercent > intPercentageAlarmSetting2 Then
+        ElseIf 100 - sngPercent > intPercentageAlarmSetting2 Then
             pbSegmentUsage.ColorBarCenter = System.Drawing.Color.Yellow
             pbSegmentUsage.ColorBarBorder = System.Drawing.Color.Yellow
         Else
@@ -421,6 +421,7 @@ Partial Public Class frmShapeEditor
             Dim gbGradientGreen As New LinearGradientBrush(recBackGround, myGraphBottomGradientColour, myGraphTopGradientColour, _
              LinearGradientMode.Vertical)
             myPaintGraphics.FillPolygon(gbGradientGreen, arrPoints)
+            gbGradientGreen.Dispose()
         End If
 
         'Draw data points and the connecting line
@@ -483,7 +484,9 @@ Partial Public Class frmShapeEditor
         arrClearPolygon(4) = New Point(picCanvas.Width, picCanvas.Height - cBaseMargin)
         arrClearPolygon(5) = New Point(picCanvas.Width, 0)
         myCanvasColor = picCanvas.BackColor
-        myPaintGraphics.FillPolygon(New System.Drawing.SolidBrush(myCanvasColor), arrClearPolygon)
+        Using brCanvas As New System.Drawing.SolidBrush(myCanvasColor)
+            myPaintGraphics.FillPolygon(brCanvas, arrClearPolygon)
+        End Using
         e.Graphics.DrawImageUnscaled(myPaintBitmap, 0, 0)
 
         myAxisPen.Dispose()
@@ -492,6 +495,7 @@ Partial Public Class frmShapeEditor
         myAxisHighlightDashedPen.Dispose()
         myRelativeModePen.Dispose()
         myPaintGraphics.Dispose()
+        myPaintBitmap.Dispose()
         fntVerticalLabels.Dispose()
         fntHorizontalLabels.Dispose()
     End Sub
@@ -648,7 +652,7 @@ Partial Public Class frmShapeEditor
             ValidationDataPoint = (ValidatePointDataEntryPosition(dataPoint, m_intSelectedDataPoint))
             'If OK move point
             colDataPoints(m_intSelectedDataPoint).Power = ValidationDataPoint.Power
-            colDataPoints(m_intSelectedDataPoint).Location = New Point(colDataPoints(m_intSelectedDataPoint).Location.X, ConvertPowerValueToYCanvasLocation(nudPower.Value))
+            colDataPoints(m_intSelectedDataPoint).Location = New Point(colDataPoints(m_intSelectedDataPoint).Location.X, ConvertPowerValueToYCanvasLocation(ValidationDataPoint.Power))
             picCanvas.Invalidate()
         End If
     End Sub

@@ -328,6 +328,7 @@ Public Class LibraryShapeDisplayPanel1
             ' baseline.
             linGrBrush = New Drawing2D.LinearGradientBrush(fillRect, colGradientFillColour, colGradientBackColour, LinearGradientMode.Vertical)
             fGraphic.FillPolygon(linGrBrush, colPointsArray)
+            linGrBrush.Dispose()
         End If
 
         Dim objPoint As objDataPoint
@@ -362,7 +363,9 @@ Public Class LibraryShapeDisplayPanel1
         colPointsArray(3) = New Point(picCanvas.Width - cRightMargin + 1, picCanvas.Height - cBaseMargin)
         colPointsArray(4) = New Point(picCanvas.Width, picCanvas.Height - cBaseMargin)
         colPointsArray(5) = New Point(picCanvas.Width, 0)
-        fGraphic.FillPolygon(New SolidBrush(Me.picCanvas.BackColor), colPointsArray)
+        Using brMask As New SolidBrush(Me.picCanvas.BackColor)
+            fGraphic.FillPolygon(brMask, colPointsArray)
+        End Using
         e.Graphics.DrawImageUnscaled(bmp, 0, 0)
         ' Release the graphic.
         solidBlackPen.Dispose()
@@ -371,6 +374,7 @@ Public Class LibraryShapeDisplayPanel1
         dashedWhitePen.Dispose()
         dashedRedPen.Dispose()
         fGraphic.Dispose()
+        bmp.Dispose()
 
     End Sub
 
