@@ -829,11 +829,12 @@ Public Class frmProcessCycleEditor
             Dim fs As New FileStream(SaveFileDialog1.FileName, FileMode.Create)
             Dim formatter As New BinaryFormatter
 
-            ' Serialize the object into the file stream
-            formatter.Serialize(fs, clsTempProcessCycle)
-
-            ' Close the file stream
-            fs.Close()
+            ' Serialize the object into the file stream, closing it whether or not that succeeds
+            Try
+                formatter.Serialize(fs, clsTempProcessCycle)
+            Finally
+                fs.Close()
+            End Try
 
             'Reset the prompt value since the data are no longer 'on-screen', i.e. no edits are pending
             booFormActionsPending = False
@@ -876,11 +877,12 @@ Public Class frmProcessCycleEditor
                 Dim fs As Object = New FileStream(OpenFileDialog1.FileName, FileMode.Open)
                 Dim formatter As New BinaryFormatter
 
-                ' Deserialize the object from the file stream
-                clsTempProcessCycle = CType(formatter.Deserialize(fs), FiberViewClassLib.clsProcessCycle)
-
-                ' Close the file stream
-                fs.close()
+                ' Deserialize the object from the file stream, closing it whether or not that succeeds
+                Try
+                    clsTempProcessCycle = CType(formatter.Deserialize(fs), FiberViewClassLib.clsProcessCycle)
+                Finally
+                    fs.close()
+                End Try
 
                 ' refresh the GridView to be consistent with clsTempProcessCycle data
                 PopulateDataGridViewWithProcessCycleData()

@@ -435,8 +435,11 @@ Public Class frmProcessCycles
         'If we get here they want to open the selected file
         fstFileStream = New FileStream(OpenFileDialog1.FileName, FileMode.Open)
         binBinaryFormatter = New BinaryFormatter
-        clsProcessCycleData(CInt(clsActiveProcessCycle.objActual)) = CType(binBinaryFormatter.Deserialize(fstFileStream), clsProcessCycle)
-        fstFileStream.close()
+        Try
+            clsProcessCycleData(CInt(clsActiveProcessCycle.objActual)) = CType(binBinaryFormatter.Deserialize(fstFileStream), clsProcessCycle)
+        Finally
+            fstFileStream.close()
+        End Try
         lvProcessCycleData.Clear()
         ConfigureListViewDisplay()
         DisplayActiveProcessCycleData()
@@ -481,8 +484,11 @@ Public Class frmProcessCycles
 
         fstFileStream = New FileStream(SaveFileDialog1.FileName, FileMode.Create)
         binBinaryFormatter = New BinaryFormatter
-        binBinaryFormatter.Serialize(fstFileStream, clsProcessCycleData(CInt(clsActiveProcessCycle.objActual)))
-        fstFileStream.close()
+        Try
+            binBinaryFormatter.Serialize(fstFileStream, clsProcessCycleData(CInt(clsActiveProcessCycle.objActual)))
+        Finally
+            fstFileStream.close()
+        End Try
     End Sub
 
     Private Function CantDoThatBecauseProcessCycleRunning() As Boolean

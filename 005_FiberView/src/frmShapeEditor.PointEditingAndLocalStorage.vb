@@ -423,9 +423,12 @@ Partial Public Class frmShapeEditor
         Next
 
         objDataFileStream = New IO.FileStream(SaveFileDialog1.FileName, IO.FileMode.Create)
-        objBinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter
-        objBinaryFormatter.Serialize(objDataFileStream, colForFileSave)     'It's possible to serialize and pass a data object, eg, the entire contents of a database, to this format
-        objDataFileStream.Close()
+        Try
+            objBinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+            objBinaryFormatter.Serialize(objDataFileStream, colForFileSave)     'It's possible to serialize and pass a data object, eg, the entire contents of a database, to this format
+        Finally
+            objDataFileStream.Close()
+        End Try
         booFormActionsPending = False
 
     End Sub
@@ -453,13 +456,17 @@ Partial Public Class frmShapeEditor
         DialogResult = OpenFileDialog1.ShowDialog()
         If DialogResult = Windows.Forms.DialogResult.Cancel Then Exit Sub
 
+        objObjectForFileTransfer = New IO.FileStream(OpenFileDialog1.FileName, IO.FileMode.Open)
+        Try
+            objBinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+            objCollectionSideFromFile = objBinaryFormatter.Deserialize(objObjectForFileTransfer)
+        Finally
+            objObjectForFileTransfer.close()
+        End Try
+
         colDataPoints.Clear()
         m_intSelectedDataPoint = -1
-
-        objObjectForFileTransfer = New IO.FileStream(OpenFileDialog1.FileName, IO.FileMode.Open)
-        objBinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter
-        objCollectionSideFromFile = objBinaryFormatter.Deserialize(objObjectForFileTransfer)
-        objObjectForFileTransfer.close()
+        ClearUndoInformation()
 
         If TypeOf objCollectionSideFromFile(0) Is String Then
             txtProductIDVal.Text = objCollectionSideFromFile(0)
