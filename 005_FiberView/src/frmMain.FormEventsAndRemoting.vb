@@ -253,7 +253,7 @@ Partial Public Class frmMain
 
         Dim timeChange As TimeSpan = datCurrentUpdateTimeRecord.Subtract(datInitialUpdateTimeRecord)
 
-        If (timeChange.Seconds > 0 Or timeChange.Minutes > 0) Then
+        If timeChange.Ticks > 0 Then
             frmStart.ReadParameterSetStatus((parameterIndex))
             readParameterSet = False
             parameterSetData = shuiCommunications.SendParameterSetDataToShui(parameterIndex)

@@ -418,11 +418,9 @@ Public Class frmParameterStatus
                 frmStart.ReadParameterSetStatus(clsActiveSet.objDemand)
                 Dim datWaitTime As System.DateTime
                 datWaitTime = frmStart.LaserServerConnection.LaserData.clsParameterSetData(clsActiveSet.objDemand).datLastUpdated
-                ' TimeSpan.Seconds is only the seconds part (0 to 59), not the total. A newer
-                ' timestamp 1.4 s after the snapshot gives 1 and ends the wait. A gap of 0.9 s, or
-                ' exactly 60 s, gives 0 and the wait goes on. With booSimulatorOn the wait ends on
-                ' the first WaitState tick.
-                If (datWaitTime.Subtract(datStartTime)).Seconds > 0 Or booSimulatorOn Then
+                ' Any newer timestamp than the snapshot ends the wait. With booSimulatorOn the wait
+                ' ends on the first WaitState tick.
+                If (datWaitTime.Subtract(datStartTime)).Ticks > 0 Or booSimulatorOn Then
                     Me.pbLoad.Position = Me.pbLoad.PositionMax
                     selParameterSetLoadState = ParameterSetLoadStates.LastState
                 Else

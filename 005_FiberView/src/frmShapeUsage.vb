@@ -187,6 +187,7 @@ Public Class frmShapeUsage
 
         'Error checking
         'Determine if maximum wait is reached
+        If eLibraryShapeLoadState = LibraryShapeLoadStates.InitialState Then extime = 0
         If eLibraryShapeLoadState <> LibraryShapeLoadStates.LastState Then
             extime += 1
             If extime > extimeoutlimit Then
@@ -195,10 +196,12 @@ Public Class frmShapeUsage
                 eLibraryShapeLoadState = LibraryShapeLoadStates.InitialState
                 tmrDisplayShapeData.Enabled = False
                 pbLoad.Visible = False
+                StopLoadingShapeData()
                 MessageBox.Show(My.Resources.FiberViewResource.rs_frmShapeUsage_Failed_to_read_library_shape_data_before_timeout_, _
                                 My.Resources.FiberViewResource.rs_frmShapeUsage_Failed_to_Read_Data, _
                                 MessageBoxButtons.OK, _
                                 MessageBoxIcon.Information)
+                Exit Sub
             Else
                 pbLoad.Position = extime
             End If
@@ -234,7 +237,7 @@ Public Class frmShapeUsage
                 Dim extimenew As DateTime = frmStart.LaserServerConnection.LaserData.clsLibraryShape(bytLoadingLibraryShapeNumber).datLastUpdated
                 ' A changed timestamp marks the shape as loaded. Otherwise the read is requested
                 ' again on every tick until the timeout.
-                If (extimenew.Subtract(datLastUpdated)).Seconds > 0 Then
+                If (extimenew.Subtract(datLastUpdated)).Ticks > 0 Then
                     Me.pbLoad.Position = Me.pbLoad.PositionMax
                     eLibraryShapeLoadState = LibraryShapeLoadStates.LastState
                 Else
@@ -449,6 +452,9 @@ Public Class frmShapeUsage
     Private Sub StartLoadingShapeData()
 
         'Setup for loading shape data
+        For Each pnlOld As LibraryShapeDisplayPanel1 In arrLibraryShapeDisplayPanelArray
+            If pnlOld IsNot Nothing Then pnlOld.Dispose()
+        Next
         panLibraryShapeDisplay.Controls.Clear()
         intLibraryShapeDisplayPanelCount = 0
         ' Empties the array; AddLibraryShapeDisplayPanel grows it again one slot per panel.
