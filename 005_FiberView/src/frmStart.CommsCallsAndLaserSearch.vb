@@ -18,6 +18,7 @@ Partial Public Class frmStart
             vntMemoryContentsTemp = LaserServerConnection.LaserData.ReadProcessCycleReport(bytLaserNetworkIDNumber, bytCycleNumber)
         Catch
             HandleLostServerConnection()
+            Exit Sub
         End Try
 
         ' The report holds the save name at 0, the step count at 1 and the in-use flag at 2, then
@@ -55,6 +56,7 @@ Partial Public Class frmStart
             vntMemoryContentsTemp = LaserServerConnection.LaserData.ReadRunTimersReport(bytLaserNetworkIDNumber)
         Catch
             HandleLostServerConnection()
+            Exit Sub
         End Try
 
         '#########################################################
@@ -215,6 +217,7 @@ Partial Public Class frmStart
             vntMemoryContentsTemp = LaserServerConnection.LaserData.ReadLibraryShapeReport(bytLaserNetworkIDNumber, bytShapeNumber)
         Catch
             HandleLostServerConnection()
+            Exit Sub
         End Try
 
         clsUserDefinedShapeData(bytShapeNumber).clsSaveName.objActual = vntMemoryContentsTemp(0)
@@ -270,6 +273,7 @@ Partial Public Class frmStart
             vntMemoryContentsTemp = LaserServerConnection.LaserData.ReadCommunicationsConfigurationReport(bytLaserNetworkIDNumber)
         Catch
             HandleLostServerConnection()
+            Exit Sub
         End Try
 
         '#######################################
@@ -372,7 +376,7 @@ Partial Public Class frmStart
                     For Each LaserinListItem As ListViewItem In listVwLasersFound.Items
                         ' An entry already contained in the text of an existing item counts as a
                         ' duplicate and is not added.
-                        If (LaserinListItem.Text.Contains(item)) Then
+                        If (LaserinListItem.Text.Contains(String.Join(",", item.Split(","), 0, 3))) Then
                             add = True
                         End If
                     Next
@@ -527,6 +531,7 @@ Partial Public Class frmStart
                         If (item.Text.Contains(LastLaserDetails)) Then
                             AutoConnectToSelectedLaser(item.Index)
                             ConnectedToLastLaser = True
+                            Exit For
                         End If
                     Next
 
