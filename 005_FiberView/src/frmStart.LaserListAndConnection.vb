@@ -446,7 +446,9 @@ Partial Public Class frmStart
             End If
 
 
-            e.Graphics.DrawString(t, New System.Drawing.Font("Aerial", 9), Brushes.SteelBlue, New System.Drawing.Point(e.Bounds.X + 55, e.Bounds.Y))
+            Using itemFont As New System.Drawing.Font("Aerial", 9)
+                e.Graphics.DrawString(t, itemFont, Brushes.SteelBlue, New System.Drawing.Point(e.Bounds.X + 55, e.Bounds.Y))
+            End Using
 
             ' The focus rectangle is not drawn during a search, matching the selection handling
             ' that ignores changes while searching.
@@ -570,6 +572,7 @@ Partial Public Class frmStart
             End If
 
             If Char.IsNumber(e.KeyChar) Then
+                e.Handled = True
                 Dim strFields() As String = tbox.Text.Split(CChar("."))
                 Dim str As String = strFields(strFields.Length - 1)
                 str &= CStr(e.KeyChar)
@@ -581,6 +584,7 @@ Partial Public Class frmStart
                 End If
 
             ElseIf CStr(e.KeyChar) = "." Then
+                e.Handled = True
                 If tbox.Text.Length > 0 Then
                     Dim c As String = tbox.Text.Substring(tbox.Text.Length - 1, 1)
                     If Char.IsNumber(CChar(c)) Then
@@ -591,6 +595,7 @@ Partial Public Class frmStart
                     End If
                 End If
             ElseIf CStr(e.KeyChar) = ChrW(Keys.Back) Then
+                e.Handled = True
                 If tbox.Text.Length > 0 Then
                     Dim s As String = tbox.Text
                     tbox.Text = s.Substring(0, s.Length - 1)
@@ -697,7 +702,7 @@ Partial Public Class frmStart
 
     Private Sub btnDebug_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDebug.Click
         ' Password authorisation
-        Dim db As New frmPassword
+        Using db As New frmPassword
         db.ShowDialog(Me)
 
         ' Debug mode is only considered when the password dialog returns OK. Cancelling the dialog
@@ -709,6 +714,7 @@ Partial Public Class frmStart
             Else : MessageBox.Show(My.Resources.FiberViewResource.rs_frmSysTray_Password_is_not_correct)
             End If
         End If
+        End Using
     End Sub 'btnDebug_Click
 
     ''' <summary>
