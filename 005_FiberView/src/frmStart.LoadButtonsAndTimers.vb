@@ -542,7 +542,7 @@ Partial Public Class frmStart
                     Try
                         If p.MainWindowTitle.Length > 0 Then
                             'close all except this one as it isnt 
-                            If Not p.MainWindowTitle.Equals(Me.Text) Then
+                            If Not p.MainWindowTitle.Equals(Me.Text) AndAlso p.Id <> Process.GetCurrentProcess().Id Then
                                 p.CloseMainWindow()
                                 p.Kill()
                                 p.WaitForExit()
@@ -677,10 +677,12 @@ Partial Public Class frmStart
             'remove everything from the list vielw
             listVwLasersFound.Clear()
 
-            'also clear the connection status box
-            txBxConStatus.Text = FiberViewResource.rs_No_Laser_Selected
-            txbxSerialConStatus.Text = ""
-            txbxEtherConStatus.Text = ""
+            'also clear the connection status box after an ethernet settings read
+            If ReadLaserEthernetSettings = True Then
+                txBxConStatus.Text = FiberViewResource.rs_No_Laser_Selected
+                txbxSerialConStatus.Text = ""
+                txbxEtherConStatus.Text = ""
+            End If
 
             btnSimulation.Text = FiberViewResource.rs_frmStart_btnSimulation_T
 
