@@ -41,6 +41,7 @@ Partial Public Class frmStart
             ' Any exception from the read is treated as a lost server connection, not only a
             ' network failure.
             HandleLostServerConnection()
+            Exit Sub
         End Try
 
 
