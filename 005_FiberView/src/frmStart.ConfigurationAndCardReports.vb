@@ -24,6 +24,7 @@ Partial Public Class frmStart
             ' The bare Catch treats every exception from the server call as a lost connection, not
             ' only communication failures.
             HandleLostServerConnection()
+            Return
 		End Try
 
 		'Extract each element of the configuration report from the object...
@@ -89,6 +90,7 @@ Partial Public Class frmStart
             ModulatorStatusReport = LaserServerConnection.LaserData.ReadModulatorStatusReport(bytLaserNetworkIDNumber, bytModulatorID)
 		Catch
             HandleLostServerConnection()
+            Return
 		End Try
 
         'Retrieve the modulator information from the report...
@@ -114,6 +116,7 @@ Partial Public Class frmStart
             ProtectionReport = LaserServerConnection.LaserData.ReadProtectionReport(bytLaserNetworkIDNumber)
 		Catch
             HandleLostServerConnection()
+            Return
 		End Try
 
         booBurnBackProtectionEnabled = ProtectionReport(LaserConstants.ProtectionReportArrayIndexes.booBurnBackProtectionEnabled)
@@ -148,6 +151,7 @@ Partial Public Class frmStart
 			ControlCardReport = LaserServerConnection.LaserData.ReadFLCCControlCardReport(bytLaserNetworkIDNumber, bytCardNumber)
 		Catch
             HandleLostServerConnection()
+            Return
 		End Try
         FLCC_Hardware_Rev(bytCardNumber).strVersion = ControlCardReport(LaserConstants.FLCCControlCardReportArrayIndexes.HardwareRev)
         FLCC_DSP_Software(bytCardNumber).strVersion = ControlCardReport(LaserConstants.FLCCControlCardReportArrayIndexes.DSPSoftware)
@@ -167,6 +171,7 @@ Partial Public Class frmStart
             ControlCardReport = LaserServerConnection.LaserData.ReadFLCMControlCardReport(bytLaserNetworkIDNumber, bytCardNumber)
 		Catch
             HandleLostServerConnection()
+            Return
 		End Try
         ' Only the hardware revision and the PIC firmware version are read for an FLCM card.
         FLCM_Hardware_Rev(bytCardNumber).strVersion = ControlCardReport(LaserConstants.FLCMControlCardReportArrayIndexes.HardwareRev)
@@ -183,6 +188,7 @@ Partial Public Class frmStart
 			LaserModuleCardReport = LaserServerConnection.LaserData.ReadLaserModuleCardReport(bytLaserNetworkIDNumber, bytCardNumber)
 		Catch
             HandleLostServerConnection()
+            Return
 		End Try
         MELRADEX_SoftwareVersion(bytCardNumber) = LaserModuleCardReport(LaserConstants.LaserModuleReportArrayIndex.SoftwareVersion)
         MELRADEX_SerialNum(bytCardNumber) = LaserModuleCardReport(LaserConstants.LaserModuleReportArrayIndex.SerialNum)
