@@ -328,6 +328,7 @@ Partial Public Class frmStart
             objParameterSetData = LaserServerConnection.LaserData.ReadParameterSetReport(bytLaserNetworkIDNumber, bytParameterSetNumber)
         Catch
             HandleLostServerConnection()
+            Exit Sub
         End Try
 
         ' bytParameterSetNumber indexes clsParameterSetData directly and must lie within its
