@@ -413,13 +413,15 @@ Public Class frmStatusViewAdvanced
 
         If shutterControl.booShutterFitted Then
             If frmStart.LaserServerConnection.LaserData.byteShuttersToRemote = 0 Then
-                If (Not pictBxShutterToRemote.Text.Contains(FiberViewResource.rs_frmMain_msmMode_ControlMode_Local_T)) Or (pictBxShutterToRemote.Image IsNot My.Resources.OperatorControl) Then
+                If (Not pictBxShutterToRemote.Text.Contains(FiberViewResource.rs_frmMain_msmMode_ControlMode_Local_T)) Or Not "OperatorControl".Equals(pictBxShutterToRemote.Tag) Then
                     pictBxShutterToRemote.Image = My.Resources.OperatorControl
+                    pictBxShutterToRemote.Tag = "OperatorControl"
                     pictBxShutterToRemote.Text = "Shutter " & FiberViewResource.rs_frmMain_msmMode_ControlMode_Local_T
                 End If
             Else
-                If (Not pictBxShutterToRemote.Text.Contains(FiberViewResource.rs_frmMain_msmMode_ControlMode_Remote_T)) Or (pictBxShutterToRemote.Image IsNot My.Resources.RemoteControl) Then
+                If (Not pictBxShutterToRemote.Text.Contains(FiberViewResource.rs_frmMain_msmMode_ControlMode_Remote_T)) Or Not "RemoteControl".Equals(pictBxShutterToRemote.Tag) Then
                     pictBxShutterToRemote.Image = My.Resources.RemoteControl
+                    pictBxShutterToRemote.Tag = "RemoteControl"
                     pictBxShutterToRemote.Text = "Shutter " & FiberViewResource.rs_frmMain_msmMode_ControlMode_Remote_T
                 End If
             End If
@@ -438,13 +440,15 @@ Public Class frmStatusViewAdvanced
             End If
 
             If frmStart.LaserServerConnection.LaserData.byteShuttersToRemote = 0 Then
-                If (Not pictBxShutterToRemote.Text.Contains(FiberViewResource.rs_frmMain_msmMode_ControlMode_Local_T)) Or (pictBxShutterToRemote.Image IsNot My.Resources.OperatorControl) Then
+                If (Not pictBxShutterToRemote.Text.Contains(FiberViewResource.rs_frmMain_msmMode_ControlMode_Local_T)) Or Not "OperatorControl".Equals(pictBxShutterToRemote.Tag) Then
                     pictBxShutterToRemote.Image = My.Resources.OperatorControl
+                    pictBxShutterToRemote.Tag = "OperatorControl"
                     pictBxShutterToRemote.Text = "PSU " & FiberViewResource.rs_frmMain_msmMode_ControlMode_Local_T
                 End If
             Else
-                If (Not pictBxShutterToRemote.Text.Contains(FiberViewResource.rs_frmMain_msmMode_ControlMode_Remote_T)) Or (pictBxShutterToRemote.Image IsNot My.Resources.RemoteControl) Then
+                If (Not pictBxShutterToRemote.Text.Contains(FiberViewResource.rs_frmMain_msmMode_ControlMode_Remote_T)) Or Not "RemoteControl".Equals(pictBxShutterToRemote.Tag) Then
                     pictBxShutterToRemote.Image = My.Resources.RemoteControl
+                    pictBxShutterToRemote.Tag = "RemoteControl"
                     pictBxShutterToRemote.Text = "PSU " & FiberViewResource.rs_frmMain_msmMode_ControlMode_Remote_T
                 End If
             End If

@@ -164,13 +164,15 @@ Partial Public Class frmStatusViewBasic
         If shutterControl.booShutterFitted = True Then
             If frmStart.LaserServerConnection.LaserData.byteShuttersToRemote = 0 Then
                 ' Image and text are reassigned only when they differ, rather than on every tick.
-                If pictBxShutterToRemote.Text.Contains(FiberViewResource.rs_frmMain_msmMode_ControlMode_Local_T) = False Or pictBxShutterToRemote.Image IsNot My.Resources.OperatorControl Then
+                If pictBxShutterToRemote.Text.Contains(FiberViewResource.rs_frmMain_msmMode_ControlMode_Local_T) = False Or Not "OperatorControl".Equals(pictBxShutterToRemote.Tag) Then
                     pictBxShutterToRemote.Image = My.Resources.OperatorControl
+                    pictBxShutterToRemote.Tag = "OperatorControl"
                     pictBxShutterToRemote.Text = "Shutter " & FiberViewResource.rs_frmMain_msmMode_ControlMode_Local_T
                 End If
             Else
-                If pictBxShutterToRemote.Text.Contains(FiberViewResource.rs_frmMain_msmMode_ControlMode_Remote_T) = False Or pictBxShutterToRemote.Image IsNot My.Resources.RemoteControl Then
+                If pictBxShutterToRemote.Text.Contains(FiberViewResource.rs_frmMain_msmMode_ControlMode_Remote_T) = False Or Not "RemoteControl".Equals(pictBxShutterToRemote.Tag) Then
                     pictBxShutterToRemote.Image = My.Resources.RemoteControl
+                    pictBxShutterToRemote.Tag = "RemoteControl"
                     pictBxShutterToRemote.Text = "Shutter " & FiberViewResource.rs_frmMain_msmMode_ControlMode_Remote_T
                 End If
             End If
@@ -197,13 +199,15 @@ Partial Public Class frmStatusViewBasic
             End If
 
             If frmStart.LaserServerConnection.LaserData.byteShuttersToRemote = 0 Then
-                If pictBxShutterToRemote.Text.Contains(FiberViewResource.rs_frmMain_msmMode_ControlMode_Local_T) = False Or pictBxShutterToRemote.Image IsNot My.Resources.OperatorControl Then
+                If pictBxShutterToRemote.Text.Contains(FiberViewResource.rs_frmMain_msmMode_ControlMode_Local_T) = False Or Not "OperatorControl".Equals(pictBxShutterToRemote.Tag) Then
                     pictBxShutterToRemote.Image = My.Resources.OperatorControl
+                    pictBxShutterToRemote.Tag = "OperatorControl"
                     pictBxShutterToRemote.Text = "PSU " & FiberViewResource.rs_frmMain_msmMode_ControlMode_Local_T
                 End If
             Else
-                If pictBxShutterToRemote.Text.Contains(FiberViewResource.rs_frmMain_msmMode_ControlMode_Remote_T) = False Or pictBxShutterToRemote.Image IsNot My.Resources.RemoteControl Then
+                If pictBxShutterToRemote.Text.Contains(FiberViewResource.rs_frmMain_msmMode_ControlMode_Remote_T) = False Or Not "RemoteControl".Equals(pictBxShutterToRemote.Tag) Then
                     pictBxShutterToRemote.Image = My.Resources.RemoteControl
+                    pictBxShutterToRemote.Tag = "RemoteControl"
                     pictBxShutterToRemote.Text = "PSU " & FiberViewResource.rs_frmMain_msmMode_ControlMode_Remote_T
                 End If
             End If
