@@ -258,7 +258,7 @@ Public Class frmLaserStatus
                     rtbAlarmHistory.SelectedText = "<" & TimeOfDay & ">" & shoEventNum & " - " & strEventText
                     rtbAlarmHistory.ScrollToCaret()
                     rtbAlarmHistory.SelectedText = Environment.NewLine
-                ElseIf shoAlarmNum = "" Then
+                ElseIf shoEventNum = 0 Then
 
                     'The alarm is now clear so reset the old alarm code so that if the alarm reoccurs later the alarm will be displayed
                     shoOldEventNumber = shoEventNum

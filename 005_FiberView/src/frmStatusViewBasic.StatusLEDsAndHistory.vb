@@ -366,7 +366,7 @@ Partial Public Class frmStatusViewBasic
                     rtbAlarmHistory.SelectionColor = SystemColors.WindowText
                     rtbAlarmHistory.SelectedText = "<" & TimeOfDay & ">" & shoEventNum & " - " & strEventText
                     rtbAlarmHistory.ScrollToCaret()
-                ElseIf shoAlarmNum = "" Then
+                ElseIf shoEventNum = 0 Then
                     lastEventNum = shoEventNum
                 End If
 
