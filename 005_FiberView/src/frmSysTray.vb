@@ -75,10 +75,13 @@ Friend Class frmSysTray
     End Sub
 
     ''' <summary>
-    ''' Every close request is cancelled, including the Me.Close() calls in the exit paths below.
+    ''' Every close request is cancelled except at Windows session end, including the Me.Close()
+    ''' calls in the exit paths below.
     ''' The close box only minimizes the window, and the tray icon stays as the way back.
     ''' </summary>
     Private Sub frmSysTray_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        If e.CloseReason = CloseReason.WindowsShutDown Then Exit Sub
+
         e.Cancel = True
 
         Me.WindowState = FormWindowState.Minimized
@@ -234,6 +237,8 @@ Friend Class frmSysTray
             End If
 
         End If
+
+        frmPassword.Dispose()
 
     End Sub
     Private Sub ntfIcon_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ntfIcon.DoubleClick
