@@ -49,7 +49,7 @@ Public Class frmSystemOverView
             labCaseTemperature.Text = My.Resources.FiberViewResource.rs_Optics1Temperature
             labSpareTemperature.Text = My.Resources.FiberViewResource.rs_Optics2Temperature
             labCMSTemperature.Text = My.Resources.FiberViewResource.rs_PumpsTemperature
-            labAlarmTemp4.Text = My.Resources.FiberViewResource.rs_AmbientTemperature
+            labAlarmTemp4.Text = labAlarmLaserTrayTemperature.Text
             labAlarmTemp4Val.Text = My.Resources.FiberViewResource.rs_Dash
             labWarnTemp4Val.Text = My.Resources.FiberViewResource.rs_Dash
             labLowAlarmTemp4Val.Text = My.Resources.FiberViewResource.rs_Dash
