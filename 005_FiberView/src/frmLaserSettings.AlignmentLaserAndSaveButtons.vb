@@ -475,7 +475,7 @@ Partial Public Class frmLaserSettings
     End Sub
 
     Private Sub BtnSimmerLevel_Click(sender As System.Object, e As System.EventArgs) Handles BtnSimmerLevel.Click
-        frmStart.ExecuteSingleCommunicationsTask("SetAdvancedLaserMode,1," & Me.udSimmerLevel.Value * 10) 'values are sent to the laser in tenths of a watt
+        frmStart.ExecuteSingleCommunicationsTask("SetAdvancedLaserMode,1," & CInt(Me.udSimmerLevel.Value * 10)) 'values are sent to the laser in tenths of a watt
         If booSimulatorOn Then
             Me.lblSimmerLevelVal.Text = Me.udSimmerLevel.Value.ToString
             Me.lblPCOVal.Text = Me.udSimmerLevel.Value.ToString
@@ -591,7 +591,7 @@ Partial Public Class frmLaserSettings
         'SetProtectedVariableZoneParameter,zonenumber,parameternumber,paramgroup,paramsubgroup,param1,param2,param3,param4,param5,param6,param7,param8
         'SetProtectedVariableZoneParameter,1,2,3,4,1,1,6,0,0,0,pcalvalue
         'params were obtained from security auditing tool for distances
-        frmStart.ExecuteSingleCommunicationsTask("SetProtectedVariableZoneParameter,1,2,3,4,1,1,6,0,0,0," & Me.udPcal.Value * 10) 'values are sent to the laser in tenths of a watt
+        frmStart.ExecuteSingleCommunicationsTask("SetProtectedVariableZoneParameter,1,2,3,4,1,1,6,0,0,0," & CInt(Me.udPcal.Value * 10)) 'values are sent to the laser in tenths of a watt
 
 
     End Sub

@@ -338,7 +338,7 @@ Public Class frmTempCompConfig
 
         ' Multiplying by 10 turns the 0 to 10 value into tenths, the same scale that SimmerLevel /
         ' 10 undoes when it is shown.
-        SendLaserCommand("SetAdvancedLaserMode,1," & (udSimmerLevel.Value * 10).ToString, "ReadAdvancedLaserMode1")
+        SendLaserCommand("SetAdvancedLaserMode,1," & CInt(udSimmerLevel.Value * 10).ToString, "ReadAdvancedLaserMode1")
 
     End Sub
 

@@ -153,6 +153,8 @@ Public Class SimulatedLaserJobTests
         Dim server As LaserServer = Connect("200WAC")
         ' FiberView's application start renders text as GDI does.
         Application.SetCompatibleTextRenderingDefault(False)
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture, uiCulture = Threading.Thread.CurrentThread.CurrentUICulture
+        Dim language As Object = Setting("modAppDefs", "eLanguage")
         Try
             Dim config As New FiberView.frmTempCompConfig
             config.Show()
@@ -171,9 +173,17 @@ Public Class SimulatedLaserJobTests
             Next
             Member(config, "cmdSetTemp").PerformClick()
             Assert.True(WaitFor(Function() Enumerable.Range(1, 4).All(Function(i) shown("lblTemp" & i & "SimVal").Text = Format(points(i - 1), "0.0") & "%"), 5000))
+            ' In German the simmer level is still sent to the laser in whole tenths.
+            SetSetting("modAppDefs", "eLanguage", [Enum].Parse(language.GetType(), "German"))
+            Member(config, "udSimmerLevel").Text = "2,55"
+            Member(config, "cmdSetSimmerLevel").PerformClick()
+            Assert.True(WaitFor(Function() SimulatedLaserState().simmerLevel = 26, 5000))
         Finally
             CloseFiberView()
             Application.SetCompatibleTextRenderingDefault(True)
+            SetSetting("modAppDefs", "eLanguage", language)
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+            Threading.Thread.CurrentThread.CurrentUICulture = uiCulture
         End Try
     End Sub
 
