@@ -184,18 +184,20 @@ Partial Module modSubroutines
             ' The database is closed before its length is read and the file deleted, because the
             ' open handle would hold the file. Any failure in this sequence is swallowed, so
             ' SystemEventLog may be left closed.
-            SystemEventLog.Close()
-            intSizeOfLogFile = FileLen(strApplicationFileFolder & STR_LOGS_PATH & STR_SYSTEM_EVENT_LOG_FILE_NAME)
-            ' At 1,400,000 bytes or more the whole log is discarded, not trimmed: every earlier
-            ' system event is lost when the file is recreated.
-            If ((intSizeOfLogFile >= 1400000)) Then
-                Kill(strApplicationFileFolder & STR_LOGS_PATH & STR_SYSTEM_EVENT_LOG_FILE_NAME)
-                OpenSystemEventLog()
-            End If
+            If IO.File.Exists(strApplicationFileFolder & STR_LOGS_PATH & STR_SYSTEM_EVENT_LOG_FILE_NAME) Then
+                SystemEventLog.Close()
+                intSizeOfLogFile = FileLen(strApplicationFileFolder & STR_LOGS_PATH & STR_SYSTEM_EVENT_LOG_FILE_NAME)
+                ' At 1,400,000 bytes or more the whole log is discarded, not trimmed: every earlier
+                ' system event is lost when the file is recreated.
+                If ((intSizeOfLogFile >= 1400000)) Then
+                    Kill(strApplicationFileFolder & STR_LOGS_PATH & STR_SYSTEM_EVENT_LOG_FILE_NAME)
+                    OpenSystemEventLog()
+                End If
 
-            ' The log is reopened whether or not it was recreated, so callers can keep writing
-            ' through SystemEventLog after this returns.
-            SystemEventLog = DAODBEngine_definst.OpenDatabase(strApplicationFileFolder & STR_LOGS_PATH & STR_SYSTEM_EVENT_LOG_FILE_NAME)
+                ' The log is reopened whether or not it was recreated, so callers can keep writing
+                ' through SystemEventLog after this returns.
+                SystemEventLog = DAODBEngine_definst.OpenDatabase(strApplicationFileFolder & STR_LOGS_PATH & STR_SYSTEM_EVENT_LOG_FILE_NAME)
+            End If
         Catch err As Exception
 
         End Try
@@ -298,15 +300,16 @@ Partial Module modSubroutines
         Dim intSizeOfLogFile As Integer
 
         Try
-            ' No existence check is made here, so a missing file makes FileLen throw after Close.
-            ' The empty Catch then leaves WarningLog closed.
-            WarningLog.Close()
-            intSizeOfLogFile = FileLen(strApplicationFileFolder & STR_LOGS_PATH & STR_WARNING_LOG_FILE_NAME)
-            If ((intSizeOfLogFile >= 1400000)) Then
-                Kill(strApplicationFileFolder & STR_LOGS_PATH & STR_WARNING_LOG_FILE_NAME)
-                OpenWarningLog(strLaserName)
+            ' When the file is missing, nothing is closed or reopened, so WarningLog is left as it was.
+            If IO.File.Exists(strApplicationFileFolder & STR_LOGS_PATH & STR_WARNING_LOG_FILE_NAME) Then
+                WarningLog.Close()
+                intSizeOfLogFile = FileLen(strApplicationFileFolder & STR_LOGS_PATH & STR_WARNING_LOG_FILE_NAME)
+                If ((intSizeOfLogFile >= 1400000)) Then
+                    Kill(strApplicationFileFolder & STR_LOGS_PATH & STR_WARNING_LOG_FILE_NAME)
+                    OpenWarningLog(strLaserName)
+                End If
+                WarningLog = DAODBEngine_definst.OpenDatabase(strApplicationFileFolder & STR_LOGS_PATH & STR_WARNING_LOG_FILE_NAME)
             End If
-            WarningLog = DAODBEngine_definst.OpenDatabase(strApplicationFileFolder & STR_LOGS_PATH & STR_WARNING_LOG_FILE_NAME)
         Catch err As Exception
 
         End Try
