@@ -45,19 +45,25 @@ Partial Module modSubroutines
 	Public Sub LogEvents()
 
 		' this logs the events
-		Dim Rec As DAO.Recordset
+		Dim Rec As DAO.Recordset = Nothing
 		Try
 			RequiredTable = EventLog.TableDefs("Events")
 			Rec = EventLog.OpenRecordset("Events")
 			Rec.AddNew()
-			Rec.Fields(My.Resources.FiberViewResource.rs_modSubroutines_Date).Value = Today
-			Rec.Fields(My.Resources.FiberViewResource.rs_modSubroutines_Time).Value = Date.Now.ToString("HH:mm:ss")
+			Dim dtmNow As Date = Date.Now
+			Rec.Fields(My.Resources.FiberViewResource.rs_modSubroutines_Date).Value = dtmNow.Date
+			Rec.Fields(My.Resources.FiberViewResource.rs_modSubroutines_Time).Value = dtmNow.ToString("HH:mm:ss")
 			Rec.Fields(My.Resources.FiberViewResource.rs_modSubroutines_Event).Value = shoEventNum
 			Rec.Fields(My.Resources.FiberViewResource.rs_modSubroutines_Meaning).Value = strEventText
 			Rec.Update()
 			Rec.Close()
 		Catch ex As Exception
 			' swallow errors if there any
+			Try
+				If Rec IsNot Nothing Then Rec.Close()
+			Catch
+				'Already closed
+			End Try
 		End Try
 	End Sub
     '===========================================================
@@ -99,7 +105,7 @@ Partial Module modSubroutines
     End Sub
     Sub LogMaint()
         ' This procesdure adds an entry to the Maint log
-        Dim Rec As DAO.Recordset
+        Dim Rec As DAO.Recordset = Nothing
         Try
             RequiredTable = MaintLog.TableDefs("Maint")
             Rec = MaintLog.OpenRecordset("Maint")
@@ -107,13 +113,19 @@ Partial Module modSubroutines
                 strMaintText = " "
             End If
             Rec.AddNew()
-            Rec.Fields(My.Resources.FiberViewResource.rs_modSubroutines_Date).Value = Today
-            Rec.Fields(My.Resources.FiberViewResource.rs_modSubroutines_Time).Value = Date.Now.ToString("HH:mm:ss")
+            Dim dtmNow As Date = Date.Now
+            Rec.Fields(My.Resources.FiberViewResource.rs_modSubroutines_Date).Value = dtmNow.Date
+            Rec.Fields(My.Resources.FiberViewResource.rs_modSubroutines_Time).Value = dtmNow.ToString("HH:mm:ss")
             Rec.Fields(My.Resources.FiberViewResource.rs_modSubroutines_Action).Value = strMaintText
             Rec.Update()
             Rec.Close()
         Catch ex As Exception
             ' swallow errors if there any
+            Try
+                If Rec IsNot Nothing Then Rec.Close()
+            Catch
+                'Already closed
+            End Try
         End Try
 
     End Sub

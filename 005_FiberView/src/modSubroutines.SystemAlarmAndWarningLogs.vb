@@ -82,11 +82,12 @@ Partial Module modSubroutines
     ''' </summary>
     Sub LogSystemEvents()
 
+        Dim RequiredDataSet As DAO.Recordset = Nothing
         Try
             ' This throws if the SystemEvents table is absent, which skips the write.
             RequiredTable = SystemEventLog.TableDefs.Item("SystemEvents")
             'First we need to open the recordset
-            Dim RequiredDataSet As DAO.Recordset = SystemEventLog.OpenRecordset("SystemEvents")
+            RequiredDataSet = SystemEventLog.OpenRecordset("SystemEvents")
 
             ' Fields made by CreateField do not accept zero-length strings by default, so an empty
             ' text would make Update fail. The shared variable itself is changed, so callers see
@@ -99,11 +100,11 @@ Partial Module modSubroutines
                 strSystemEventText2 = " "
             End If
             RequiredDataSet.AddNew()
-            ' Date and time come from two separate clock reads. A row written as midnight passes
-            ' can get the earlier day's date with a time such as 00:00:00. The time is stored as a
-            ' 24-hour string, for example 14:05:09.
-            RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Date).Value = Today
-            RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Time).Value = Date.Now.ToString(("HH:mm:ss"))
+            ' Date and time come from one clock read, so both belong to the same day. The time is
+            ' stored as a 24-hour string, for example 14:05:09.
+            Dim dtmNow As Date = Date.Now
+            RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Date).Value = dtmNow.Date
+            RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Time).Value = dtmNow.ToString(("HH:mm:ss"))
             RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Event).Value = shoSystemEventNum
             RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Data1).Value = strSystemEventText1
             RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Data2).Value = strSystemEventText2
@@ -115,6 +116,11 @@ Partial Module modSubroutines
             RequiredDataSet.Close()
 
         Catch ex As Exception
+            Try
+                If RequiredDataSet IsNot Nothing Then RequiredDataSet.Close()
+            Catch
+                'Already closed
+            End Try
         End Try
 
     End Sub
@@ -179,10 +185,11 @@ Partial Module modSubroutines
     ''' </summary>
     Sub LogAlarms()
 
+        Dim RequiredDataSet As DAO.Recordset = Nothing
         Try
             RequiredTable = AlarmLog.TableDefs.Item("Alarms")
             'First we need to open the recordset
-            Dim RequiredDataSet As DAO.Recordset = AlarmLog.OpenRecordset("Alarms")
+            RequiredDataSet = AlarmLog.OpenRecordset("Alarms")
 
             ' An empty string is replaced with a space for the same zero-length reason as in
             ' LogSystemEvents.
@@ -191,8 +198,9 @@ Partial Module modSubroutines
             End If
 
             RequiredDataSet.AddNew()
-            RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Date).Value = Today
-            RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Time).Value = Date.Now.ToString(("HH:mm:ss"))
+            Dim dtmNow As Date = Date.Now
+            RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Date).Value = dtmNow.Date
+            RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Time).Value = dtmNow.ToString(("HH:mm:ss"))
             RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Alarm).Value = shoAlarmNum
             RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Meaning).Value = strAlarmText
 
@@ -202,6 +210,11 @@ Partial Module modSubroutines
             'Close the recordset
             RequiredDataSet.Close()
         Catch ex As Exception
+            Try
+                If RequiredDataSet IsNot Nothing Then RequiredDataSet.Close()
+            Catch
+                'Already closed
+            End Try
         End Try
 
     End Sub
@@ -309,15 +322,17 @@ Partial Module modSubroutines
     ''' </summary>
     Sub LogAlarmData()
 
+        Dim RequiredDataSet As DAO.Recordset = Nothing
         Try
             RequiredTable = AlarmDataLog.TableDefs.Item("AlarmData")
             'First we need to open the recordset
-            Dim RequiredDataSet As DAO.Recordset = AlarmDataLog.OpenRecordset("AlarmData")
+            RequiredDataSet = AlarmDataLog.OpenRecordset("AlarmData")
 
             RequiredDataSet.AddNew()
             RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Alarm).Value = shoAlarmNum
-            RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Date).Value = Today
-            RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Time).Value = Date.Now.ToString(("HH:mm:ss"))
+            Dim dtmNow As Date = Date.Now
+            RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Date).Value = dtmNow.Date
+            RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Time).Value = dtmNow.ToString(("HH:mm:ss"))
             RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Power).Value = clsLaserPower.objActual
             RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Energy).Value = clsLaserEnergy1.objActual
             ' The first true flag wins, so On outranks Off, Starting and Ready. If no flag is set,
@@ -348,6 +363,11 @@ Partial Module modSubroutines
             'Close the recordset
             RequiredDataSet.Close()
         Catch ex As Exception
+            Try
+                If RequiredDataSet IsNot Nothing Then RequiredDataSet.Close()
+            Catch
+                'Already closed
+            End Try
         End Try
 
     End Sub
@@ -413,11 +433,12 @@ Partial Module modSubroutines
     ''' </summary>
     Sub LogWarnings()
 
+        Dim RequiredDataSet As DAO.Recordset = Nothing
         Try
             RequiredTable = WarningLog.TableDefs.Item("Warnings")
 
             'First we need to open the recordset
-            Dim RequiredDataSet As DAO.Recordset = WarningLog.OpenRecordset("Warnings")
+            RequiredDataSet = WarningLog.OpenRecordset("Warnings")
 
             ' An empty string is replaced with a space for the same zero-length reason as in
             ' LogSystemEvents, and the shared variable keeps the space.
@@ -426,8 +447,9 @@ Partial Module modSubroutines
             End If
 
             RequiredDataSet.AddNew()
-            RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Date).Value = Today
-            RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Time).Value = Date.Now.ToString("HH:mm:ss")
+            Dim dtmNow As Date = Date.Now
+            RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Date).Value = dtmNow.Date
+            RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Time).Value = dtmNow.ToString("HH:mm:ss")
             RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Warning).Value = shoWarningNumber
             RequiredDataSet.Fields.Item(My.Resources.FiberViewResource.rs_modSubroutines_Meaning).Value = strWarningText
 
@@ -436,6 +458,11 @@ Partial Module modSubroutines
             'Close the recordset
             RequiredDataSet.Close()
         Catch ex As Exception
+            Try
+                If RequiredDataSet IsNot Nothing Then RequiredDataSet.Close()
+            Catch
+                'Already closed
+            End Try
         End Try
 
     End Sub
