@@ -41,6 +41,7 @@ Partial Module modSubroutines
         Dim valueName As String
         key = BrandString.BaseCurrentUserKey + "Config"
         userClassKey = Registry.CurrentUser.OpenSubKey(BrandString.SoftwareSubKey + "Config")
+        If userClassKey IsNot Nothing Then userClassKey.Close()
         legacyKey = BrandString.BaseLegacyCurrentUserKey + "Config"
         legacyUserClassKey = Registry.CurrentUser.OpenSubKey(BrandString.LegacySoftwareSubKey + "Config")
 
@@ -65,6 +66,7 @@ Partial Module modSubroutines
             End If
             MigrateLogsAndData()
         End If
+        If legacyUserClassKey IsNot Nothing Then legacyUserClassKey.Close()
     End Sub
     Private Sub MigrateLogsAndData()
         CheckFileAndMigrate("\Logs")
@@ -225,7 +227,7 @@ Partial Module modSubroutines
                 ElseIf (booBDIInterlockChannel2 = False) Then
                     strReturn = rs_CabinetNotReadyForStart
                 Else
-                    strReturn = rs_BulkPsuChargeFault & " " & rs_or & " " & rs_CabinetNotReadyForStart
+                    strReturn = rs_BulkPsuDischargeFault & " " & rs_or & " " & rs_CabinetNotReadyForStart
                 End If
             End If
             Return strReturn
