@@ -36,8 +36,7 @@ Partial Module modSubroutines
             ' axis of 200 − 35 = 165 px.
             Dim intXAxisLength As Integer = picOutputDisplay.Width - (intLeftMargin + intRightMargin)
             ' This Single copy is advanced cycle by cycle in the pulsed modes, while intLeftMargin
-            ' stays fixed for the axes. The mean line starts from this value, so after those loops
-            ' it begins at the last cycle.
+            ' stays fixed for the axes. The mean line starts from intLeftMargin.
             Dim sinLeftMargin As Single = intLeftMargin
             '
             ' Setup pulse shape variables ( in seconds )
@@ -207,7 +206,10 @@ Partial Module modSubroutines
                         ' Assign the value to be presented as the duty cycle.
                         sinLineY = sinMeanDemand
                         ' Just in case.....
-                        If sinPulseFrequency = 0 Then Exit Sub
+                        If sinPulseFrequency = 0 Then
+                            DisposeGraphObjects(p_Steady, p_Edge, p_Shadow, p_EPFDashLine, p_MaxDer, p_Faintline, p_Threshold, p_EPCLine, objHighSpeedGraphics, objTraceDisplay)
+                            Exit Sub
+                        End If
 
                         If sinTimeOff <> 0 And sinPulseRepetitionInterval <> 0 Then
 
@@ -260,9 +262,12 @@ Partial Module modSubroutines
                         Dim u_offset As Single = (sinPeakDemand * sinScaleInc) - (sinMeanDemand * sinScaleInc)
                         Dim Mean_demand As Single = sinMeanDemand * sinScaleInc
                         ' Exit Sub returns before any drawing, so the picture box keeps its
-                        ' previous image. The pens and Graphics created above are not reached by
-                        ' the dispose calls at the end.
-                        If sinPulseFrequency = 0 Then Exit Sub
+                        ' previous image. The pens, Graphics and bitmap created above are
+                        ' released first.
+                        If sinPulseFrequency = 0 Then
+                            DisposeGraphObjects(p_Steady, p_Edge, p_Shadow, p_EPFDashLine, p_MaxDer, p_Faintline, p_Threshold, p_EPCLine, objHighSpeedGraphics, objTraceDisplay)
+                            Exit Sub
+                        End If
                         Dim sinetime As Single
                         ' The frequency cancels out, leaving 2π × cycles over the axis length. The
                         ' zero check above keeps the division by frequency defined. For example, 3
@@ -298,7 +303,10 @@ Partial Module modSubroutines
                         sinOnDuty = 0
                         sinOffDuty = 0
                         ' Just in case.....
-                        If sinPulseFrequency = 0 Then Exit Sub
+                        If sinPulseFrequency = 0 Then
+                            DisposeGraphObjects(p_Steady, p_Edge, p_Shadow, p_EPFDashLine, p_MaxDer, p_Faintline, p_Threshold, p_EPCLine, objHighSpeedGraphics, objTraceDisplay)
+                            Exit Sub
+                        End If
                         Try
                             ' Calculates the Expected Output points to be displayed;
                             ' Sets a point on the X-axis on the LHS, the current Y-axis demand axis for the first point,
@@ -576,6 +584,7 @@ Partial Module modSubroutines
                     lgb = New LinearGradientBrush(rectPSD, c_Default, c_Surround, LinearGradientMode.Vertical)
                     ' Changed from FillRectangle to FillPolygon so tiers can make use of the gradient
                     objHighSpeedGraphics.FillPolygon(lgb, ptData)
+                    lgb.Dispose()
                 End If
 
                 ' The handle arrays are sized for every point, and unused entries keep zero size.
@@ -639,11 +648,13 @@ Partial Module modSubroutines
                 ' 4 - Save the original background colour
                 Dim objColour As Color = picOutputDisplay.BackColor
                 ' 5 - Clear upper area with the default background colour
-                objHighSpeedGraphics.FillPolygon(New SolidBrush(objColour), arrShieldPoints)
+                Dim objShieldBrush As New SolidBrush(objColour)
+                objHighSpeedGraphics.FillPolygon(objShieldBrush, arrShieldPoints)
+                objShieldBrush.Dispose()
                 '-------------------------------------------------------------------------------
                 ' Display the mean (Expected output percentage) power line.
                 ' Shown as a dashed line (even with the plot area shaded)
-                objHighSpeedGraphics.DrawLine(p_Shadow, sinLeftMargin, picOutputDisplay.Height - intBaseMargin - (sinLineY * sinScaleInc), picOutputDisplay.Width, picOutputDisplay.Height - intBaseMargin - (sinLineY * sinScaleInc))
+                objHighSpeedGraphics.DrawLine(p_Shadow, intLeftMargin, picOutputDisplay.Height - intBaseMargin - (sinLineY * sinScaleInc), picOutputDisplay.Width, picOutputDisplay.Height - intBaseMargin - (sinLineY * sinScaleInc))
                 '--------------------------------------------------------------------------------------------------------
                 ' Highlight the Derated Power line ( only for the fiber pierce mode at present )
                 If eLaserOutputMode = OutputMode.Fiber_Pierce Then
@@ -704,6 +715,12 @@ Partial Module modSubroutines
             objHighSpeedGraphics.Dispose()
         Catch
         End Try
+    End Sub
+
+    Private Sub DisposeGraphObjects(ByVal ParamArray objItems() As IDisposable)
+        For Each objItem As IDisposable In objItems
+            If objItem IsNot Nothing Then objItem.Dispose()
+        Next
     End Sub
 #End Region
 
