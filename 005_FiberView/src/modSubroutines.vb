@@ -210,6 +210,7 @@ Partial Module modSubroutines
             .booPsetPierceDetectAvailable = False
             .booControlLogsAvailable = False
             .booSimmerModeAvailable = False
+            .booPulseToSimmer = False
             ' Laser style 130 gets its feature set whatever the version. Only simmer (9A5) and
             ' pulse to simmer (9A7) depend on version. Low power mode, Pset pierce detect and
             ' control logs are never enabled for it.
