@@ -12,6 +12,7 @@ Public Class CommsController
     ''' Round-robin position, cycling from 1 to intSchedulerTaskCount and wrapping back to 1.
     ''' </summary>
     Private intSchedulerPointer As Int16
+    Private ReadOnly mobjSchedulerLock As New Object
 
     'Maintains the total number of messages sent to date
     Dim mdMessageCount As Double
@@ -287,7 +288,7 @@ Public Class CommsController
 
         gLaserStatus.CommsError.varValue = CommunicationsErrorCode.CheckSumError
         gLaserStatus.CommsError.datTimeStamp = Now
-        For i = 0 To UBound(byFailureData, 1) - 1
+        For i = 0 To UBound(byFailureData, 1)
             sFailuredata = sFailuredata + " " + Format(Hex(byFailureData(i)), "00")
         Next i
         RaiseEvent LaserCommunicationsError(CommunicationsErrorCode.CheckSumError, sFailuredata)
@@ -342,6 +343,7 @@ Public Class CommsController
     Public Sub AddTaskToScheduler(ByRef sTaskName As String)
         Dim mbTaskFound As Boolean = False
 
+        SyncLock mobjSchedulerLock
         Try
 
             'Check to see if the task name is already listed..
@@ -364,10 +366,12 @@ Public Class CommsController
         Catch ex As Exception
 
         End Try
+        End SyncLock
 
     End Sub
 
     Public Sub RemoveTaskFromScheduler(ByRef sTaskName As String)
+        SyncLock mobjSchedulerLock
         Try
 
             Dim i As Int16 = 0
@@ -386,12 +390,14 @@ Public Class CommsController
         Catch ex As Exception
             Console.WriteLine("RemoveTaskFromScheduler " & sTaskName & " " & ex.Message)
         End Try
+        End SyncLock
     End Sub
 
     Private Function GetNextSchedulerTask() As String()
         Dim strArray(-1) As String
         Dim lastarray(-1) As String
 
+        SyncLock mobjSchedulerLock
         Try
             If intSchedulerTaskCount > 0 Then
                 intSchedulerPointer = intSchedulerPointer + 1
@@ -403,9 +409,11 @@ Public Class CommsController
                 lastarray = Split(mstrSchedulerTaskList(intSchedulerPointer), ",")
             End If
         Catch ex As Exception
+            ReDim strArray(0)
             strArray(0) = "Error" & ex.ToString
             Return (strArray)
         End Try
+        End SyncLock
         Return lastarray
 
     End Function
@@ -446,15 +454,19 @@ Public Class CommsController
             End If
 
             'Remove Once Only scheduled tasks
-            If Not mstrSchedulerTaskList Is Nothing AndAlso mstrSchedulerTaskList.Length > 0 AndAlso mstrSchedulerTaskList.Length > intSchedulerPointer Then
-                RemoveOnceOnlyTasks(mstrSchedulerTaskList(intSchedulerPointer))
-            End If
+            SyncLock mobjSchedulerLock
+                If Not mstrSchedulerTaskList Is Nothing AndAlso mstrSchedulerTaskList.Length > 0 AndAlso mstrSchedulerTaskList.Length > intSchedulerPointer Then
+                    RemoveOnceOnlyTasks(mstrSchedulerTaskList(intSchedulerPointer))
+                End If
+            End SyncLock
         Catch ex As Exception
             ' A once-only task is removed even when its call threw, so a failed once-only request
             ' is not retried.
-            If Not mstrSchedulerTaskList Is Nothing AndAlso mstrSchedulerTaskList.Length > 0 AndAlso mstrSchedulerTaskList.Length > intSchedulerPointer Then
-                RemoveOnceOnlyTasks(mstrSchedulerTaskList(intSchedulerPointer))
-            End If
+            SyncLock mobjSchedulerLock
+                If Not mstrSchedulerTaskList Is Nothing AndAlso mstrSchedulerTaskList.Length > 0 AndAlso mstrSchedulerTaskList.Length > intSchedulerPointer Then
+                    RemoveOnceOnlyTasks(mstrSchedulerTaskList(intSchedulerPointer))
+                End If
+            End SyncLock
         End Try
     End Sub
 
