@@ -35,10 +35,10 @@ Partial Module modDecodeReceiveData
         Return dReturn
     End Function
     Private Function FourBytesToUint32(ByRef byByte1 As Byte, ByRef byByte2 As Byte, ByRef byByte3 As Byte, ByRef byByte4 As Byte) As Double
-        'gets two bytes and makes into a uint32
-        'Convert first 2 bytes
-        Dim achArray() As Byte = {byByte4, byByte3}
-        Dim iValue As Single = System.BitConverter.ToInt16(achArray, 0)
+        'gets four bytes and makes into a uint32
+        'Convert all 4 bytes
+        Dim achArray() As Byte = {byByte4, byByte3, byByte2, byByte1}
+        Dim iValue As Double = System.BitConverter.ToUInt32(achArray, 0)
         Return iValue
     End Function
     Public Function NewConvertSoftwareVersionStringToNumeric(ByVal strSoftwareVersion As String) As Long
@@ -55,7 +55,7 @@ Partial Module modDecodeReceiveData
             'need to add a dot and convert character to numeric
             Try
                 ' Val reads leading digits only, so for "2A5" it yields 2, giving 2000.
-                Dim im As Integer = Val(Right(strTempVersion, 3)) * 1000
+                Dim im As Integer = Val(Left(strTempVersion, 1)) * 1000
                 ' Asc takes the first of the last two characters, which is the middle one. For "A"
                 ' (65) this gives 650, so "2A5" becomes 2000 + 650 + 5 = 2655.
                 Dim ie As Integer = Asc(Right(strTempVersion, 2)) * 10
@@ -109,7 +109,9 @@ Module modMessageStack
         GC.KeepAlive(tmrTimeout)
     End Sub
     Public Sub EmptyMessageStack()
-        msgStack.Clear()
+        SyncLock msgStack
+            msgStack.Clear()
+        End SyncLock
     End Sub
     Public Sub Finalize()
         tmrTimeout.Enabled = False
@@ -120,7 +122,9 @@ Module modMessageStack
             mItem._name = sName
             ' Ticks are 100 ns units, so 5 seconds equals 50,000,000 ticks.
             mItem._time = Now.Ticks
-            msgStack.Add(mItem)
+            SyncLock msgStack
+                msgStack.Add(mItem)
+            End SyncLock
         Catch ex As Exception
 
         End Try
@@ -129,6 +133,7 @@ Module modMessageStack
         Dim mList As List(Of StackItem)
 
         Try
+            SyncLock msgStack
             mList = New List(Of StackItem)(msgStack)
             If mList.Count > 0 Then
                 For Each m As StackItem In mList
@@ -140,6 +145,7 @@ Module modMessageStack
                     End If
                 Next
             End If
+            End SyncLock
         Catch ex As Exception
 
         End Try
@@ -148,7 +154,10 @@ Module modMessageStack
         'checks any message present after 5 seconds
         Dim rVal As String = ""
         Try
-            Dim mList As New List(Of StackItem)(msgStack)
+            Dim mList As List(Of StackItem)
+            SyncLock msgStack
+                mList = New List(Of StackItem)(msgStack)
+            End SyncLock
             If mList.Count > 0 Then
                 ' Entries are appended in send order, so index 0 is the oldest.
                 Dim span As New TimeSpan(Now.Ticks - mList(0)._time)
@@ -173,7 +182,10 @@ Module modMessageStack
 
         Try
             If msgStack.Count > 0 Then
-                Dim mList As New List(Of StackItem)(msgStack)
+                Dim mList As List(Of StackItem)
+                SyncLock msgStack
+                    mList = New List(Of StackItem)(msgStack)
+                End SyncLock
                 For Each i In mList
                     Dim span As New TimeSpan(Now.Ticks - i._time)
                     Dim delay As Double = span.TotalSeconds
