@@ -193,12 +193,9 @@ Public Class SerialConnection
 
     Public Sub New(ByVal lData As LaserData)
         MyBase.New()
-        ' A failure creating the form is swallowed, and the shared field keeps its previous value,
-        ' or Nothing on first use.
-        Try
-            SerialCommsForm = New frmSerialComms(lData)
-            SerialCommsForm.Visible = False
-        Catch
-        End Try
+        ' A failure creating the form is passed on to the caller, so no half-built object is
+        ' returned.
+        SerialCommsForm = New frmSerialComms(lData)
+        SerialCommsForm.Visible = False
     End Sub
 End Class
