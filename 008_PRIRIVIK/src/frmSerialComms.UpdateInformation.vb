@@ -151,6 +151,7 @@ Partial Friend Class frmSerialComms
             If g_LaserData.clsProcessCycleData(Index).CycleName.varActual.ToString <> g_LaserData.clsProcessCycleData(Index).CycleName.varDemand.ToString Then
                 ChangeEntireProcessCycle(Index)
                 g_LaserData.clsProcessCycleData(Index).CycleName.varActual = g_LaserData.clsProcessCycleData(Index).CycleName.varDemand.ToString
+                g_LaserData.clsProcessCycleData(Index).NumberOfSteps.varActual = g_LaserData.clsProcessCycleData(Index).NumberOfSteps.varDemand
                 g_LaserData.clsProcessCycleData(Index).intUpdateDelay = 10
             Else
                 If (g_LaserData.clsProcessCycleData(Index).intUpdateDelay = 0) Then
