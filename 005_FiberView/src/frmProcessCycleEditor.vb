@@ -875,7 +875,7 @@ Public Class frmProcessCycleEditor
             Try
                 ' Create a file stream & binary formatter
                 Dim fs As Object = New FileStream(OpenFileDialog1.FileName, FileMode.Open)
-                Dim formatter As New BinaryFormatter
+                Dim formatter As New BinaryFormatter With {.Binder = New FiberViewClassLib.clsProcessCycleBinder}
 
                 ' Deserialize the object from the file stream, closing it whether or not that succeeds
                 Try

@@ -434,7 +434,7 @@ Public Class frmProcessCycles
 
         'If we get here they want to open the selected file
         fstFileStream = New FileStream(OpenFileDialog1.FileName, FileMode.Open)
-        binBinaryFormatter = New BinaryFormatter
+        binBinaryFormatter = New BinaryFormatter With {.Binder = New clsProcessCycleBinder}
         Try
             clsProcessCycleData(CInt(clsActiveProcessCycle.objActual)) = CType(binBinaryFormatter.Deserialize(fstFileStream), clsProcessCycle)
         Finally
