@@ -704,7 +704,7 @@ Partial Public Class frmMain
         intLimit1 = 300
         'State Transition
         shoStateTransitionTicks = shoStateTransitionTicks + 1
-        If booLaserON = booLaserON And booLaserInStandby = booLaserInStandby And shoStateTransitionTicks > 2 Then
+        If booLaserON = frmStart.LaserServerConnection.LaserData.booLaserOn.varDemand And booLaserInStandby = frmStart.LaserServerConnection.LaserData.booLaserInStandby.varDemand And shoStateTransitionTicks > 2 Then
             tmrStateTransition.Enabled = False
             shoStateTransitionTicks = 0
         ElseIf shoStateTransitionTicks = intLimit1 Then
