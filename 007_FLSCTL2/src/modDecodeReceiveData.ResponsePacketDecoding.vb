@@ -1090,7 +1090,7 @@ Partial Module modDecodeReceiveData
                                     gLaserStatus.MELRADEX_HeatSinkTemp2(byRxData(3)).datTimeStamp = Now
                                     gLaserStatus.MELRADEX_BDOVoltage(byRxData(3)).varValue = TwoBytesToDouble(byRxData(34), byRxData(35))
                                     gLaserStatus.MELRADEX_BDOVoltage(byRxData(3)).datTimeStamp = Now
-                                    gLaserStatus.MELRADEX_Current0(byRxData(3)).varValue = TwoBytesToDouble(byRxData(38), byRxData(39))
+                                    gLaserStatus.MELRADEX_Current0(byRxData(3)).varValue = TwoBytesToDouble(byRxData(36), byRxData(37))
                                     gLaserStatus.MELRADEX_Current0(byRxData(3)).datTimeStamp = Now
                                     gLaserStatus.MELRADEX_Current1(byRxData(3)).varValue = TwoBytesToDouble(byRxData(38), byRxData(39))
                                     gLaserStatus.MELRADEX_Current1(byRxData(3)).datTimeStamp = Now
