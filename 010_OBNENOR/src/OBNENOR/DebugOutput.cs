@@ -197,15 +197,15 @@ namespace OBNENOR
 
         /// <summary>
         /// When a close was deferred in OnFormClosing, the first worker to finish closes the form
-        /// instead of appending its result. If the other worker is still busy, that close is
-        /// deferred again.
+        /// instead of appending its result. The flag is cleared first, so if the other worker is
+        /// still busy, that close is deferred again and its completion closes the form.
         /// </summary>
         private void bgworker_RunWorkerCompleted(object sender, RunWorkerCompletedEventArgs e)
         {
             if (closePending)
             {
-                Close();
                 closePending = false;
+                Close();
                 return;
             }
             try
@@ -226,8 +226,8 @@ namespace OBNENOR
         {
             if (closePending)
             {
-                Close();
                 closePending = false;
+                Close();
                 return;
             }
             try
