@@ -75,11 +75,11 @@ Public Class frmProcessCycleWizard
     Private Sub frmProcessCycleWizard_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim bCancel As Boolean = e.Cancel
         bCancel = False
-        'If we are in save complete, or have a name and have not saved data
+        'If we are in save complete, or on the name page before any step was finished,
         'then we can close without asking
-        If (Me.eCurrentWizardState = WizardStates.SaveComplete) Or (Me.eCurrentWizardState = WizardStates.SelectProductName And Me.intTotalStepCount > 0) Then
-            ' On the name page before any step was added, intTotalStepCount is 0, so closing there
-            ' still asks.
+        If (Me.eCurrentWizardState = WizardStates.SaveComplete) Or (Me.eCurrentWizardState = WizardStates.SelectProductName And Me.intTotalStepCount = 0) Then
+            ' Once a step is finished, intTotalStepCount is above 0, so closing from the name page
+            ' asks as the other pages do.
             Me.Dispose()
             'Else, ask them if they want to exit without saving
         Else
@@ -376,8 +376,8 @@ Public Class frmProcessCycleWizard
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        'If we are in save complete, or have a name and have not saved data, then we can close without asking
-        If (Me.eCurrentWizardState = WizardStates.SaveComplete) Or (Me.eCurrentWizardState = WizardStates.SelectProductName And Me.intTotalStepCount > 0) Then
+        'If we are in save complete, or on the name page before any step was finished, then we can close without asking
+        If (Me.eCurrentWizardState = WizardStates.SaveComplete) Or (Me.eCurrentWizardState = WizardStates.SelectProductName And Me.intTotalStepCount = 0) Then
             Me.Close()
         Else
             If MessageBox.Show(FiberViewResource.rs_frmProcessCycleWizard_Edits_have_not_been_saved_ & Environment.NewLine & FiberViewResource.rs_frmProcessCycleWizard_Do_you_want_to_continue_without_saving_, FiberViewResource.rs_frmProcessCycleWizard_Edits_Not_Saved, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
