@@ -68,8 +68,8 @@ Partial Public Class frmStart
             Dim strTemp As String
             strTemp = objData(LaserConstants.StatusReportArrayIndexes.Warnings)
             ' Warnings arrive as one space-separated string and are stored from index 1 upward. An
-            ' empty string splits into one empty element that cannot convert to Short. That error,
-            ' or more warnings than shoWarningNumbers holds, skips the rest of this update.
+            ' empty string splits into one empty element, stored as an empty slot 1. More warnings
+            ' than shoWarningNumbers holds skip the rest of this update.
             strSplit = Split(strTemp, " ")
             For i = 0 To UBound(strSplit)
                 shoWarningNumbers(i + 1) = strSplit(i)
