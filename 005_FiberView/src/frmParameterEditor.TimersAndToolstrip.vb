@@ -83,9 +83,7 @@ Partial Public Class frmParameterEditor
                         ' limit the frequency and set the width
                         If nudFrequency.Value > 10 Then
                             nudFrequency.Value = 10
-                            ' The \ is integer division, so this demand is a whole number. The
-                            ' width below uses / and keeps any fraction.
-                            modLaserDefs.clsParameterSetData(bytEditingParameterSetNumber).clsModulationFrequency.objDemand = 10 * modLaserDefs.clsParameterLimits.clsModulationFrequency.lonScaleFactor \ cHertzToKiloHertz
+                            modLaserDefs.clsParameterSetData(bytEditingParameterSetNumber).clsModulationFrequency.objDemand = 10 * modLaserDefs.clsParameterLimits.clsModulationFrequency.lonScaleFactor / cHertzToKiloHertz
                             frmStart.LaserServerConnection.LaserData.clsParameterSetData(bytEditingParameterSetNumber).clsModulationFrequency.varDemand = modLaserDefs.clsParameterSetData(bytEditingParameterSetNumber).clsModulationFrequency.objDemand
                         End If
                         If nudWidth.Value <> 10 Then
