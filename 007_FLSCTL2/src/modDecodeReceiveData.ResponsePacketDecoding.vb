@@ -2783,12 +2783,8 @@ Partial Module modDecodeReceiveData
                                     ' month and leap year, so 29 in February of a non-leap year
                                     ' becomes 1.
                                     Dim day = If(byRxData(7) >= 1 And byRxData(7) <= days, byRxData(7), 1)
-                                    ' Hour 0 and minute 0 become 1. Hour 24 and minute 60 pass
-                                    ' these checks.
-                                    Dim hours = If(byRxData(6) >= 1 And byRxData(6) <= 24, byRxData(6), 1)
-                                    Dim minutes = If(byRxData(5) >= 1 And byRxData(5) <= 60, byRxData(5), 1)
-                                    ' DateTime rejects hour 24 and minute 60, so those values
-                                    ' reach the Catch below.
+                                    Dim hours = If(byRxData(6) <= 23, byRxData(6), 1)
+                                    Dim minutes = If(byRxData(5) <= 59, byRxData(5), 1)
                                     Dim td = New DateTime(year, month, day, hours, minutes, 0)
                                     sTemp.Add(td.ToString)
                                 Catch
