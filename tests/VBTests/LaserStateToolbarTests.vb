@@ -34,4 +34,23 @@ Public Class LaserStateToolbarTests
         Assert.True(WaitFor(Function() LaserState(server) = 0, 5000))
         main.Dispose()
     End Sub
+
+    ' A laser that has not reported the demanded state by the state transition timer's 300th tick
+    ' (150 s) is demanded off: Laser On clicked in standby, the ticks run before any status comes
+    ' in, and the laser goes from standby to off, not on.
+    <Fact>
+    Public Sub LaserNotReportingTheDemandedStateIsSwitchedOff()
+        Dim server As LaserServer = Connect("Cased", "TOOLBAROFF")
+        Dim main As New FiberView.frmMain
+        Assert.True(WaitFor(Function() Offered(main, "tsmbtnLaserStandby"), 5000))
+        Click(main, "tsmbtnLaserStandby")
+        Assert.True(WaitFor(Function() LaserState(server) = 2, 5000))
+        Assert.True(WaitFor(Function() Offered(main, "tsmbtnLaserOn"), 5000))
+        Click(main, "tsmbtnLaserOn")
+        For tick As Integer = 1 To 300
+            Run(main, "tmrStateTransition_Tick", Nothing, EventArgs.Empty)
+        Next
+        Assert.True(WaitFor(Function() LaserState(server) = 0, 5000), "laser state " & LaserState(server))
+        main.Dispose()
+    End Sub
 End Class
