@@ -1928,7 +1928,7 @@ Partial Module modDecodeReceiveData
                             ' Only the low four bits of byte 35 form the address switch in this
                             ' layout. The other layout stores the whole byte.
                             gLaserStatus.ModulatorAddressSwitch(byRxData(5)).varValue = byRxData(35) And &HF
-                            gLaserStatus.ModulatorMPCLinks(byRxData(5)).varValue = byRxData(35) \ &HF
+                            gLaserStatus.ModulatorMPCLinks(byRxData(5)).varValue = byRxData(35) \ &H10
                             ' take response size 43 or 40
                             If UBound(byRxData) > 40 Then
                                 ' The longer reply carries a dew point in bytes 41-42. The shorter
