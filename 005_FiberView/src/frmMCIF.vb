@@ -21,7 +21,7 @@ Public Class frmMCIF
     Private inputIdStr_Q2_FV372() As String = {CStr(LaserConstants.MachineInterfaceInputFunctions.rs_BulkPsuDisable)}
     Private outputIdStr_Q2_FV372() As String = {CStr(LaserConstants.MachineInterfaceOutputFunctions.rs_ReadyForBulkSupplyEnable), CStr(LaserConstants.MachineInterfaceOutputFunctions.rs_BulkPsuDisabled), CStr(LaserConstants.MachineInterfaceOutputFunctions.rs_PsuEnabled)}
     ''' <summary>
-    ''' Filled once in frmMCIF_Load; each entry is "value,shiftedValue" as built by
+    ''' Filled once in frmMCIF_Load; each entry is "value,comboIndex" as built by
     ''' InitialiseMcifInputIdMappings.
     ''' </summary>
     Private inputs_Q2_FV372 As New List(Of String)
@@ -36,10 +36,11 @@ Public Class frmMCIF
 
 #Region "Initialise Configuration Data"
     ''' <summary>
-    ''' Builds one "value,shiftedValue" string per input function, in enum order. The shift is the
-    ''' count of ids in inputIdStr_Q2_FV372 at or before that value. Each listed id therefore moves
-    ''' its own value and every later one up by one. Example: if the enum ran 0 to 5 and the only
-    ''' listed id were 3, the list would read "0,0", "1,1", "2,2", "3,4", "4,5", "5,6".
+    ''' Builds one "value,comboIndex" string per input function, in enum order. The shift is the
+    ''' count of ids in inputIdStr_Q2_FV372 at or before that value, counted only where
+    ''' RemoveUnwantedStrings removes them. Each listed id therefore moves every later value down
+    ''' one index. Example: if the enum ran 0 to 5 and the only listed id were 3, the list would
+    ''' read "0,0", "1,1", "2,2", "3,2", "4,3", "5,4".
     ''' </summary>
     Private Sub InitialiseMcifInputIdMappings()
         Dim incr As Integer = 0
@@ -50,14 +51,14 @@ Public Class frmMCIF
             Dim id As String = CStr(inputId)
 
             For Each str As String In inputIdStr_Q2_FV372
-                If str = id Then
+                If str = id AndAlso (frmStart.LaserServerConnection.LaserData.isFd88 Or clsLaserSpec.vhpConfiguration) Then
                     incr = incr + 1
                 End If
             Next
 
-            ' Callers index this list by function value or combo index. List position matches the
-            ' first field only while the enum values run from 0 without gaps.
-            inputs_Q2_FV372.Add(id + "," + (Convert.ToInt32(id) + incr).ToString)
+            ' DisplayCurrentIOConfiguration indexes this list by function value. List position
+            ' matches the first field only while the enum values run from 0 without gaps.
+            inputs_Q2_FV372.Add(id + "," + (Convert.ToInt32(id) - incr).ToString)
         Next
 
         If debug = True Then
@@ -70,7 +71,8 @@ Public Class frmMCIF
     End Sub
 
     ''' <summary>
-    ''' Same scheme as the input mapping, with outputIdStr_Q2_FV372 supplying the shift.
+    ''' Same scheme as the input mapping, with outputIdStr_Q2_FV372 supplying the shift, counted
+    ''' only where RemoveUnwantedStrings removes the outputs (isFd88 without vhpConfiguration).
     ''' </summary>
     Private Sub InitialiseMcifOutputIdMappings()
         Dim incr As Integer = 0
@@ -78,12 +80,12 @@ Public Class frmMCIF
             Dim id As String = CStr(outputId)
 
             For Each str As String In outputIdStr_Q2_FV372
-                If str = id Then
+                If str = id AndAlso frmStart.LaserServerConnection.LaserData.isFd88 AndAlso clsLaserSpec.vhpConfiguration = 0 Then
                     incr = incr + 1
                 End If
             Next
 
-            outputs_Q2_FV372.Add(id + "," + (Convert.ToInt32(id) + incr).ToString)
+            outputs_Q2_FV372.Add(id + "," + (Convert.ToInt32(id) - incr).ToString)
         Next
 
         If debug = True Then
@@ -597,15 +599,16 @@ Public Class frmMCIF
     End Sub
 
     ''' <summary>
-    ''' In isFd88 mode each actual function value is looked up in the mapping list, and its second
-    ''' field becomes the combo index. Example, using the list from the mapping example: an actual
-    ''' value of 4 selects index 5. A value with no list entry, or beyond the combo's item count,
-    ''' throws, and nothing here catches it.
+    ''' Where RemoveUnwantedStrings removes items (isFd88 or vhpConfiguration) each actual function
+    ''' value is looked up in the mapping list, and its second field becomes the combo index.
+    ''' Example, using the list from the mapping example: an actual value of 4 selects index 3. A
+    ''' removed value selects the item before it. A value with no list entry throws, and nothing
+    ''' here catches it.
     ''' </summary>
     Private Sub DisplayCurrentIOConfiguration()
         'Must be called after InitialiseIOComboBoxes
         'Set the current function for each MCIF input and output
-        If frmStart.LaserServerConnection.LaserData.isFd88 Then
+        If frmStart.LaserServerConnection.LaserData.isFd88 Or clsLaserSpec.vhpConfiguration Then
 
             Me.cboInput1.SelectedIndex = CInt(Split(inputs_Q2_FV372(Convert.ToInt32(modLaserDefs.intMachineInterfaceInputFunctions(1).objActual)), ",")(1))
             Me.cboInput2.SelectedIndex = CInt(Split(inputs_Q2_FV372(Convert.ToInt32(modLaserDefs.intMachineInterfaceInputFunctions(2).objActual)), ",")(1))
@@ -688,17 +691,18 @@ Public Class frmMCIF
 
     ''' <summary>
     ''' Builds an 8-byte demand array; slot 0 is unused and slots 1 to 7 follow cboInput1 to
-    ''' cboInput7. Each combo's SelectedIndex picks an entry in inputs_Q2_FV372. Where the entry's
-    ''' two fields match, the index itself is sent; otherwise the first field is sent. Example:
-    ''' index 4 reads "4,5", the fields differ, and 4 is sent. A combo with no selection has index
-    ''' -1, which makes the list lookup throw.
+    ''' cboInput7. Each combo's SelectedIndex picks the first entry in inputs_Q2_FV372 whose second
+    ''' field equals it. Where the entry's two fields match, the index itself is sent; otherwise the
+    ''' first field is sent. Example, using the list from the mapping example: index 3 finds "4,3",
+    ''' the fields differ, and 4 is sent. A combo with no selection has index -1, finds no entry,
+    ''' and reading the second field then throws.
     ''' </summary>
     Private Function GetInputs() As Byte()
         ' Interprets the settings of the Input combo boxes and builds an array of values that can be sent to the laser
         Dim intInputDemand(7) As Byte
         Dim inputParams() As String
 
-        inputParams = Split(inputs_Q2_FV372(cboInput1.SelectedIndex), ",") ' as list is comma separated, split using this character
+        inputParams = Split(inputs_Q2_FV372.Find(Function(s) s.EndsWith("," & cboInput1.SelectedIndex)), ",") ' as list is comma separated, split using this character
 
         Select Case inputParams(0) = inputParams(1)
             Case True
@@ -707,7 +711,7 @@ Public Class frmMCIF
                 intInputDemand(1) = CByte(Convert.ToInt32(inputParams(0)))
         End Select
 
-        inputParams = Split(inputs_Q2_FV372(cboInput2.SelectedIndex), ",")
+        inputParams = Split(inputs_Q2_FV372.Find(Function(s) s.EndsWith("," & cboInput2.SelectedIndex)), ",")
 
         Select Case inputParams(0) = inputParams(1)
             Case True
@@ -716,7 +720,7 @@ Public Class frmMCIF
                 intInputDemand(2) = CByte(Convert.ToInt32(inputParams(0)))
         End Select
 
-        inputParams = Split(inputs_Q2_FV372(cboInput3.SelectedIndex), ",")
+        inputParams = Split(inputs_Q2_FV372.Find(Function(s) s.EndsWith("," & cboInput3.SelectedIndex)), ",")
 
         Select Case inputParams(0) = inputParams(1)
             Case True
@@ -725,7 +729,7 @@ Public Class frmMCIF
                 intInputDemand(3) = CByte(Convert.ToInt32(inputParams(0)))
         End Select
 
-        inputParams = Split(inputs_Q2_FV372(cboInput4.SelectedIndex), ",")
+        inputParams = Split(inputs_Q2_FV372.Find(Function(s) s.EndsWith("," & cboInput4.SelectedIndex)), ",")
 
         Select Case inputParams(0) = inputParams(1)
             Case True
@@ -734,7 +738,7 @@ Public Class frmMCIF
                 intInputDemand(4) = CByte(Convert.ToInt32(inputParams(0)))
         End Select
 
-        inputParams = Split(inputs_Q2_FV372(cboInput5.SelectedIndex), ",")
+        inputParams = Split(inputs_Q2_FV372.Find(Function(s) s.EndsWith("," & cboInput5.SelectedIndex)), ",")
 
         Select Case inputParams(0) = inputParams(1)
             Case True
@@ -744,7 +748,7 @@ Public Class frmMCIF
         End Select
 
 
-        inputParams = Split(inputs_Q2_FV372(cboInput6.SelectedIndex), ",")
+        inputParams = Split(inputs_Q2_FV372.Find(Function(s) s.EndsWith("," & cboInput6.SelectedIndex)), ",")
 
         Select Case inputParams(0) = inputParams(1)
             Case True
@@ -753,7 +757,7 @@ Public Class frmMCIF
                 intInputDemand(6) = CByte(Convert.ToInt32(inputParams(0)))
         End Select
 
-        inputParams = Split(inputs_Q2_FV372(cboInput7.SelectedIndex), ",")
+        inputParams = Split(inputs_Q2_FV372.Find(Function(s) s.EndsWith("," & cboInput7.SelectedIndex)), ",")
 
         Select Case inputParams(0) = inputParams(1)
             Case True
@@ -776,7 +780,7 @@ Public Class frmMCIF
 
         Dim outputParams() As String
 
-        outputParams = Split(outputs_Q2_FV372(cboOutput1.SelectedIndex), ",") ' as list is comma separated, split using this character
+        outputParams = Split(outputs_Q2_FV372.Find(Function(s) s.EndsWith("," & cboOutput1.SelectedIndex)), ",") ' as list is comma separated, split using this character
 
         Select Case outputParams(0) = outputParams(1)
             Case True
@@ -785,7 +789,7 @@ Public Class frmMCIF
                 intOutputDemand(1) = CByte(Convert.ToInt32(outputParams(0)))
         End Select
 
-        outputParams = Split(outputs_Q2_FV372(cboOutput2.SelectedIndex), ",")
+        outputParams = Split(outputs_Q2_FV372.Find(Function(s) s.EndsWith("," & cboOutput2.SelectedIndex)), ",")
 
         Select Case outputParams(0) = outputParams(1)
             Case True
@@ -794,7 +798,7 @@ Public Class frmMCIF
                 intOutputDemand(2) = CByte(Convert.ToInt32(outputParams(0)))
         End Select
 
-        outputParams = Split(outputs_Q2_FV372(cboOutput3.SelectedIndex), ",")
+        outputParams = Split(outputs_Q2_FV372.Find(Function(s) s.EndsWith("," & cboOutput3.SelectedIndex)), ",")
 
         Select Case outputParams(0) = outputParams(1)
             Case True
@@ -803,7 +807,7 @@ Public Class frmMCIF
                 intOutputDemand(3) = CByte(Convert.ToInt32(outputParams(0)))
         End Select
 
-        outputParams = Split(outputs_Q2_FV372(cboOutput4.SelectedIndex), ",")
+        outputParams = Split(outputs_Q2_FV372.Find(Function(s) s.EndsWith("," & cboOutput4.SelectedIndex)), ",")
 
         Select Case outputParams(0) = outputParams(1)
             Case True
@@ -812,7 +816,7 @@ Public Class frmMCIF
                 intOutputDemand(4) = CByte(Convert.ToInt32(outputParams(0)))
         End Select
 
-        outputParams = Split(outputs_Q2_FV372(cboOutput5.SelectedIndex), ",")
+        outputParams = Split(outputs_Q2_FV372.Find(Function(s) s.EndsWith("," & cboOutput5.SelectedIndex)), ",")
 
         Select Case outputParams(0) = outputParams(1)
             Case True
@@ -821,7 +825,7 @@ Public Class frmMCIF
                 intOutputDemand(5) = CByte(Convert.ToInt32(outputParams(0)))
         End Select
 
-        outputParams = Split(outputs_Q2_FV372(cboOutput6.SelectedIndex), ",")
+        outputParams = Split(outputs_Q2_FV372.Find(Function(s) s.EndsWith("," & cboOutput6.SelectedIndex)), ",")
 
         Select Case outputParams(0) = outputParams(1)
             Case True
@@ -830,7 +834,7 @@ Public Class frmMCIF
                 intOutputDemand(6) = CByte(Convert.ToInt32(outputParams(0)))
         End Select
 
-        outputParams = Split(outputs_Q2_FV372(cboOutput7.SelectedIndex), ",")
+        outputParams = Split(outputs_Q2_FV372.Find(Function(s) s.EndsWith("," & cboOutput7.SelectedIndex)), ",")
 
         Select Case outputParams(0) = outputParams(1)
             Case True

@@ -78,4 +78,26 @@ Public Class MaintenanceScreensTests
                             End Function, 10000), assigned)
         again.Parent.Parent.Dispose()
     End Sub
+
+    <Theory>
+    <InlineData("Cabinet")>
+    <InlineData("VHP QUBE2")>
+    Public Sub McifFunctionsPastTheUnlistedOnesShowAndReadBackAsTheLaserHasThem(ByVal model As String)
+        ' Cabinet reads as isFd88 (input 17 and outputs 22, 24 and 25 not listed), VHP QUBE2 as vhp
+        ' (input 17 not listed).
+        Dim server As PRIRIVIK.LaserServer = Connect(model, "MCIF")
+        server.LaserData.intMachineInterfaceInputFunctions(1).varDemand = 18
+        server.LaserData.intMachineInterfaceOutputFunctions(1).varDemand = 26
+        Assert.True(WaitFor(Function()
+                                ReadStatus()
+                                Return Setting("modLaserDefs", "intMachineInterfaceInputFunctions", CByte(1)).objActual = 18 AndAlso
+                                       Setting("modLaserDefs", "intMachineInterfaceOutputFunctions", CByte(1)).objActual = 26
+                            End Function, 5000))
+        Dim mcif As FiberView.frmMCIF = Docked(New FiberView.frmMCIF)
+        Assert.Equal(FiberView.My.Resources.FiberViewResource.rs_LowPowerModeEnable, DirectCast(Member(mcif, "cboInput1"), ComboBox).Text)
+        Assert.Equal(FiberView.My.Resources.FiberViewResource.rs_BackReflectionWarning, DirectCast(Member(mcif, "cboOutput1"), ComboBox).Text)
+        Assert.Equal({CByte(18), CByte(26)}, {Run(mcif, "GetInputs")(1), Run(mcif, "GetOutputs")(1)})
+        Assert.False(Run(mcif, "EditsNotSaved"))
+        mcif.Parent.Parent.Dispose()
+    End Sub
 End Class
