@@ -1183,24 +1183,25 @@ Public Class frmMCIF
                     ' Both header lines are read and ignored, so a file saved under another
                     ' language still loads.
                     line = sr.ReadLine 'Inputs
-                    ' Each number is applied as a combo index directly. A missing line reads as
+                    ' Each number is a function value, as Save Config writes it, and is mapped to
+                    ' its combo index as DisplayCurrentIOConfiguration does. A missing line reads as
                     ' Nothing, which Convert.ToInt32 turns into 0. A non-numeric or out-of-range
                     ' line throws, leaving the earlier combos already changed.
-                    cboInput1.SelectedIndex = Convert.ToInt32(sr.ReadLine)
-                    cboInput2.SelectedIndex = Convert.ToInt32(sr.ReadLine)
-                    cboInput3.SelectedIndex = Convert.ToInt32(sr.ReadLine)
-                    cboInput4.SelectedIndex = Convert.ToInt32(sr.ReadLine)
-                    cboInput5.SelectedIndex = Convert.ToInt32(sr.ReadLine)
-                    cboInput6.SelectedIndex = Convert.ToInt32(sr.ReadLine)
-                    cboInput7.SelectedIndex = Convert.ToInt32(sr.ReadLine)
+                    cboInput1.SelectedIndex = CInt(Split(inputs_Q2_FV372(Convert.ToInt32(sr.ReadLine)), ",")(1))
+                    cboInput2.SelectedIndex = CInt(Split(inputs_Q2_FV372(Convert.ToInt32(sr.ReadLine)), ",")(1))
+                    cboInput3.SelectedIndex = CInt(Split(inputs_Q2_FV372(Convert.ToInt32(sr.ReadLine)), ",")(1))
+                    cboInput4.SelectedIndex = CInt(Split(inputs_Q2_FV372(Convert.ToInt32(sr.ReadLine)), ",")(1))
+                    cboInput5.SelectedIndex = CInt(Split(inputs_Q2_FV372(Convert.ToInt32(sr.ReadLine)), ",")(1))
+                    cboInput6.SelectedIndex = CInt(Split(inputs_Q2_FV372(Convert.ToInt32(sr.ReadLine)), ",")(1))
+                    cboInput7.SelectedIndex = CInt(Split(inputs_Q2_FV372(Convert.ToInt32(sr.ReadLine)), ",")(1))
                     sr.ReadLine() 'Outputs
-                    cboOutput1.SelectedIndex = Convert.ToInt32(sr.ReadLine)
-                    cboOutput2.SelectedIndex = Convert.ToInt32(sr.ReadLine)
-                    cboOutput3.SelectedIndex = Convert.ToInt32(sr.ReadLine)
-                    cboOutput4.SelectedIndex = Convert.ToInt32(sr.ReadLine)
-                    cboOutput5.SelectedIndex = Convert.ToInt32(sr.ReadLine)
-                    cboOutput6.SelectedIndex = Convert.ToInt32(sr.ReadLine)
-                    cboOutput7.SelectedIndex = Convert.ToInt32(sr.ReadLine)
+                    cboOutput1.SelectedIndex = CInt(Split(outputs_Q2_FV372(Convert.ToInt32(sr.ReadLine)), ",")(1))
+                    cboOutput2.SelectedIndex = CInt(Split(outputs_Q2_FV372(Convert.ToInt32(sr.ReadLine)), ",")(1))
+                    cboOutput3.SelectedIndex = CInt(Split(outputs_Q2_FV372(Convert.ToInt32(sr.ReadLine)), ",")(1))
+                    cboOutput4.SelectedIndex = CInt(Split(outputs_Q2_FV372(Convert.ToInt32(sr.ReadLine)), ",")(1))
+                    cboOutput5.SelectedIndex = CInt(Split(outputs_Q2_FV372(Convert.ToInt32(sr.ReadLine)), ",")(1))
+                    cboOutput6.SelectedIndex = CInt(Split(outputs_Q2_FV372(Convert.ToInt32(sr.ReadLine)), ",")(1))
+                    cboOutput7.SelectedIndex = CInt(Split(outputs_Q2_FV372(Convert.ToInt32(sr.ReadLine)), ",")(1))
                     sr.Close()
                 End If
             End If
