@@ -168,60 +168,61 @@ Partial Module modSubroutines
 
             strString = LineInput(1)
             ' Val returns 0 for text with no leading number and reads only the leading number, so
-            ' "12.5 W" gives 12.5. Val always takes "." as the decimal point, whatever the current
-            ' culture.
+            ' "12.5 W" gives 12.5. Val takes only "." as the decimal point, whatever the current
+            ' culture, but PrintLine wrote the culture's own separator, so on the lines that can
+            ' hold a fraction a comma is turned into "." first and files saved under either read.
             ParameterSet.clsShapeLibraryID.objDemand = Val(strString)   'Read Shape Library ID
 
             strString = LineInput(1)
-            ParameterSet.clsMeanPowerTarget.objDemand = Val(strString)   'Read Average Target
+            ParameterSet.clsMeanPowerTarget.objDemand = Val(strString.Replace(",", "."))   'Read Average Target
 
             strString = LineInput(1)
-            ParameterSet.clsPeakPowerTarget.objDemand = Val(strString)   'Read Peak Target
+            ParameterSet.clsPeakPowerTarget.objDemand = Val(strString.Replace(",", "."))   'Read Peak Target
 
             strString = LineInput(1)
-            ParameterSet.clsEnergyTarget.objDemand = Val(strString)   'Read Energy Target
+            ParameterSet.clsEnergyTarget.objDemand = Val(strString.Replace(",", "."))   'Read Energy Target
 
             strString = LineInput(1)
-            ParameterSet.clsMeanCurrentDemand.objDemand = Val(strString)   'Read Average Current
+            ParameterSet.clsMeanCurrentDemand.objDemand = Val(strString.Replace(",", "."))   'Read Average Current
 
             strString = LineInput(1)
-            ParameterSet.clsPeakCurrentDemand.objDemand = Val(strString)   'Read Peak Current
+            ParameterSet.clsPeakCurrentDemand.objDemand = Val(strString.Replace(",", "."))   'Read Peak Current
 
             strString = LineInput(1)
-            ParameterSet.clsModulationWidth.objDemand = Val(strString)   'Read Modulation Width
+            ParameterSet.clsModulationWidth.objDemand = Val(strString.Replace(",", "."))   'Read Modulation Width
 
             strString = LineInput(1)
-            ParameterSet.clsModulationFrequency.objDemand = Val(strString)   'Read Modulation Frequency
+            ParameterSet.clsModulationFrequency.objDemand = Val(strString.Replace(",", "."))   'Read Modulation Frequency
 
             strString = LineInput(1)
-            ParameterSet.clsRampUpTime.objDemand = Val(strString)   'Read RampUp Time
+            ParameterSet.clsRampUpTime.objDemand = Val(strString.Replace(",", "."))   'Read RampUp Time
 
             strString = LineInput(1)
-            ParameterSet.clsRampDownTime.objDemand = Val(strString)   'Read RampDown Time
+            ParameterSet.clsRampDownTime.objDemand = Val(strString.Replace(",", "."))   'Read RampDown Time
 
             strString = LineInput(1)
-            ParameterSet.clsPeakPropGain.objDemand = Val(strString)   'Read Peak Proportional Gain
+            ParameterSet.clsPeakPropGain.objDemand = Val(strString.Replace(",", "."))   'Read Peak Proportional Gain
 
             strString = LineInput(1)
-            ParameterSet.clsPeakIntegGain.objDemand = Val(strString)   'Read Peak Integrator Gain
+            ParameterSet.clsPeakIntegGain.objDemand = Val(strString.Replace(",", "."))   'Read Peak Integrator Gain
 
             strString = LineInput(1)
-            ParameterSet.clsPeakDerivGain.objDemand = Val(strString)   'Read Peak Derivitive Gain
+            ParameterSet.clsPeakDerivGain.objDemand = Val(strString.Replace(",", "."))   'Read Peak Derivitive Gain
 
             strString = LineInput(1)
-            ParameterSet.clsMeanPropGain.objDemand = Val(strString)   'Read Average Proportional Gain
+            ParameterSet.clsMeanPropGain.objDemand = Val(strString.Replace(",", "."))   'Read Average Proportional Gain
 
             strString = LineInput(1)
-            ParameterSet.clsMeanIntegGain.objDemand = Val(strString)   'Read Average Integrator Gain
+            ParameterSet.clsMeanIntegGain.objDemand = Val(strString.Replace(",", "."))   'Read Average Integrator Gain
 
             strString = LineInput(1)
-            ParameterSet.clsMeanDerivGain.objDemand = Val(strString)   'Read Average Derivative Gain
+            ParameterSet.clsMeanDerivGain.objDemand = Val(strString.Replace(",", "."))   'Read Average Derivative Gain
 
             strString = LineInput(1)
-            ParameterSet.clsHighPowerTrip.objDemand = Val(strString)   'Read High Power Trip Level
+            ParameterSet.clsHighPowerTrip.objDemand = Val(strString.Replace(",", "."))   'Read High Power Trip Level
 
             strString = LineInput(1)
-            ParameterSet.clsLowPowerTrip.objDemand = Val(strString)   'Read Low Power Trip Level
+            ParameterSet.clsLowPowerTrip.objDemand = Val(strString.Replace(",", "."))   'Read Low Power Trip Level
 
             strString = LineInput(1)
             ParameterSet.clsExternalVariMode.objDemand = Val(strString)   'Read the External Vari mode
@@ -254,7 +255,7 @@ Partial Module modSubroutines
             End If
 
             strString = LineInput(1)
-            ParameterSet.clsParameterSetChangeRampTime.objDemand = Val(strString)   ' Read parameter set change Ramp time
+            ParameterSet.clsParameterSetChangeRampTime.objDemand = Val(strString.Replace(",", "."))   ' Read parameter set change Ramp time
 
             FileClose(1)
             Return ParameterSet

@@ -46,6 +46,27 @@ Public Class ParameterJobTests
         End Using
         Assert.True(WaitFor(Function() laser.ParameterSets(7).MeanCurrentDemand(1) = 44, 10000))
         Assert.True(WaitFor(Function() Member(status, "labMeanDemandVal").Text = "30.0", 5000))
+        ' Saved and opened under a culture whose decimal separator is a comma, a fraction comes back.
+        laser.ParameterSets(7).MeanCurrentDemand = New Byte() {1, 45}
+        set7 = Setting("modLaserDefs", "clsParameterSetData", 7).clsMeanCurrentDemand
+        Assert.True(WaitFor(Function() Math.Abs(Val(set7.objActual) - 30.1) < 0.01, 10000))
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Using AnswerDialogs(file)
+                DirectCast(Member(status, "tslbtnSaveToLocal"), ToolStripItem).PerformClick()
+            End Using
+            Assert.Equal("30,1", IO.File.ReadAllLines(file)(6).Trim())
+            laser.ParameterSets(7).MeanCurrentDemand = New Byte() {0, 0}
+            Assert.True(WaitFor(Function() Val(set7.objActual) = 0, 10000))
+            Using AnswerDialogs(file)
+                DirectCast(Member(status, "tslbtnOpenFromLocal"), ToolStripItem).PerformClick()
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        WaitFor(Function() LaserMean(laser, 7) = 301, 10000)
+        Assert.Equal(301, LaserMean(laser, 7))
     End Sub
 
     ' The editor that View > Display > Advanced Parameter Programming puts in the main panel.
