@@ -249,13 +249,13 @@ Err_ConvertSecondsToHoursMinutesAndSeconds:
         End If
 
         If objMinutes >= 60 Then
-            objHours = objMinutes \ 60
+            objHours = Math.Floor(objMinutes / 60)
             objMinutes = objMinutes Mod 60
         Else
             objHours = 0
         End If
 
-        ConvertMinutesToDaysHoursAndMinutes = Format(objDays, "00:") & Format(objHours, "00:") & Format(objMinutes, "00")
+        ConvertMinutesToDaysHoursAndMinutes = Format(objDays, "00:") & Format(objHours, "00:") & Format(Math.Floor(objMinutes), "00")
         Exit Function
 
 Err_ConvertMinutesToDaysHoursAndMinutes:

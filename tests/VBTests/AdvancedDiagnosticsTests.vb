@@ -36,6 +36,11 @@ Public Class AdvancedDiagnosticsTests
             SelectNode(window, "tv1ShutterStatus")
             Assert.True(Shown(window, "panShutterStatus"))
             Assert.False(Shown(window, "panTimers"))
+            ' A diode on-time of 7122 s is 119.7 minutes with the simulator's added minute: 1 h 59 min.
+            SetSetting("modAppDefs", "booSimulatorOn", True)
+            SetSetting("modLaserDefs", "douTotalDiodeOnTime", 7122.0)
+            WaitFor(Function() Member(window, "labDiodeOnTimeTotalVal").Text = "00:01:59", 3000)
+            Assert.Equal("00:01:59", Member(window, "labDiodeOnTimeTotalVal").Text)
         Finally
             CloseFiberView()
         End Try
