@@ -473,6 +473,9 @@ Public Class frmLaserStatus
 
         Try
             laserItemsFittedDataGrd.Rows.Clear()
+            ' Row 0 is never a version row: 0 marks a version row not added.
+            dspRow = 0
+            fpgaRow = 0
 
             If CBool(status And 1) Then
 
@@ -774,10 +777,10 @@ Public Class frmLaserStatus
                                                          & frmStart.LaserServerConnection.LaserData.PowerMonitorGain.ToString
 
 
-        If FLCC_DSP_Software(1).strVersion IsNot Nothing Then
+        If FLCC_DSP_Software(1).strVersion IsNot Nothing AndAlso dspRow > 0 Then
             laserItemsFittedDataGrd(valCol, dspRow).Value = FLCC_DSP_Software(1).strVersion.ToString
         End If
-        If FLCC_FPGA_Software(1).strVersion IsNot Nothing Then
+        If FLCC_FPGA_Software(1).strVersion IsNot Nothing AndAlso fpgaRow > 0 Then
             laserItemsFittedDataGrd(valCol, fpgaRow).Value = FLCC_FPGA_Software(1).strVersion.ToString
         End If
 

@@ -46,6 +46,21 @@ Public Class ToolJobTests
         Next
     End Sub
 
+    ' A status window built before the versions are read has no version rows, and its info tick
+    ' after the versions arrive leaves row 0 as it was.
+    <Fact>
+    Public Sub LaserStatusBuiltBeforeTheVersionsKeepsRowZero()
+        MainWindowOnSimulator("Cased")
+        Setting("modLaserDefs", "FLCC_DSP_Software", CByte(1)).strVersion = Nothing
+        Setting("modLaserDefs", "FLCC_FPGA_Software", CByte(1)).strVersion = Nothing
+        Dim status As New FiberView.frmLaserStatus
+        status.Show()
+        Dim grid As DataGridView = Member(status, "laserItemsFittedDataGrd")
+        ReadStatus()
+        WaitFor(Function() False, 2000)
+        Assert.Equal(Global.My.Resources.FiberViewResource.rs_Simulation, CStr(grid(2, 0).Value))
+    End Sub
+
     <Fact>
     Public Sub SystemTrayDisplayModeOpensTheTrayWindow()
         MainWindowOnSimulator("Cased")
