@@ -59,6 +59,7 @@ Public Class ToolJobTests
         ReadStatus()
         WaitFor(Function() False, 2000)
         Assert.Equal(Global.My.Resources.FiberViewResource.rs_Simulation, CStr(grid(2, 0).Value))
+        status.Dispose()
     End Sub
 
     <Fact>
