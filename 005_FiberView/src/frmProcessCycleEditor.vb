@@ -398,7 +398,7 @@ Public Class frmProcessCycleEditor
             Case ProcessCycleLoadStates.LastState
                 bytWaitCount = 0
                 eLoadingState = ProcessCycleLoadStates.InitialState
-                clsTempProcessCycle = clsProcessCycleData(bytRequiredProcessCycleNumber)
+                clsTempProcessCycle = CType(DeserializeBinary(SerializeBinary(clsProcessCycleData(bytRequiredProcessCycleNumber))), FiberViewClassLib.clsProcessCycle)
                 PopulateDataGridViewWithProcessCycleData()
                 txtProductNameVal.Text = CStr(clsTempProcessCycle.clsSaveName.objActual)
                 labEditing.Text = My.Resources.FiberViewResource.rs_frmProcessCycleEditor_labEditing_T_Editing__Laser_File___
@@ -940,7 +940,7 @@ Public Class frmProcessCycleEditor
                 clsTempProcessCycle.clsSaveName.objActual = txtProductNameVal.Text
 
                 ' Update the laser file collection to reflect the change
-                clsProcessCycleData(bytRequiredProcessCycleNumber) = clsTempProcessCycle
+                clsProcessCycleData(bytRequiredProcessCycleNumber) = CType(DeserializeBinary(SerializeBinary(clsTempProcessCycle)), FiberViewClassLib.clsProcessCycle)
 
                 ' transfer from object to the Laser server and hence to the laser itself
                 frmStart.WriteEntireProcessCycleStatusToServer(bytRequiredProcessCycleNumber)

@@ -60,6 +60,9 @@ Public Class ProcessCycleAndShapeTests
             Assert.True(WaitFor(Function() Not load.Enabled AndAlso grid.Rows.Count > 0, 10000))
             Assert.Equal("Weld", Member(editor, "txtProductNameVal").Text.TrimEnd(Chr(0)))
             Assert.Equal(100, CInt(grid.Rows(0).Cells(4).Value))
+            ' New in the editor, unsaved, leaves FiberView's copy of the laser's cycle as it was.
+            Member(editor, "tslbtnNew").PerformClick()
+            Assert.Equal(100, CInt(Setting("modLaserDefs", "clsProcessCycleData", 11).clsProcessCycleStep(1).OutputData.objActual))
         Finally
             CloseFiberView()
         End Try
