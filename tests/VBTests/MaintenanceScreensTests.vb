@@ -98,6 +98,15 @@ Public Class MaintenanceScreensTests
         Assert.Equal(FiberView.My.Resources.FiberViewResource.rs_BackReflectionWarning, DirectCast(Member(mcif, "cboOutput1"), ComboBox).Text)
         Assert.Equal({CByte(18), CByte(26)}, {Run(mcif, "GetInputs")(1), Run(mcif, "GetOutputs")(1)})
         Assert.False(Run(mcif, "EditsNotSaved"))
+        ' Save Config writes those functions, and Open Config shows them again after other picks.
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "mcif.txt")
+        Using AnswerDialogs(file)
+            DirectCast(Member(mcif, "tsSaveConfig"), ToolStripItem).PerformClick()
+            DirectCast(Member(mcif, "cboInput1"), ComboBox).SelectedIndex = 0
+            DirectCast(Member(mcif, "tsOpenConfig"), ToolStripItem).PerformClick()
+        End Using
+        Assert.Equal(FiberView.My.Resources.FiberViewResource.rs_LowPowerModeEnable, DirectCast(Member(mcif, "cboInput1"), ComboBox).Text)
+        Assert.Equal(FiberView.My.Resources.FiberViewResource.rs_BackReflectionWarning, DirectCast(Member(mcif, "cboOutput1"), ComboBox).Text)
         mcif.Parent.Parent.Dispose()
     End Sub
 End Class
